@@ -1,0 +1,51 @@
+Partial Class Ansicht
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnuTS As ToolStrip
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
+    Friend WithEvents mnuTsAus As ToolStripButton
+    Friend WithEvents mnuTsHilf As ToolStripButton
+    Friend WithEvents mnuTsMin As ToolStripButton
+    Public WithEvents mnuTsOK As ToolStripButton
+    Public WithEvents SC1 As SplitContainer
+    Friend WithEvents TT As ToolTip
+    Public WithEvents AFenster As CheckBox
+    Public WithEvents ViewAutoUpdate As CheckBox
+    Public WithEvents VerdecktKanten As CheckBox
+    Public WithEvents VerdeckTangential As CheckBox
+    Friend WithEvents OptionenUpdate As Button
+    Public WithEvents SichtbarTangential As CheckBox
+    Friend WithEvents PB1 As ToolStripProgressBar
+    Friend WithEvents OptionenExport As Button
+    Friend WithEvents CMenuAuswahl As ContextMenuStrip
+    Friend WithEvents CMalleAus As ToolStripMenuItem
+    Friend WithEvents CMStandard As ToolStripMenuItem
+    Friend WithEvents CMalleSchnittEin As ToolStripMenuItem
+    Friend WithEvents OptionenUrsprung As Button
+    Friend WithEvents ViewSection As Button
+    Friend WithEvents OptionenScale As Button
+    Friend WithEvents miniToolStrip As ToolStrip
+    Friend WithEvents OptionenIn3D As Button
+    Friend WithEvents OptionenIn2D As Button
+    Public WithEvents OptionenMasstab As ComboBox
+    Public WithEvents OptionenMasstabT As Label
+    Friend WithEvents Tab As TabControl
+    Friend WithEvents TabAnsicht As TabPage
+    Public WithEvents AnsichtAnordungA As RadioButton
+    Public WithEvents AnsichtMasstab As ComboBox
+    Public WithEvents AnsichtAnordungE As RadioButton
+    Public WithEvents AnsichtIsom3D As CheckBox
+    Public WithEvents AnsichtMasstabT As Label
+    Friend WithEvents AnsichtZusätzlich As Button
+    Friend WithEvents AnsichtVonUnten As Button
+    Friend WithEvents AnsichtVonOben As Button
+    Friend WithEvents AnsichtVonVorne As Button
+    Friend WithEvents AnsichtVonHinten As Button
+    Friend WithEvents AnsichtVonRechts As Button
+    Friend WithEvents AnsichtVonLinks As Button
+    Public WithEvents AnsichtWahl As ToolStrip
+    Friend WithEvents AnsichtWahl1 As ToolStripButton
+    Friend WithEvents AnsichtWahl2 As ToolStripButton
+    Friend WithEvents AnsichtWahl3 As ToolStripButton
+End Class

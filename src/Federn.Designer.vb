@@ -1,0 +1,56 @@
+Partial Class Federn
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents InfoBild As System.Windows.Forms.PictureBox
+    Public WithEvents WahlA As System.Windows.Forms.ToolStrip
+    Public WithEvents D_mL As System.Windows.Forms.Button
+    Public WithEvents D_md As System.Windows.Forms.Button
+    Friend WithEvents WahlA5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents WahlA6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents WahlA1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents WahlA2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents WahlA3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents WahlA4 As System.Windows.Forms.ToolStripButton
+    Public WithEvents D_d As System.Windows.Forms.ComboBox
+    Public WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents D_Dm As System.Windows.Forms.NumericUpDown
+    Friend WithEvents D_Lg As System.Windows.Forms.NumericUpDown
+    Public WithEvents D_L As System.Windows.Forms.Label
+    Public WithEvents Label3 As System.Windows.Forms.Label
+    Public WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents DF As System.Windows.Forms.Panel
+    Friend WithEvents ZF As System.Windows.Forms.Panel
+    Public WithEvents Z_mL As System.Windows.Forms.Button
+    Friend WithEvents Z_Lg As System.Windows.Forms.NumericUpDown
+    Public WithEvents Z_md As System.Windows.Forms.Button
+    Public WithEvents Z_d As System.Windows.Forms.ComboBox
+    Public WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Z_Dm As System.Windows.Forms.NumericUpDown
+    Public WithEvents Label4 As System.Windows.Forms.Label
+    Public WithEvents Label6 As System.Windows.Forms.Label
+    Public WithEvents Label7 As System.Windows.Forms.Label
+    Public WithEvents Z_G270 As System.Windows.Forms.RadioButton
+    Public WithEvents Z_G180 As System.Windows.Forms.RadioButton
+    Public WithEvents Z_G90 As System.Windows.Forms.RadioButton
+    Public WithEvents Z_G0 As System.Windows.Forms.RadioButton
+    Public WithEvents IB As System.Windows.Forms.PictureBox
+    Public WithEvents mnuTS As System.Windows.Forms.ToolStrip
+    Public WithEvents mnuTsErw As System.Windows.Forms.ToolStripButton
+    Public WithEvents mnuTsFix As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsAus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsHilf As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsMin As System.Windows.Forms.ToolStripButton
+    Public WithEvents SC1 As System.Windows.Forms.SplitContainer
+    Public WithEvents mnuTsOK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PanelEingabe As System.Windows.Forms.Panel
+    Friend WithEvents D_n As System.Windows.Forms.NumericUpDown
+    Friend WithEvents L1 As System.Windows.Forms.DataGridView
+    Friend WithEvents TimerEingabe As System.Windows.Forms.Timer
+    Friend WithEvents mH As System.Windows.Forms.CheckBox
+    Friend WithEvents mB As System.Windows.Forms.CheckBox
+    Friend WithEvents vZ As System.Windows.Forms.CheckBox
+    Friend WithEvents mM As System.Windows.Forms.CheckBox
+    Friend WithEvents iSch As System.Windows.Forms.CheckBox
+    Friend WithEvents PanelFilter As System.Windows.Forms.Panel
+    Friend WithEvents AnzahlFedern As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,51 @@
+Partial Class Polylinie
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents mnuTsErw As System.Windows.Forms.ToolStripButton
+    Public WithEvents mnuTsFix As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsAus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsHilf As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsMin As System.Windows.Forms.ToolStripButton
+    Public WithEvents mnuTsOK As System.Windows.Forms.ToolStripButton
+    Public WithEvents mnuTS As System.Windows.Forms.ToolStrip
+    Public WithEvents SC1 As System.Windows.Forms.SplitContainer
+    Public WithEvents W3_InP1 As System.Windows.Forms.RadioButton
+    Public WithEvents W3_InP2 As System.Windows.Forms.RadioButton
+    Friend WithEvents W3_mSL As System.Windows.Forms.NumericUpDown
+    Public WithEvents W3_mSLT As System.Windows.Forms.Label
+    Friend WithEvents W3_mAw As System.Windows.Forms.NumericUpDown
+    Public WithEvents W3_mAwT As System.Windows.Forms.Label
+    Public WithEvents W3_InP3 As System.Windows.Forms.RadioButton
+    Public WithEvents Wahl As System.Windows.Forms.ToolStrip
+    Friend WithEvents Wahl1 As System.Windows.Forms.ToolStripButton
+    Public WithEvents W3_mAwM As System.Windows.Forms.Button
+    Public WithEvents W3_mSLM As System.Windows.Forms.Button
+    Friend WithEvents PanelWahl3 As System.Windows.Forms.Panel
+    Friend WithEvents Wahl2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Wahl3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PanelWahl2 As System.Windows.Forms.Panel
+    Friend WithEvents Wahl4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PanelWahl4 As System.Windows.Forms.Panel
+    Public WithEvents W4_TolM As System.Windows.Forms.Button
+    Public WithEvents W4_TolT As System.Windows.Forms.CheckBox
+    Friend WithEvents W4_Tol As System.Windows.Forms.NumericUpDown
+    Friend WithEvents W2_Lmax As System.Windows.Forms.NumericUpDown
+    Public WithEvents W2_LmaxM As System.Windows.Forms.Button
+    Friend WithEvents PanelWahl1 As System.Windows.Forms.Panel
+    Friend WithEvents W1_Z As System.Windows.Forms.NumericUpDown
+    Public WithEvents W1_ZM As System.Windows.Forms.Button
+    Public WithEvents W1_ZT As System.Windows.Forms.Label
+    Friend WithEvents W2_Z As System.Windows.Forms.NumericUpDown
+    Public WithEvents W2_ZM As System.Windows.Forms.Button
+    Public WithEvents W2_ZT As System.Windows.Forms.Label
+    Public WithEvents W2_BinLT As System.Windows.Forms.CheckBox
+    Friend WithEvents Wahl5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Wahl6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PanelWahl5 As System.Windows.Forms.Panel
+    Friend WithEvents W5_Nullpunkt As System.Windows.Forms.Button
+    Public WithEvents InfoBild As System.Windows.Forms.PictureBox
+    Friend WithEvents TT As System.Windows.Forms.ToolTip
+    Friend WithEvents W5_ListeAnzeigen As System.Windows.Forms.Button
+    Public WithEvents W5_NKN As System.Windows.Forms.CheckBox
+    Public WithEvents W5_GKE As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,56 @@
+Partial Class Pos
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents KuBemerkung As DataGridViewTextBoxColumn
+    Friend WithEvents ProListeTeile As DataGridView
+    Friend WithEvents ProTeileNr As DataGridViewTextBoxColumn
+    Friend WithEvents ProBezeichnung1 As DataGridViewTextBoxColumn
+    Friend WithEvents ProBezeichnung2 As DataGridViewTextBoxColumn
+    Friend WithEvents ProNorm0 As DataGridViewTextBoxColumn
+    Friend WithEvents ProNorm1 As DataGridViewTextBoxColumn
+    Friend WithEvents ProNorm2 As DataGridViewTextBoxColumn
+    Friend WithEvents ProNorm3 As DataGridViewTextBoxColumn
+    Friend WithEvents ProNorm4 As DataGridViewTextBoxColumn
+    Friend WithEvents ProNorm5 As DataGridViewTextBoxColumn
+    Public WithEvents mnuTS As ToolStrip
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
+    Friend WithEvents mnuTsAus As ToolStripButton
+    Friend WithEvents mnuTsHilf As ToolStripButton
+    Friend WithEvents mnuTsMin As ToolStripButton
+    Public WithEvents SC1 As SplitContainer
+    Public WithEvents mnuTsPosEinf As ToolStripButton
+    Public WithEvents mnuTsStK As ToolStripButton
+    Public WithEvents mnuTsPosSort As ToolStripButton
+    Friend WithEvents P16 As Panel
+    Friend WithEvents P14 As Panel
+    Friend WithEvents P12 As Panel
+    Friend WithEvents P10 As Panel
+    Friend WithEvents P8 As Panel
+    Friend WithEvents P7 As Panel
+    Friend WithEvents P6 As Panel
+    Friend WithEvents P5 As Panel
+    Friend WithEvents P4 As Panel
+    Friend WithEvents P3 As Panel
+    Friend WithEvents P2 As Panel
+    Friend WithEvents P1 As Panel
+    Friend WithEvents P0 As Panel
+    Friend WithEvents E_0 As Label
+    Public WithEvents mnuTsPosEinfWiederholen As ToolStripButton
+    Friend WithEvents SnapeX As NumericUpDown
+    Public WithEvents SnapeModusEin As CheckBox
+    Friend WithEvents SnapeY As NumericUpDown
+    Friend WithEvents Y As Label
+    Friend WithEvents X As Label
+    Public WithEvents mnuTsPosStkEig As ToolStripButton
+    Public WithEvents AlleInhalteLöschen As Button
+    Public WithEvents PosDatenKopieren As Button
+    Friend WithEvents P30 As Panel
+    Public WithEvents B_5 As Button
+    Public WithEvents B_1 As Button
+    Friend WithEvents NeuePosWählen As Button
+    Friend WithEvents Zk As NumericUpDown
+    Public WithEvents ZkEin As CheckBox
+    Public WithEvents HFnmA As CheckBox
+    Public WithEvents mGB As CheckBox
+End Class

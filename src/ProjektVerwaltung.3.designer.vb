@@ -1,0 +1,53 @@
+Partial Class ProjektVerwaltung
+    Inherits System.Windows.Forms.Form
+
+	Friend WithEvents L1_CMS_NurAktiveAnzeigen As System.Windows.Forms.ToolStripMenuItem
+	Friend WithEvents DBL_VerzeichnisPrüfen As System.IO.FileSystemWatcher
+	Friend WithEvents L1_CMS_L1_Dateinamen As ContextMenuStrip
+	Friend WithEvents L1_CMS_L1_Dateinamen_Button As ToolStripMenuItem
+	Friend WithEvents L1_CMS_L1_Dateinamen_Text As ToolStripComboBox
+	Friend WithEvents L1_CMS_L1_CadBezeichnung1 As ContextMenuStrip
+	Friend WithEvents L1_CMS_L1_CadBezeichnung1_Text As ToolStripComboBox
+	Friend WithEvents L1_CMS_L1_CadBezeichnung1_Button As ToolStripMenuItem
+	Friend WithEvents L1_CMS_L1_CadBezeichnung2 As ContextMenuStrip
+	Friend WithEvents L1_CMS_L1_CadBezeichnung2_Text As ToolStripComboBox
+	Friend WithEvents L1_CMS_L1_CadBezeichnung2_Button As ToolStripMenuItem
+	Friend WithEvents L1_CMS_L1_CadZeichnungsNamen As ContextMenuStrip
+	Friend WithEvents L1_CMS_L1_CadZeichnungsNamen_Text As ToolStripComboBox
+	Friend WithEvents L1_CMS_L1_CadZeichnungsNamen_Button As ToolStripMenuItem
+	Friend WithEvents L1_CMS_L1_Dateinamen_Über As ToolStripTextBox
+	Friend WithEvents L1_CMS_L1_CadBezeichnung1_Über As ToolStripTextBox
+	Friend WithEvents L1_CMS_L1_CadBezeichnung2_Über As ToolStripTextBox
+	Friend WithEvents L1_CMS_L1_CadZeichnungsNamen_Über As ToolStripTextBox
+	Friend WithEvents L1_TSC As ToolStripContainer
+	Friend WithEvents L1_Ts_TSS1 As ToolStripSeparator
+	Friend WithEvents L1_Ts_TSS4 As ToolStripSeparator
+	Friend WithEvents L1_Ts_TSS3 As ToolStripSeparator
+	Friend WithEvents L1_Ts_TSS5 As ToolStripSeparator
+	Friend WithEvents L0_TSC As ToolStripContainer
+	Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+	Friend WithEvents ToolStripSeparator6 As ToolStripSeparator
+	Friend WithEvents DWL_Timer As Timer
+	Friend WithEvents L1_Ts_KonstruktionsElementHinzu As ToolStripButton
+	Friend WithEvents mnuTsInfo As ToolStripLabel
+	Friend WithEvents L1_Ts_BaugruppeAnlegen As ToolStripButton
+	Friend WithEvents Panel2 As Panel
+	Friend WithEvents XDWGFADECTL As TrackBar
+	Friend WithEvents XDWGFADECTL_text As Label
+	Friend WithEvents L1_Ts_TSS2 As ToolStripSeparator
+	Friend WithEvents L1_Ts_Kopieren As ToolStripButton
+	Friend WithEvents DataGridViewImageColumn1 As DataGridViewImageColumn
+    Friend WithEvents L1_Ts_KonstruktionsElementAktualisieren As ToolStripButton
+    Friend WithEvents OP_ZeichnungPfadÖffnen As Button
+	Friend WithEvents OP_Aktuallisieren As Button
+	Friend WithEvents OP_Anzahl As Label
+	Public WithEvents OP_BildEin As CheckBox
+	Public WithEvents OP_VerzeichnissEin As CheckBox
+	Friend WithEvents L1_S As DataGridViewImageColumn
+	Friend WithEvents L1_Index As DataGridViewTextBoxColumn
+	Friend WithEvents L1_DateiNamen As DataGridViewTextBoxColumn
+	Friend WithEvents L1_CadBezeichnung1 As DataGridViewTextBoxColumn
+	Friend WithEvents L1_CadBezeichnung2 As DataGridViewTextBoxColumn
+	Friend WithEvents L1_CadZeichnungsNamen As DataGridViewTextBoxColumn
+	Friend WithEvents L1_CadErstellerNamen As DataGridViewTextBoxColumn
+End Class

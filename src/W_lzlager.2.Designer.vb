@@ -1,0 +1,49 @@
+Partial Class Wälzlager
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents SC1 As SplitContainer
+    Friend WithEvents L As TreeView
+    Public WithEvents L1 As ComboBox
+    Public WithEvents Text_0 As Label
+    Friend WithEvents InfoBild As PictureBox
+    Friend WithEvents L2 As DataGridView
+    Public WithEvents mM As CheckBox
+    Public WithEvents vZ As CheckBox
+    Public WithEvents TT As ToolTip
+    Friend WithEvents mnuBrowser As ContextMenuStrip
+    Friend WithEvents mnuText As ToolStripMenuItem
+    Friend WithEvents mnuTextUndBilder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSeparator1 As ToolStripSeparator
+    Friend WithEvents mnuErweitern As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReduzieren As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImagelistFürListe As System.Windows.Forms.ImageList
+    Friend WithEvents RiKuAusf_4 As RadioButton
+    Friend WithEvents RiKuAusf_3 As RadioButton
+    Friend WithEvents RiKuAusf_2 As RadioButton
+    Friend WithEvents RiKuAusf_1 As RadioButton
+    Friend WithEvents RiKuAusf_0 As RadioButton
+    Friend WithEvents KurzBez As Label
+    Friend WithEvents RiKuWahl As Panel
+    Public WithEvents Ein3Dteil As CheckBox
+    Public WithEvents NurGanzeSpalte As CheckBox
+    Friend WithEvents SuchEingabe As TextBox
+    Friend WithEvents AnzahlKugellager As Label
+    Public WithEvents mnuTS As ToolStrip
+    Public WithEvents mnuTsErw As ToolStripButton
+    Public WithEvents mnuTsFix As ToolStripButton
+    Friend WithEvents mnuTsAus As ToolStripButton
+    Friend WithEvents mnuTsHilf As ToolStripButton
+    Friend WithEvents mnuTsMin As ToolStripButton
+    Public WithEvents mnuTsOK As ToolStripButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Public WithEvents FilterEin As CheckBox
+    Friend WithEvents TimerEingabe As Timer
+    Friend WithEvents PanelEingabe As Panel
+    Friend WithEvents SC2 As SplitContainer
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Einfügen As Panel
+    Public WithEvents aB2 As RadioButton
+    Public WithEvents aB0 As RadioButton
+    Public WithEvents aB1 As RadioButton
+    Public WithEvents Text_1 As Label
+End Class
