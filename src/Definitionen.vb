@@ -155,11 +155,6 @@ Module Definitionen
         Dim BC3 As System.Drawing.Color       ' Backcolor Display
         Dim FC1 As System.Drawing.Color       ' ForeColor Schriftfarben
     End Structure
-    Public Structure Reg
-        Dim Key As String
-        Dim Neu As Boolean
-        Dim Fehler As Boolean
-    End Structure
     Public Structure PosNSPR        ' Nach der Dateierstellung abgeändert !
         Dim NamenAlias As String
         Dim Sichtbar As Boolean
