@@ -1,0 +1,48 @@
+Partial Module Fu
+
+    ''' <summary>
+    ''' Opens the window or runs the command with the code Befehl (a StartCode, e.g. "UE" the palette,
+    ''' "Z_BO" the holes dialog). Aufrufer tells who calls: "" the palette or the start; "*L" the
+    ''' palette is not fixed and steps aside while the command runs; "*O" the palette stays as it is;
+    ''' otherwise the StartCode of the dialog that calls. Befehl "*L" brings the palette back (a
+    ''' dialog has closed, or a command run from the palette has ended). Aufgabe is handed on to the
+    ''' command (second argument of the command line).
+    ''' A code that no part of the program opens shows the message Te(44), Te(45).
+    ''' </summary>
+    Public Sub StarteBefehl(Aufrufer As String, Befehl As String, Optional Aufgabe As String = "")
+        Dim Palette As Übersicht = Application.OpenForms.OfType(Of Übersicht)().FirstOrDefault()
+        If Aufrufer = "*L" AndAlso Palette IsNot Nothing Then Palette.Visible = False
+
+        Select Case Befehl
+            Case "*L"
+                If Palette IsNot Nothing Then
+                    Palette.Visible = True
+                    If Palette.WindowState = FormWindowState.Minimized Then Palette.WindowState = FormWindowState.Normal
+                    Palette.Activate()
+                End If
+            Case Übersicht.StartCode
+                My.Forms.Übersicht.Show()
+                My.Forms.Übersicht.Activate()
+
+            ' ---- issue 5: drawing features ----
+
+            ' ---- issue 6: edit and dimension ----
+
+            ' ---- issue 7: standard parts I ----
+
+            ' ---- issue 8: standard parts II ----
+
+            ' ---- issue 9: drawing management ----
+
+            ' ---- issue 10: project management ----
+
+            ' ---- issue 11: programs ----
+
+            ' ---- issue 12: options ----
+
+            Case Else
+                MsgBox(Te(44) & vbNewLine & Te(45) & vbNewLine & Befehl & "  " & Aufgabe, vbInformation, "PM-Info")
+        End Select
+    End Sub
+
+End Module
