@@ -1,0 +1,403 @@
+Option Strict Off
+Option Explicit On
+
+Imports System.IO
+Imports System.Globalization
+
+''' <summary>
+''' Allgemeine Funktionen der Dialoge: Fenster, Bilder, Hilfe, Zahlen und Texte.
+''' Fu.StarteBefehl steht in Fu.StarteBefehl.vb.
+''' </summary>
+Partial Module Fu
+
+    Public Const Wahr As Boolean = True
+    Public Const Falsch As Boolean = False
+
+    '-----------------------------
+    ' Fenster
+    '-----------------------------
+
+    ''' <summary>
+    ''' Stellt Lage und Größe eines Dialoges aus seinem Registry-Abschnitt her: L, T, Wmin/Hmin
+    ''' (kompakt) oder Wmax/Hmax (erweitert, TsErw), dazu die Splitter SC2 bis SC5 aus den Werten
+    ''' gleichen Namens. Art ist die FormBorderStyle des Dialoges; TsFix hält ihn im Vordergrund.
+    ''' </summary>
+    Public Sub FensterAnpassen(ByVal F As Form, ByVal Key As String, ByVal Art As Short, ByVal StartCode As String,
+                               Optional ByVal SC2 As SplitContainer = Nothing, Optional ByVal SC3 As SplitContainer = Nothing,
+                               Optional ByVal SC4 As SplitContainer = Nothing, Optional ByVal SC5 As SplitContainer = Nothing)
+        Dim W, H As Integer
+        F.FormBorderStyle = CType(Art, FormBorderStyle)
+        F.StartPosition = FormStartPosition.Manual
+        F.Left = CInt(RegWert(Key, "L", 0))
+        F.Top = CInt(RegWert(Key, "T", 0))
+        If CBool(RegWert(Key, "TsErw", False)) Then
+            W = CInt(RegWert(Key, "Wmax", F.Width))
+            H = CInt(RegWert(Key, "Hmax", F.Height))
+        Else
+            W = CInt(RegWert(Key, "Wmin", F.Width))
+            H = CInt(RegWert(Key, "Hmin", F.Height))
+        End If
+        If W > 0 Then F.Width = W
+        If H > 0 Then F.Height = H
+        F.TopMost = CBool(RegWert(Key, "TsFix", False))
+        For Each SC As SplitContainer In New SplitContainer() {SC2, SC3, SC4, SC5}
+            If SC IsNot Nothing Then
+                Dim d As Integer = CInt(RegWert(Key, SC.Name, SC.SplitterDistance))
+                Try
+                    If d > 0 Then SC.SplitterDistance = d
+                Catch ex As Exception
+                    ' Ein gespeicherter Wert außerhalb des Platzes bleibt unbeachtet.
+                End Try
+            End If
+        Next
+        ' Ein Fenster außerhalb aller Bildschirme kommt auf den Hauptbildschirm zurück.
+        Dim sichtbar As Boolean = False
+        For Each S As Screen In Screen.AllScreens
+            If S.WorkingArea.IntersectsWith(F.Bounds) Then sichtbar = True
+        Next
+        If Not sichtbar Then F.Location = Screen.PrimaryScreen.WorkingArea.Location
+        F.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Blendet den Dialog aus (False), während in der Zeichnung gearbeitet wird, und holt ihn
+    ''' danach wieder nach vorn (True).
+    ''' </summary>
+    Public Sub FensterEinAus(ByVal F As Form, ByVal Ein As Boolean)
+        If Ein Then
+            F.Enabled = True
+            F.Visible = True
+            If F.WindowState = FormWindowState.Minimized Then F.WindowState = FormWindowState.Normal
+            F.Activate()
+        Else
+            F.Enabled = False
+            ' Ein modaler Dialog würde beim Ausblenden geschlossen, er bleibt nur gesperrt.
+            If Not F.Modal Then F.Visible = False
+        End If
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Speichert die Lage (L, T) des Dialoges unter seinem Key.</summary>
+    Public Sub FormMove(ByVal F As Form)
+        If F.WindowState <> FormWindowState.Normal Then Exit Sub
+        Dim Key As String = FormKey(F)
+        If Key = "" Then Exit Sub
+        Reg.Schreiben(Key, "L", F.Left)
+        Reg.Schreiben(Key, "T", F.Top)
+    End Sub
+
+    ''' <summary>Holt den Dialog nach vorn, sobald die Maus über ihn fährt.</summary>
+    Public Sub FormVordergrund(ByVal F As Form)
+        If F.Enabled And F.Visible And Form.ActiveForm IsNot F Then F.Activate()
+    End Sub
+
+    ''' <summary>
+    ''' Speichert Größe und Splitter nach einem Resize oder SplitterMoved: erweitert (TsErw) als
+    ''' Wmax/Hmax, sonst als Wmin/Hmin mit gleichem Abstand zu Wmax; die SplitContainer des
+    ''' Dialoges unter ihrem Namen.
+    ''' </summary>
+    Public Sub resizeUndSplitterSichern(ByVal F As Form, ByVal Key As String)
+        If F.WindowState <> FormWindowState.Normal Then Exit Sub
+        If CBool(RegWert(Key, "TsErw", False)) Then
+            Reg.Schreiben(Key, "Wmax", F.Width)
+            Reg.Schreiben(Key, "Hmax", F.Height)
+        Else
+            Dim i As Integer = CInt(RegWert(Key, "Wmax", F.Width)) - CInt(RegWert(Key, "Wmin", F.Width))
+            Reg.Schreiben(Key, "Wmin", F.Width)
+            Reg.Schreiben(Key, "Wmax", F.Width + i)
+            Reg.Schreiben(Key, "Hmin", F.Height)
+        End If
+        For Each SC As SplitContainer In SplitContainerListe(F)
+            Reg.Schreiben(Key, SC.Name, SC.SplitterDistance)
+        Next
+    End Sub
+
+    Private Function SplitContainerListe(ByVal C As Control) As List(Of SplitContainer)
+        Dim l As New List(Of SplitContainer)
+        For Each u As Control In C.Controls
+            If TypeOf u Is SplitContainer Then l.Add(CType(u, SplitContainer))
+            l.AddRange(SplitContainerListe(u))
+        Next
+        Return l
+    End Function
+
+    Private Function FormKey(ByVal F As Form) As String
+        Dim fi As Reflection.FieldInfo = F.GetType.GetField("Key", Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance)
+        If fi Is Nothing Then Return ""
+        Return CStr(fi.GetValue(F))
+    End Function
+
+    ''' <summary>Liest einen Wert; fehlt er, gilt die Vorgabe.</summary>
+    Private Function RegWert(ByVal Key As String, ByVal Name As String, ByVal Vorgabe As Object) As Object
+        Dim o As Object = Reg.Lesen(Key, Name)
+        If o Is Nothing OrElse o.ToString = "" Then Return Vorgabe
+        Return o
+    End Function
+
+    ''' <summary>Wartet die Sekunden ab und lässt dabei die Oberfläche arbeiten.</summary>
+    Public Sub Anhalten(ByVal Sekunden As Double)
+        Dim Ende As Date = Now.AddSeconds(Sekunden)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop While Now < Ende
+    End Sub
+
+    '-----------------------------
+    ' Hilfe und Bilder
+    '-----------------------------
+
+    ''' <summary>Öffnet die Hilfeseite (Datei im Hilfe-Ordner "Pfad\Hilfe") im Fenster Hilfe.</summary>
+    Public Sub HilfeDateiStart(ByVal Datei As String)
+        Dim Pfad As String = CStr(Reg.Lesen("Pfad", "Hilfe"))
+        Dim Ziel As String = Path.Combine(Pfad.Replace("\", Path.DirectorySeparatorChar), Datei)
+        If Not Hilfe.Visible Then Hilfe.Show()
+        Try
+            Hilfe.WebBrowser.Navigate(New Uri(Path.GetFullPath(Ziel)))
+        Catch ex As Exception
+            Hilfe.WebBrowser.DocumentText = "<html><body>" & Datei & "</body></html>"
+        End Try
+        Hilfe.Activate()
+    End Sub
+
+    ''' <summary>
+    ''' Zeigt das Vorschaubild Datei aus dem Bilder-Ordner des Programms in Bild; Bild.Tag behält
+    ''' den Pfad für ZoomBildAnzeigen. Ein fehlendes Bild lässt das Feld leer.
+    ''' </summary>
+    Public Sub BildAnzeigen(ByVal Datei As String, ByVal Bild As PictureBox)
+        Dim Pfad As String = BildPfad(Datei)
+        Bild.Image = BildLaden(Pfad)
+        Bild.Tag = Pfad
+    End Sub
+
+    ''' <summary>Zeigt das Bild Datei vergrößert im Fenster ZoomWmf mit der Hintergrundfarbe.</summary>
+    Public Sub ZoomBildAnzeigen(ByVal Datei As String, ByVal Hintergrund As Color)
+        If Datei Is Nothing Then Datei = ""
+        If Not ZoomWmf.Visible Then ZoomWmf.Show()
+        ZoomWmf.Bild.BackColor = Hintergrund
+        ZoomWmf.BackColor = Hintergrund
+        ZoomWmf.Bild.Image = BildLaden(Datei)
+        ZoomWmf.Activate()
+    End Sub
+
+    Private Function BildPfad(ByVal Datei As String) As String
+        Dim Ordner As String = Path.Combine(CStr(Reg.Lesen("Pfad", "App")).Replace("\", Path.DirectorySeparatorChar), "Bilder")
+        If Directory.Exists(Ordner) Then
+            ' Die Namen stehen in den Dialogen in wechselnder Schreibweise (".WMF", ".wmf").
+            For Each f As String In Directory.GetFiles(Ordner)
+                If String.Equals(Path.GetFileName(f), Datei, StringComparison.OrdinalIgnoreCase) Then Return f
+            Next
+        End If
+        Return Path.Combine(Ordner, Datei)
+    End Function
+
+    Private Function BildLaden(ByVal Pfad As String) As Image
+        If Not File.Exists(Pfad) Then Return Nothing
+        Try
+            Using fs As New FileStream(Pfad, FileMode.Open, FileAccess.Read)
+                Return New Bitmap(Image.FromStream(fs))
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
+
+    '-----------------------------
+    ' Zahlen
+    '-----------------------------
+
+    Public Function GradInBogenmass(ByVal Grad As Double) As Double
+        Return Grad * Math.PI / 180.0
+    End Function
+
+    Public Function BogenmassInGrad(ByVal Bogenmass As Double) As Double
+        Return Bogenmass * 180.0 / Math.PI
+    End Function
+
+    ''' <summary>
+    ''' Liest eine Zahl mit Komma oder Punkt als Dezimalzeichen ("2,5" und "2.5" sind 2.5).
+    ''' Leer, Nothing oder kein Zahlentext ergibt 0.
+    ''' </summary>
+    Public Function StringInDouble(ByVal Wert As Object) As Double
+        If Wert Is Nothing OrElse IsDBNull(Wert) Then Return 0
+        If TypeOf Wert Is Double OrElse TypeOf Wert Is Single OrElse TypeOf Wert Is Decimal OrElse TypeOf Wert Is Integer OrElse TypeOf Wert Is Short OrElse TypeOf Wert Is Long Then Return CDbl(Wert)
+        Dim s As String = Wert.ToString.Trim.Replace(" ", "")
+        If s = "" Then Return 0
+        ' Das letzte Komma oder der letzte Punkt ist das Dezimalzeichen, davor stehende trennen Tausender.
+        Dim p As Integer = Math.Max(s.LastIndexOf(","c), s.LastIndexOf("."c))
+        If p >= 0 Then s = s.Substring(0, p).Replace(",", "").Replace(".", "") & "." & s.Substring(p + 1)
+        Dim d As Double
+        If Double.TryParse(s, NumberStyles.Float, CultureInfo.InvariantCulture, d) Then Return d
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Gibt die Zahl als Text mit Punkt aus, wie ihn Lisp und Listen brauchen: Art "D" als
+    ''' Kommazahl, "I" als ganze Zahl (gerundet).
+    ''' </summary>
+    Public Function StringInZahl(ByVal Wert As Object, ByVal Art As String) As String
+        Dim d As Double = StringInDouble(Wert)
+        Select Case Art
+            Case "I"
+                Return CLng(Math.Round(d)).ToString(CultureInfo.InvariantCulture)
+            Case Else
+                Return d.ToString("0.0###########", CultureInfo.InvariantCulture)
+        End Select
+    End Function
+
+    ''' <summary>Nothing und DBNull werden "", alles andere sein Text.</summary>
+    Public Function StringIfNothing(ByVal Wert As Object) As String
+        If Wert Is Nothing OrElse IsDBNull(Wert) Then Return ""
+        Return Wert.ToString
+    End Function
+
+    ''' <summary>True, wenn im Wert alle Bits von Bit gesetzt sind (z.B. OSMODE 35 enthält 32).</summary>
+    Public Function BitInBytevorhanden(ByVal Wert As Integer, ByVal Bit As Integer) As Boolean
+        Return Bit <> 0 AndAlso (Wert And Bit) = Bit
+    End Function
+
+    '-----------------------------
+    ' Maßstab der Zeichnung
+    '-----------------------------
+
+    ''' <summary>Der Beschriftungsmaßstab der Zeichnung als Text, z.B. "1:2".</summary>
+    Public Function MassstabLesen() As String
+        Dim s As String = ""
+        Try
+            s = CStr(CAD.ParameterGet("CANNOSCALE"))
+        Catch ex As Exception
+        End Try
+        If s Is Nothing OrElse s.Trim = "" Then s = "1:1"
+        Return s.Trim
+    End Function
+
+    ''' <summary>
+    ''' Der Faktor, mit dem Symbole und Überstände wachsen: 1 / CANNOSCALEVALUE (Maßstab 1:2 gibt
+    ''' 2), auf Stellen Nachkommastellen gerundet; ohne Zeichnung 1.
+    ''' </summary>
+    Public Function MassstabSkalierungAsDouble(ByVal Stellen As Short) As Double
+        Dim v As Double = 0
+        Try
+            v = StringInDouble(CAD.ParameterGet("CANNOSCALEVALUE"))
+        Catch ex As Exception
+        End Try
+        If v <= 0 Then Return 1
+        Dim f As Double = Math.Round(1 / v, Stellen)
+        If f <= 0 Then f = 1
+        Return f
+    End Function
+
+    '-----------------------------
+    ' Texte und Dateien
+    '-----------------------------
+
+    ''' <summary>
+    ''' Ersetzt die Zeichen, die in Datei-, Block- und Layernamen nicht stehen dürfen, durch Ersatz.
+    ''' </summary>
+    Public Function SonderZeichenEntfernenErsetzen(ByVal Text As String, Optional ByVal Ersatz As String = "") As String
+        If Text Is Nothing Then Return ""
+        For Each c As Char In "<>/\"":;?*|=,'`".ToCharArray
+            Text = Text.Replace(c, Ersatz)
+        Next
+        Return Text
+    End Function
+
+    ''' <summary>
+    ''' Liest die festen Einstellungen der Positionsliste (23 Zeilen) nach PosDatenSteuerung.
+    ''' Abschnitt "PosListe", Wert "Z00" bis "Z22": Alias|Sichtbar|PosHinzu|Rechtsbündig.
+    ''' </summary>
+    Public Sub LiWahlLesen()
+        ReDim PosDatenSteuerung.Zeile(22)
+        For i As Integer = 0 To 22
+            Dim n As String = "Z" & i.ToString.PadLeft(2, "0"c)
+            ' Vorgabe: alle Zeilen sichtbar, die Positionsnummer (1) bildet den Text.
+            Reg.Vorgabe("PosListe", n, "|True|" & (i = 1).ToString & "|False")
+            Dim w() As String = CStr(Reg.Lesen("PosListe", n)).Split("|"c)
+            With PosDatenSteuerung.Zeile(i)
+                .NamenAlias = w(0)
+                .Sichtbar = w.Length > 1 AndAlso w(1) = "True"
+                .PosHinzu = w.Length > 2 AndAlso w(2) = "True"
+                .Rechtsbündig = w.Length > 3 AndAlso w(3) = "True"
+            End With
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Baut den Positionstext: die Felder 0 bis 16, deren Schalter in WahlPositionsText "1" ist,
+    ''' in Zeilenfolge, getrennt durch Trennzeichen.
+    ''' </summary>
+    Public Function PositionsTextErstellen(ByVal TI As PosNrSatz) As String
+        Dim Felder() As String = {TI.PosAnzeige, TI.Positionsnummer, TI.ZeichnungNr, TI.Bezeichnung1, TI.Bezeichnung2,
+                                  CStr(TI.Stückzahl), CStr(TI.Länge), CStr(TI.Breite), CStr(TI.Höhe), TI.LängenEinheit,
+                                  CStr(TI.Gewicht), TI.GewichtsEinheit, CStr(TI.PreisStück), TI.PreisStückEinheit,
+                                  CStr(TI.PreisLGF), TI.PreisLGFEinheit, TI.Bemerkung}
+        Dim Wahl() As String = StringIfNothing(TI.WahlPositionsText).Split("|"c)
+        Dim Teile As New List(Of String)
+        For i As Integer = 0 To Felder.Length - 1
+            If i < Wahl.Length AndAlso Wahl(i) = "1" AndAlso StringIfNothing(Felder(i)) <> "" Then Teile.Add(Felder(i))
+        Next
+        Return String.Join(StringIfNothing(TI.Trennzeichen), Teile)
+    End Function
+
+    ''' <summary>Ein Punkt (x, y[, z]) als Lisp-Liste " (list x y z) " für Befehlszeilen.</summary>
+    Public Function ObjektInList(ByVal Punkt As Object) As String
+        Dim s As String = " (list"
+        For Each w As Object In CType(Punkt, Array)
+            s &= " " & StringInZahl(w, "D")
+        Next
+        Return s & ") "
+    End Function
+
+    ''' <summary>
+    ''' Name eines Bauteils (Block) aus Bezeichnung und Nummer, ggf. mit Eigentümer und Zusatz,
+    ''' durch "_" verbunden und von Sonderzeichen befreit.
+    ''' </summary>
+    Public Function KomponentenNamen(ByVal Bezeichnung As String, ByVal Nummer As String, ByVal Eigentümer As String, ByVal Zusatz As String) As String
+        Dim Teile As New List(Of String)
+        For Each t As String In New String() {Eigentümer, Bezeichnung, Nummer, Zusatz}
+            If t IsNot Nothing AndAlso t.Trim <> "" Then Teile.Add(t.Trim)
+        Next
+        Return SonderZeichenEntfernenErsetzen(String.Join("_", Teile), "_")
+    End Function
+
+    ''' <summary>
+    ''' 0 die Datei fehlt, 1 sie ist frei (nicht geöffnet), 2 ein anderes Programm hält sie,
+    ''' 3 sie ist in BricsCAD offen.
+    ''' </summary>
+    Public Function IstDateiGeöffnet(ByVal Datei As String) As Short
+        If Not File.Exists(Datei) Then Return 0
+        Try
+            If BCadObj IsNot Nothing Then
+                For i As Integer = 0 To BCadObj.Documents.Count - 1
+                    If String.Equals(BCadObj.Documents.Item(i).FullName, Datei, StringComparison.OrdinalIgnoreCase) Then Return 3
+                Next
+            End If
+        Catch ex As Exception
+        End Try
+        Try
+            Using fs As New FileStream(Datei, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+            End Using
+        Catch ex As IOException
+            Return 2
+        End Try
+        Return 1
+    End Function
+
+    ''' <summary>
+    ''' True, wenn der Update- und Bibliotheksserver erreichbar ist (eine TCP-Verbindung zu Host
+    ''' und Port aus den Einstellungen "Strato" gelingt binnen 3 s).
+    ''' </summary>
+    Public Function InternetOk() As Boolean
+        Try
+            Using c As New Net.Sockets.TcpClient
+                Dim ar As IAsyncResult = c.BeginConnect(Strato.Host, Strato.Port, Nothing, Nothing)
+                If Not ar.AsyncWaitHandle.WaitOne(3000) Then Return False
+                c.EndConnect(ar)
+                Return True
+            End Using
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+End Module
