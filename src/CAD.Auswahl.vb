@@ -189,7 +189,7 @@ Partial Module CAD
             Return True
         End If
         Dim Nummer As Integer = 1
-        Do While Doc.Blocks.Liste.Exists(Function(b) String.Equals(b.Name, Name & Nummer, StringComparison.OrdinalIgnoreCase))
+        Do While BlockVorhanden(Name & Nummer)
             Nummer += 1
         Loop
         Dim Blockname As String = Name & Nummer
@@ -206,6 +206,15 @@ Partial Module CAD
             Eingefügt = True
         Loop While Mehrfach
         Return Eingefügt
+    End Function
+
+    Private Function BlockVorhanden(Name As String) As Boolean
+        Try
+            BCadObj.ActiveDocument.Blocks.Item(Name)
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
     End Function
 
     ''' <summary>Die Attribute des Blockverweises: BE = Bezeichnung, We = Wert; Anzahl = letzter Index.</summary>

@@ -86,17 +86,17 @@ Partial Module CAD
         Return If(Seite > 0, -1, 1) / Math.Tan(W / 2)
     End Function
 
-    ''' <summary>Mittelpunkt, Radius, Start- und Endwinkel des Bogens von A nach B mit Ausbuchtung b (gegen den Uhrzeigersinn geordnet).</summary>
-    Friend Sub BogenAusAusbuchtung(A As Double(), B As Double(), b As Double, ByRef Mitte As Double(), ByRef Radius As Double, ByRef Startwinkel As Double, ByRef Endwinkel As Double)
+    ''' <summary>Mittelpunkt, Radius, Start- und Endwinkel des Bogens von A nach B mit der Ausbuchtung (gegen den Uhrzeigersinn geordnet).</summary>
+    Friend Sub BogenAusAusbuchtung(A As Double(), B As Double(), Ausbuchtung As Double, ByRef Mitte As Double(), ByRef Radius As Double, ByRef Startwinkel As Double, ByRef Endwinkel As Double)
         Dim Sehne As Double = Math.Sqrt((B(0) - A(0)) ^ 2 + (B(1) - A(1)) ^ 2)
-        Dim Winkel As Double = 4 * Math.Atan(b)                  ' Öffnungswinkel mit Vorzeichen
+        Dim Winkel As Double = 4 * Math.Atan(Ausbuchtung)                  ' Öffnungswinkel mit Vorzeichen
         Radius = Math.Abs(Sehne / (2 * Math.Sin(Winkel / 2)))
         ' Abstand der Mitte von der Sehnenmitte, links der Richtung A nach B bei positiver Ausbuchtung
         Dim h As Double = Sehne / 2 / Math.Tan(Winkel / 2)
         Dim nx As Double = -(B(1) - A(1)) / Sehne, ny As Double = (B(0) - A(0)) / Sehne
         Mitte = New Double() {(A(0) + B(0)) / 2 + h * nx, (A(1) + B(1)) / 2 + h * ny, A(2)}
         Dim wA As Double = Math.Atan2(A(1) - Mitte(1), A(0) - Mitte(0)), wB As Double = Math.Atan2(B(1) - Mitte(1), B(0) - Mitte(0))
-        If b > 0 Then
+        If Ausbuchtung > 0 Then
             Startwinkel = wA : Endwinkel = wB
         Else
             Startwinkel = wB : Endwinkel = wA

@@ -73,10 +73,16 @@ Partial Module CAD
     ''' eine Kreisfläche um Punkt a mit dem Radius aus Spalte 3.
     ''' </summary>
     Public Function AddRegion(P As Array, a As Integer, b As Integer) As AcadRegion
-        Dim Kontur As AcadEntity = If(a = b, AddCircle(P, a), AddLwPolyline(P, a, b, True))
-        Dim Regionen As Object = Bereich().AddRegion(New AcadEntity() {Kontur})
-        Kontur.Delete()
+        Dim Umriss As AcadEntity = Kontur(P, a, b)
+        Dim Regionen As Object = Bereich().AddRegion(New AcadEntity() {Umriss})
+        Umriss.Delete()
         Return Regionen(0)
+    End Function
+
+    ''' <summary>Geschlossene Kontur a bis b, bei a = b der Kreis um Punkt a.</summary>
+    Private Function Kontur(P As Array, a As Integer, b As Integer) As AcadEntity
+        If a = b Then Return AddCircle(P, a)
+        Return AddLwPolyline(P, a, b, True)
     End Function
 
     ''' <summary>Sechseck um Punkt i mit der Schlüsselweite aus Spalte 3; Art "R" als Region, sonst als Polylinie.</summary>
@@ -193,18 +199,20 @@ Partial Module CAD
 
 #Region "Schraffur, Text, Bemaßung"
     ''' <summary>
-    ''' Schraffur in der Kontur a bis b (Insel c bis d, -1 = keine) mit Muster, Winkel (Grad) und
-    ''' Maßstab (0 = 1).
+    ''' Schraffur (benutzerdefiniert: Linienabstand, Winkel in Grad, Doppelt = gekreuzt, Stil) in der
+    ''' Kontur a bis b mit der Insel c bis d (-1 = keine); ist a = b, im Kreis um Punkt a.
     ''' </summary>
-    Public Function AddHatch(P As Array, a As Integer, b As Integer, c As Integer, d As Integer, Muster As String, Winkel As Double, Assoziativ As Boolean, Maßstab As Double) As AcadEntity
-        Dim Schraffur As AcadEntity = Bereich().AddHatch(1, Muster, Assoziativ)
+    Public Function AddHatch(P As Array, a As Integer, b As Integer, c As Integer, d As Integer, Abstand As Double, Winkel As Double, Optional Doppelt As Boolean = False, Optional Stil As Short = 0) As AcadEntity
+        Dim Schraffur As AcadEntity = Bereich().AddHatch(0, "_USER", True)
+        Schraffur.PatternSpace = Abstand
         Schraffur.PatternAngle = Winkel * Math.PI / 180
-        If Maßstab <> 0 Then Schraffur.PatternScale = Maßstab
-        Dim Außen As AcadEntity = AddLwPolyline(P, a, b, True)
+        Schraffur.PatternDouble = Doppelt
+        Schraffur.HatchStyle = Stil
+        Dim Außen As AcadEntity = Kontur(P, a, b)
         Schraffur.AppendOuterLoop(New AcadEntity() {Außen})
         Außen.Delete()
         If c >= 0 AndAlso d >= 0 Then
-            Dim Insel As AcadEntity = AddLwPolyline(P, c, d, True)
+            Dim Insel As AcadEntity = Kontur(P, c, d)
             Schraffur.AppendInnerLoop(New AcadEntity() {Insel})
             Insel.Delete()
         End If
@@ -279,9 +287,9 @@ Partial Module CAD
         Dim Mitte As Double = (wi + wj) / 2
         If Math.Abs(wj - wi) > Math.PI Then Mitte += Math.PI
         Dim Lage As Double() = Polar(P, m, Mitte, Abstand)
-        Dim M As AcadEntity = Bereich().AddDim3PointAngular(Pkt(P, m), Pkt(P, i), Pkt(P, j), Lage)
-        If Text <> "" Then M.TextOverride = Text
-        Return M
+        Dim Maß As AcadEntity = Bereich().AddDim3PointAngular(Pkt(P, m), Pkt(P, i), Pkt(P, j), Lage)
+        If Text <> "" Then Maß.TextOverride = Text
+        Return Maß
     End Function
 #End Region
 

@@ -230,7 +230,7 @@ Partial Module CAD
 
 #Region "Bereich"
     ''' <summary>Der Bereich, in dem gezeichnet wird: Papierbereich im Layout, sonst Modellbereich.</summary>
-    Public Function Bereich() As AcadBlock
+    Public Function Bereich() As Object
         If ImPapierbereich() Then Return BCadObj.ActiveDocument.PaperSpace
         Return BCadObj.ActiveDocument.ModelSpace
     End Function

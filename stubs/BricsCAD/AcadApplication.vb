@@ -237,14 +237,24 @@ Namespace BricscadApp
         Public Sub Wblock(FileName As String, SelectionSet As AcadSelectionSet)
             Protokoll.Schreiben("WBLOCK " & FileName & " " & Protokoll.Text(SelectionSet.Elemente.ToArray))
         End Sub
-        Public Function HandleToObject(Handle As String) As AcadObject
+        ''' <summary>Copies the entities into the block Owner (model space when not given).</summary>
+        Public Function CopyObjects(Objects As Object, Optional Owner As Object = Nothing) As Object
+            Dim Ziel As AcadBlock = If(CType(Owner, AcadBlock), ModelSpace)
+            Dim Kopien As New List(Of AcadEntity)
+            For Each E As AcadEntity In CType(Objects, Array)
+                Kopien.Add(Ziel.Kopieren(E))
+            Next
+            Return Kopien.ToArray
+        End Function
+        Public Function HandleToObject(Handle As String) As Object
             For Each Raum As AcadBlock In Räume()
+                If Raum.Handle = Handle Then Return Raum
                 Dim E As AcadEntity = Raum.Elemente.Find(Function(x) x.Handle = Handle)
                 If E IsNot Nothing Then Return E
             Next
             Throw New COMException("Unbekannter Handle " & Handle)
         End Function
-        Public Function ObjectIdToObject(ObjectID As Long) As AcadObject
+        Public Function ObjectIdToObject(ObjectID As Long) As Object
             Return HandleToObject(Hex(ObjectID))
         End Function
         Friend Function Räume() As List(Of AcadBlock)

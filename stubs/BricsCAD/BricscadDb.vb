@@ -22,6 +22,12 @@ Namespace BricscadDb
                 Return Convert.ToInt64(Handle, 16)
             End Get
         End Property
+        Public ReadOnly Property OwnerID As Long
+            Get
+                Dim E As AcadEntity = TryCast(Me, AcadEntity)
+                Return If(E Is Nothing OrElse E.Besitzer Is Nothing, 0, E.Besitzer.ObjectID)
+            End Get
+        End Property
         Public Overridable ReadOnly Property ObjectName As String
             Get
                 Return "AcDbObject"
@@ -431,6 +437,124 @@ Namespace BricscadDb
             Next
             Protokoll.Schreiben("SET " & Handle & " OuterLoop=" & Protokoll.Text(Schleife))
         End Sub
+        Public Property TextHeight As Double
+            Get
+                Return CDbl(W("TextHeight", 0.0))
+            End Get
+            Set(value As Double)
+                S("TextHeight", value)
+            End Set
+        End Property
+        Public Property ScaleFactor As Double
+            Get
+                Return CDbl(W("ScaleFactor", 1.0))
+            End Get
+            Set(value As Double)
+                S("ScaleFactor", value)
+            End Set
+        End Property
+        Public Property ContentBlockName As String
+            Get
+                Return CStr(W("ContentBlockName", ""))
+            End Get
+            Set(value As String)
+                S("ContentBlockName", value)
+            End Set
+        End Property
+        Public Property PatternSpace As Double
+            Get
+                Return CDbl(W("PatternSpace", 1.0))
+            End Get
+            Set(value As Double)
+                S("PatternSpace", value)
+            End Set
+        End Property
+        Public Property PatternDouble As Boolean
+            Get
+                Return CBool(W("PatternDouble", False))
+            End Get
+            Set(value As Boolean)
+                S("PatternDouble", value)
+            End Set
+        End Property
+        Public Property HatchStyle As Integer
+            Get
+                Return CInt(W("HatchStyle", 0))
+            End Get
+            Set(value As Integer)
+                S("HatchStyle", value)
+            End Set
+        End Property
+        Public Property ExtLine1Suppress As Boolean
+            Get
+                Return CBool(W("ExtLine1Suppress", False))
+            End Get
+            Set(value As Boolean)
+                S("ExtLine1Suppress", value)
+            End Set
+        End Property
+        Public Property ExtLine2Suppress As Boolean
+            Get
+                Return CBool(W("ExtLine2Suppress", False))
+            End Get
+            Set(value As Boolean)
+                S("ExtLine2Suppress", value)
+            End Set
+        End Property
+        Public Property DimLine1Suppress As Boolean
+            Get
+                Return CBool(W("DimLine1Suppress", False))
+            End Get
+            Set(value As Boolean)
+                S("DimLine1Suppress", value)
+            End Set
+        End Property
+        Public Property DimLine2Suppress As Boolean
+            Get
+                Return CBool(W("DimLine2Suppress", False))
+            End Get
+            Set(value As Boolean)
+                S("DimLine2Suppress", value)
+            End Set
+        End Property
+        Public Property LinearScaleFactor As Double
+            Get
+                Return CDbl(W("LinearScaleFactor", 1.0))
+            End Get
+            Set(value As Double)
+                S("LinearScaleFactor", value)
+            End Set
+        End Property
+        Public Property HorizontalTextPosition As Integer
+            Get
+                Return CInt(W("HorizontalTextPosition", 0))
+            End Get
+            Set(value As Integer)
+                S("HorizontalTextPosition", value)
+            End Set
+        End Property
+        Public Sub AppendInnerLoop(Schleife As Object)
+            For Each E As AcadEntity In CType(Schleife, Array)
+                Teile.Add(E)
+            Next
+            Protokoll.Schreiben("SET " & Handle & " InnerLoop=" & Protokoll.Text(Schleife))
+        End Sub
+        Public Property Alignment As AcAttachmentPoint
+            Get
+                Return CType(W("Alignment", AcAttachmentPoint.acAttachmentPointBottomLeft), AcAttachmentPoint)
+            End Get
+            Set(value As AcAttachmentPoint)
+                S("Alignment", CInt(value))
+            End Set
+        End Property
+        Public Property TextAlignmentPoint As Object
+            Get
+                Return W("TextAlignmentPoint", Punkte(0))
+            End Get
+            Set(value As Object)
+                S("TextAlignmentPoint", Protokoll.Pt(value))
+            End Set
+        End Property
         Public Sub Evaluate()
         End Sub
         Public Sub Update()
@@ -485,14 +609,7 @@ Namespace BricscadDb
             Return Kopie
         End Function
         Public Function Copy() As AcadEntity
-            Dim Kopie As AcadEntity = CType(Activator.CreateInstance(Me.GetType, True), AcadEntity)
-            Kopie.Art = Art : Kopie.Document = Document : Kopie.Besitzer = Besitzer
-            For Each P As Double() In Punkte : Kopie.Punkte.Add(CType(P.Clone, Double())) : Next
-            Kopie.Bögen.AddRange(Bögen) : Kopie.Teile.AddRange(Teile)
-            For Each Paar In Werte : Kopie.Werte(Paar.Key) = Paar.Value : Next
-            For Each Paar In XDaten : Kopie.XDaten(Paar.Key) = Paar.Value : Next
-            Besitzer?.Aufnehmen(Kopie, "COPY " & Handle & " ->")
-            Return Kopie
+            Return Besitzer.Kopieren(Me)
         End Function
         Public Sub ScaleEntity(Basis As Object, Faktor As Double)
             Dim A() As Double = Protokoll.Pt(Basis)
@@ -782,6 +899,12 @@ Namespace BricscadDb
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return Elemente.ToArray.GetEnumerator
         End Function
+        ''' <summary>The layout whose space this block is (Nothing for a plain block).</summary>
+        Public ReadOnly Property Layout As AcadLayout
+            Get
+                Return Document?.Layouts.Liste.Find(Function(L) L.Block Is Me)
+            End Get
+        End Property
         Public Property Origin As Object
             Get
                 Return W("Origin", New Double() {0, 0, 0})
@@ -808,6 +931,16 @@ Namespace BricscadDb
             Return E
         End Function
 
+        Friend Function Kopieren(E As AcadEntity) As AcadEntity
+            Dim Kopie As AcadEntity = CType(Activator.CreateInstance(E.GetType, True), AcadEntity)
+            Kopie.Art = E.Art
+            For Each P As Double() In E.Punkte : Kopie.Punkte.Add(CType(P.Clone, Double())) : Next
+            Kopie.Bögen.AddRange(E.Bögen) : Kopie.Teile.AddRange(E.Teile)
+            For Each Paar In E.Werte : Kopie.Werte(Paar.Key) = Paar.Value : Next
+            For Each Paar In E.XDaten : Kopie.XDaten(Paar.Key) = Paar.Value : Next
+            Return Aufnehmen(Kopie, "COPY " & E.Handle & " ->")
+        End Function
+
         Public Function AddLine(StartPoint As Object, EndPoint As Object) As AcadEntity
             Return Aufnehmen(Mit("LINE", StartPoint, EndPoint))
         End Function
@@ -832,14 +965,6 @@ Namespace BricscadDb
         End Function
         Public Function AddLightWeightPolyline(VerticesList As Object) As AcadEntity
             Return Aufnehmen(Polylinie("LWPOLYLINE", VerticesList, 2))
-        End Function
-        ''' <summary>Like AddLightWeightPolyline, with the bulges and the closed flag given at once (one log line).</summary>
-        Friend Function AddLightWeightPolyline(VerticesList As Object, Bulges As Double(), Geschlossen As Boolean) As AcadEntity
-            Dim E As AcadEntity = Polylinie("LWPOLYLINE", VerticesList, 2)
-            E.Bögen.Clear() : E.Bögen.AddRange(Bulges)
-            E.Werte("Closed") = Geschlossen
-            If Array.Exists(Bulges, Function(b) b <> 0) Then E.Werte("Bulges") = Bulges
-            Return Aufnehmen(E)
         End Function
         Public Function Add3DPoly(PointsArray As Object) As AcadEntity
             Return Aufnehmen(Polylinie("POLYLINE", PointsArray, 3))
@@ -1036,7 +1161,7 @@ Namespace BricscadDb
         Inherits AcadObject
         Friend ReadOnly Einträge As New Dictionary(Of String, AcadObject)(StringComparer.OrdinalIgnoreCase)
         Public Function AddObject(Keyword As String, ObjectName As String) As AcadObject
-            Dim O As AcadObject = If(ObjectName = "AcDbTableStyle", New AcadTableStyle, New AcadObject)
+            Dim O As AcadObject = If(ObjectName = "AcDbTableStyle", New AcadTableStyle, If(ObjectName = "AcDbMLeaderStyle", New AcadMLeaderStyle, New AcadObject))
             O.Document = Document : O.Werte("Name") = Keyword
             Einträge(Keyword) = O
             Protokoll.Schreiben("NEW " & ObjectName & " " & Keyword)
@@ -1068,6 +1193,18 @@ Namespace BricscadDb
             End Get
             Set(value As Boolean)
                 S("TitleSuppressed", value)
+            End Set
+        End Property
+    End Class
+
+    Public Class AcadMLeaderStyle
+        Inherits AcadObject
+        Public Property TextHeight As Double
+            Get
+                Return CDbl(W("TextHeight", 4.0))
+            End Get
+            Set(value As Double)
+                S("TextHeight", value)
             End Set
         End Property
     End Class
