@@ -11,15 +11,11 @@ Partial Module Fu
     ''' </summary>
     Public Sub StarteBefehl(Aufrufer As String, Befehl As String, Optional Aufgabe As String = "")
         Dim Palette As Übersicht = Application.OpenForms.OfType(Of Übersicht)().FirstOrDefault()
-        If Aufrufer = "*L" AndAlso Palette IsNot Nothing Then Palette.Visible = False
+        If Aufrufer = "*L" AndAlso Palette IsNot Nothing Then FensterEinAus(Palette, False)
 
         Select Case Befehl
             Case "*L"
-                If Palette IsNot Nothing Then
-                    Palette.Visible = True
-                    If Palette.WindowState = FormWindowState.Minimized Then Palette.WindowState = FormWindowState.Normal
-                    Palette.Activate()
-                End If
+                If Palette IsNot Nothing Then FensterEinAus(Palette, True)
             Case Übersicht.StartCode
                 My.Forms.Übersicht.Show()
                 My.Forms.Übersicht.Activate()
