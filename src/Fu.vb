@@ -12,6 +12,23 @@ Partial Module Fu
 
     Public Const Wahr As Boolean = True
     Public Const Falsch As Boolean = False
+    ''' <summary>Arten der Meldungen: INFO eingerückt in Listen, NACHRICHT auf neuer Zeile.</summary>
+    Public Const INFO As Single = 1
+    Public Const NACHRICHT As Single = 2
+
+    ''' <summary>Programmart (Definitionen.Programm.ProgArtWahl) der Normteile.</summary>
+    Public Enum ProgArt As Short
+        Grundeinstellung = 0
+        Pneumatik = 3
+        B0 = 4
+    End Enum
+
+    ''' <summary>Programmart (ProgArtWahl) der Senkungen: Fenster ist die volle Ausstattung.</summary>
+    Public Enum eProgArt As Short
+        Fenster = 0
+        normal = 3
+        Pauschal = 4
+    End Enum
 
     '-----------------------------
     ' Fenster

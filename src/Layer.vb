@@ -39,6 +39,21 @@ Module Layer
         Dim AKNamen As String
     End Structure
 
+    ''' <summary>Die Nummern der Layer, wie sie LV.LayerVorgaben anlegt.</summary>
+    Public Enum LayerName As Short
+        Sonderlayer = 0
+        SichtbareKante = 1
+        Gewindelinie = 2
+        VerdeckteKante = 3
+        SchnittKante = 4
+        Mittellinie = 5
+        Symbole = 6
+        cnc = 6
+        Hilfslinie = 7
+        Schraffur = 8
+        Bemassung = 9
+    End Enum
+
     ''' <summary>Liest den Eintrag Nr (0 bis 15) der Layerverwaltung.</summary>
     Public Function RegLesen(ByVal Nr As Short) As LI
         Dim z As String = CStr(Reg.Lesen(Key, "L" & Nr.ToString.PadLeft(2, "0"c)))
@@ -157,6 +172,11 @@ Module Layer
                 If Ein Then AL.Freeze = False
             End If
         Next
+    End Sub
+
+    ''' <summary>Schaltet Layer Nr auf der Seite des Programmteils Code ein oder aus.</summary>
+    Public Sub NummerSeiteEin(ByVal Ein As Boolean, ByVal Nr As Short, ByVal Code As String)
+        Seite(Ein, Nr, LayerSeitenNamenVorgabeSuchen(Code))
     End Sub
 
     ''' <summary>Schaltet Layer Nr der Arbeitsseite aus.</summary>
