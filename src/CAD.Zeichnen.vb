@@ -166,10 +166,14 @@ Partial Module CAD
         Return Objekt
     End Function
 
-    ''' <summary>Spiegelt das Objekt an der Linie durch Punkt i und j; gibt die Kopie zurück, das Original wird gelöscht.</summary>
-    Public Function MirrorObjekt(Objekt As Object, P As Array, i As Integer, j As Integer) As Object
-        Dim Kopie As Object = Objekt.Mirror(Pkt(P, i), Pkt(P, j))
-        Objekt.Delete()
+    ''' <summary>
+    ''' Spiegelt das Objekt an der Linie durch Punkt i und Punkt j oder, wenn j Nothing ist, durch
+    ''' Punkt i in Richtung Winkel (Bogenmaß); gibt das Spiegelbild zurück, Löschen entfernt das Original.
+    ''' </summary>
+    Public Function MirrorObjekt(Objekt As Object, P As Array, i As Integer, j As Object, Winkel As Double, Löschen As Boolean) As Object
+        Dim A As Double() = Pkt(P, i)
+        Dim Kopie As Object = Objekt.Mirror(A, Richtungspunkt(P, A, j, Winkel))
+        If Löschen Then Objekt.Delete()
         Return Kopie
     End Function
 

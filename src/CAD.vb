@@ -149,15 +149,20 @@ Partial Module CAD
         BCadObj.ActiveDocument.SendCommand(Befehl)
     End Sub
 
-    ''' <summary>Lädt den Lisp-Code (defun C:Name ...) und ruft den Befehl Name auf.</summary>
-    Public Sub LispCodeStart(LispCode As String, BefehlsName As String, Optional Art As Short = 0, Optional Warten As Boolean = True)
-        CommandSend(LispCode & " ")
-        If BefehlsName.StartsWith("(") Then
-            CommandSend(BefehlsName & " ")
-        Else
-            CommandSend("(C:" & BefehlsName & ") ")
-        End If
-    End Sub
+    ''' <summary>Lädt den Lisp-Code (defun C:Name ...) und ruft den Befehl Name auf; False, wenn BricsCAD ihn nicht annimmt.</summary>
+    Public Function LispCodeStart(LispCode As String, BefehlsName As String, Optional Art As Short = 0, Optional Warten As Boolean = True) As Boolean
+        Try
+            CommandSend(LispCode & " ")
+            If BefehlsName.StartsWith("(") Then
+                CommandSend(BefehlsName & " ")
+            Else
+                CommandSend("(C:" & BefehlsName & ") ")
+            End If
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
 
     ''' <summary>Bricht einen laufenden Befehl ab (zweimal Esc).</summary>
     Public Sub BefehlAbbruch()

@@ -1290,7 +1290,7 @@ Namespace BricscadDb
             Eigene.Add(New KeyValuePair(Of String, String)(Key, Value))
             Protokoll.Schreiben("SUMMARY " & Key & "=" & Value)
         End Sub
-        Public Sub RemoveCustomInfo(Key As String)
+        Public Sub RemoveCustomByKey(Key As String)
             Eigene.RemoveAll(Function(p) p.Key = Key)
             Protokoll.Schreiben("SUMMARY " & Key & " removed")
         End Sub
