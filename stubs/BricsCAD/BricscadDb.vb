@@ -533,6 +533,14 @@ Namespace BricscadDb
                 S("HorizontalTextPosition", value)
             End Set
         End Property
+        Public Property Lineweight As Integer
+            Get
+                Return CInt(W("Lineweight", -1))
+            End Get
+            Set(value As Integer)
+                S("Lineweight", value)
+            End Set
+        End Property
         Public Sub AppendInnerLoop(Schleife As Object)
             For Each E As AcadEntity In CType(Schleife, Array)
                 Teile.Add(E)
