@@ -41,7 +41,7 @@ Module Listen
         If Not File.Exists(Datei) Then Return Felder
         Dim Daten As New List(Of String)
         Dim KopfDa As Boolean = False
-        For Each z As String In File.ReadAllLines(Datei, Text.Encoding.UTF8)
+        For Each z As String In File.ReadAllLines(Datei, System.Text.Encoding.UTF8)
             If z.Trim = "" Then Continue For
             If z.StartsWith("#") Then
                 Dim p As Integer = z.IndexOf("="c)
@@ -191,7 +191,7 @@ Module Listen
     Private Sub RefListeLesen(ByVal Datei As String, ByVal Liste As DataGridView)
         Liste.Rows.Clear()
         If Not File.Exists(Datei) Then Exit Sub
-        For Each z As String In File.ReadAllLines(Datei, Text.Encoding.UTF8)
+        For Each z As String In File.ReadAllLines(Datei, System.Text.Encoding.UTF8)
             If z = "" Then Continue For
             Dim w() As String = z.Split(vbTab)
             Dim r As Integer = Liste.Rows.Add()
@@ -212,7 +212,7 @@ Module Listen
             Zeilen.Add(String.Join(vbTab, w))
         Next
         Directory.CreateDirectory(Path.GetDirectoryName(Datei))
-        File.WriteAllLines(Datei, Zeilen, Text.Encoding.UTF8)
+        File.WriteAllLines(Datei, Zeilen, System.Text.Encoding.UTF8)
     End Sub
 
     Public Sub ProgrammRefListeLesen(ByVal Liste As DataGridView)

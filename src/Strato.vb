@@ -109,7 +109,7 @@ Module Strato
         Try
             Using ms As New MemoryStream
                 Client.DownloadFile(UpdateDatei, ms)
-                Return Text.Encoding.UTF8.GetString(ms.ToArray).Trim(ChrW(&HFEFF))
+                Return System.Text.Encoding.UTF8.GetString(ms.ToArray).Trim(ChrW(&HFEFF))
             End Using
         Catch ex As Exception
             Return ""
