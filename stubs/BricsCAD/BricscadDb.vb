@@ -533,6 +533,14 @@ Namespace BricscadDb
                 S("HorizontalTextPosition", value)
             End Set
         End Property
+        Public Property Lineweight As Integer
+            Get
+                Return CInt(W("Lineweight", -1))
+            End Get
+            Set(value As Integer)
+                S("Lineweight", value)
+            End Set
+        End Property
         Public Sub AppendInnerLoop(Schleife As Object)
             For Each E As AcadEntity In CType(Schleife, Array)
                 Teile.Add(E)
@@ -1290,7 +1298,7 @@ Namespace BricscadDb
             Eigene.Add(New KeyValuePair(Of String, String)(Key, Value))
             Protokoll.Schreiben("SUMMARY " & Key & "=" & Value)
         End Sub
-        Public Sub RemoveCustomInfo(Key As String)
+        Public Sub RemoveCustomByKey(Key As String)
             Eigene.RemoveAll(Function(p) p.Key = Key)
             Protokoll.Schreiben("SUMMARY " & Key & " removed")
         End Sub
