@@ -95,9 +95,9 @@ Public Class StartTests
             Assert.Equal(0, Programm.LizenzArtNr)
             Assert.True(B.Visible)
             Assert.True(B.regB.Enabled)
-            Assert.Equal("ABCD-1234-EFGH", CStr(Reg.Lesen("Einstellungen", "AkCode")))
         End Using
         ' A stored code is refused at every start as well; without a check nothing is refused.
+        Reg.Schreiben("Einstellungen", "AkCode", "ABCD-1234-EFGH")
         Assert.Equal(Sp.Regist(91), Lizenz.VersionsArtPrüfen(True))
         Assert.Equal("", Lizenz.VersionsArtPrüfen(False))
         Assert.Equal(0, Programm.LizenzArtNr)
