@@ -257,4 +257,19 @@ Partial Module CAD
     End Function
 #End Region
 
+    ''' <summary>Neue Zeichnung aus der Vorlage Datei (*.dwt).</summary>
+    Public Sub DocNew(Datei As String)
+        BCadObj.Documents.Add(Datei)
+    End Sub
+
+    ''' <summary>Kopiert die Vorlagen (*.dwt) aus dem Vorlagenordner von BricsCAD (TEMPLATEPATH) in den Ordner ProgrammDaten; vorhandene bleiben.</summary>
+    Public Sub VorlageDWTKopieren()
+        Dim Quelle As String = CStr(ParameterGet("TEMPLATEPATH"))
+        If String.IsNullOrEmpty(Quelle) OrElse Not IO.Directory.Exists(Quelle) Then Exit Sub
+        For Each Datei As String In IO.Directory.GetFiles(Quelle, "*.dwt")
+            Dim ZielDatei As String = IO.Path.Combine(CStr(Reg.Lesen("Pfad", "ProgrammDaten")), IO.Path.GetFileName(Datei))
+            If Not IO.File.Exists(ZielDatei) Then IO.File.Copy(Datei, ZielDatei)
+        Next
+    End Sub
+
 End Module
