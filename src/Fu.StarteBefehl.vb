@@ -29,6 +29,21 @@ Partial Module Fu
             ' ---- issue 8: standard parts II ----
 
             ' ---- issue 9: drawing management ----
+            Case Neu.StartCode
+                My.Forms.Neu.Show()
+                My.Forms.Neu.Activate()
+            Case Ansicht.StartCode
+                My.Forms.Ansicht.Show()
+                My.Forms.Ansicht.Activate()
+            Case Pos.StartCode
+                My.Forms.Pos.Show()
+                My.Forms.Pos.Activate()
+            Case PosSort.StartCode
+                My.Forms.PosSort.Show()
+                My.Forms.PosSort.Activate()
+            Case Stk.StartCode
+                My.Forms.Stk.Show()
+                My.Forms.Stk.Activate()
 
             ' ---- issue 10: project management ----
 

@@ -117,7 +117,8 @@ Namespace BricscadApp
             {"ATTREQ", 1}, {"ATTDIA", 0}, {"UCSICON", 3}, {"FILEDIA", 1}, {"TEXTSTYLE", "Standard"}, {"CMLEADERSTYLE", "Standard"},
             {"QUADDISPLAY", 0}, {"DYNMODE", 3}, {"ROLLOVERTIPS", 1}, {"ORTHOMODE", 0}, {"AUTOSNAP", 63}, {"INSUNITS", 4},
             {"DIMSTYLE", "Standard"}, {"CMDECHO", 1}, {"UCSNAME", ""}, {"VIEWDIR", New Double() {0, 0, 1}}, {"TILEMODE", 1},
-            {"CVPORT", 2}, {"MEASUREMENT", 1}, {"LUNITS", 2}, {"LUPREC", 4}}
+            {"CVPORT", 2}, {"MEASUREMENT", 1}, {"LUNITS", 2}, {"LUPREC", 4},
+            {"CPLOTSTYLE", "ByLayer"}}
         Friend ReadOnly Befehle As New List(Of String)
 
         Friend Sub New(Anwendung As AcadApplication, Datei As String)
