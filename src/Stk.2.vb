@@ -35,6 +35,7 @@ Partial Public Class Stk
         Reg.Vorgabe(Key, "StkBreiteSkalierenEin", 0)
         Reg.Vorgabe(Key, "StkBreiteSkalieren", 187.0)
         Reg.Vorgabe(Key, "SchriftkopfAK", 1)
+        Reg.Vorgabe(Key, "SpEin", "")
         ' Display order for the grid columns, one entry for each of positions 0 to 32. It is read
         ' by CDI_lesen and written again by CDI_Schreiben whenever a column is moved.
         Reg.Vorgabe(Key, "CDI", "0|1|2|3|4|5|6|7|8|9|10|11|12|13|14|15|16|17|18|19|20|21|22|23|24|25|26|27|28|29|30|31|32")

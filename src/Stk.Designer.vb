@@ -430,6 +430,7 @@ Partial Class Stk
         '
         'ProListeTeile
         '
+        Me.ProListeTeile.AllowUserToAddRows = False
         Me.ProListeTeile.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.ProListeTeile.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells
         Me.ProListeTeile.BackgroundColor = System.Drawing.Color.FromArgb(CType(CType(210, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(210, Byte), Integer))
@@ -559,6 +560,7 @@ Partial Class Stk
         '
         'KuListeTeile
         '
+        Me.KuListeTeile.AllowUserToAddRows = False
         Me.KuListeTeile.AllowUserToOrderColumns = True
         Me.KuListeTeile.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.AllCells
         Me.KuListeTeile.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.AllCells

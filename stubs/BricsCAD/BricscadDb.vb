@@ -710,6 +710,11 @@ Namespace BricscadDb
             MyBase.Delete()
             Besitzer?.Elemente.Remove(Me)
         End Sub
+
+        ''' <summary>The points of a multileader's (only) leader line, x, y, z one after another.</summary>
+        Public Function GetLeaderLineVertices(LeaderLineIndex As Integer) As Double()
+            Return Punkte.SelectMany(Function(P) P).ToArray
+        End Function
     End Class
 
     Public Class AcadBlockReference

@@ -36,9 +36,11 @@ Public Class ZeichnungsverwaltungTests
         Return Application.OpenForms.OfType(Of T)().Single()
     End Function
 
+    ''' <summary>Connects to the BricsCAD stand-in and starts an empty drawing.</summary>
     Private Shared Sub Verbinden()
         Definitionen.BCadObj = Nothing
         Assert.True(CAD.Start(False, True))
+        Definitionen.BCadObj.Documents.Add()
     End Sub
 
     Private Shared Function Ordner() As String
@@ -97,7 +99,6 @@ Public Class ZeichnungsverwaltungTests
         Try
             Dim Meldungen = MitMeldungen(Sub() F.mnuTsOK.PerformClick())
             Dim Zeilen = CadLogZeilen(Log)
-            File.WriteAllLines("/tmp/p9an.log", Zeilen)
             Assert.Contains(Zeilen, Function(z) z.StartsWith("CMD ") AndAlso z.Contains("_VIEWBASE") AndAlso z.Contains("""_O"" ""_A"""))
         Finally
             F.Close()
@@ -119,21 +120,114 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    ''' <summary>Sets one position number per pair of points (part, label) through the position dialog, numbers from Erste on.</summary>
+    Private Shared Sub PositionenSetzen(Erste As Integer, ParamArray Punkte As String())
+        Dim Picks As New List(Of String)
+        For i As Integer = 0 To Punkte.Length - 1 Step 2
+            Picks.AddRange({Punkte(i), "", Punkte(i + 1)})
+        Next
+        File.WriteAllLines(Environment.GetEnvironmentVariable("PELLATRA_PICKS"), Picks)
+        Reg.Schreiben(Pos.Key, "PosAuto", True)
+        Dim F = Öffnen(Of Pos)(Pos.StartCode)
+        F.E_1.Text = CStr(Erste - 1)
+        MitMeldungen(Sub() F.mnuTsPosEinfWiederholen.PerformClick())
+        F.Close()
+    End Sub
+
     <Fact>
     Public Sub Positionsnummer_V_PO_setztMultiführungMitDaten()
+        Reg.Schreiben(Pos.Key, "PosAuto", True)
         Dim Log = NeuesCadLog("10,20", "", "40,50")
         Verbinden()
         Dim F = Öffnen(Of Pos)(Pos.StartCode)
         Try
-            F.E_1.Text = "7"
-            F.E_3.Text = "ZN-100"
-            F.E_2.Text = "Welle"
-            F.E_5.Value = 3
+            F.E_1.Text = "6"
             MitMeldungen(Sub() F.mnuTsPosEinf.PerformClick())
+            ' Data typed after placing go to the new label.
+            F.E_2.Text = "ZN-100"
+            F.E_3.Text = "Welle"
+            F.E_5.Value = 3
             Dim Zeilen = CadLogZeilen(Log)
-            File.WriteAllLines("/tmp/p9pos.log", Zeilen)
+            Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" MULTILEADER ") AndAlso z.Contains("pts=((10 20 0) (40 50 0))"))
+            Assert.Contains(Zeilen, Function(z) z.Contains("XDATA") AndAlso z.Contains("(ZENDERO_POS_NR 7 "))
+            Dim Letzte = Zeilen.Last(Function(z) z.Contains("(ZENDERO_POS_NR "))
+            Assert.Contains("(ZENDERO_POS_NR 7 ZN-100 Welle  3 ", Letzte)
         Finally
             F.Close()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub Positionsnummer_EscBeimPunkt_keineMultiführung()
+        Reg.Schreiben(Pos.Key, "PosAuto", False)
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        Dim F = Öffnen(Of Pos)(Pos.StartCode)
+        Try
+            F.E_1.Text = "6"
+            MitMeldungen(Sub() F.mnuTsPosEinf.PerformClick())
+            Assert.DoesNotContain(CadLogZeilen(Log), Function(z) z.Contains(" MULTILEADER "))
+            ' Without PosAuto the number is reset for the next part.
+            Assert.Equal("0", F.E_1.Text)
+            Assert.True(F.Visible)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    Private Shared Function Sortieren(Log As String, Auswahl As Integer) As String()
+        Reg.Schreiben(PosSort.Key, "PosAuswahl", Auswahl)
+        Reg.Schreiben(PosSort.Key, "SortWahl", 1)
+        Reg.Schreiben(PosSort.Key, "PosNrAnfang", 11)
+        File.WriteAllText(Log, "")
+        Dim F = Öffnen(Of PosSort)(PosSort.StartCode)
+        MitMeldungen(Sub() F.mnuTsOK.PerformClick())
+        F.Close()
+        Return CadLogZeilen(Log).Where(Function(z) z.StartsWith("XDATA ")).ToArray
+    End Function
+
+    <Fact>
+    Public Sub PositionenSortieren_V_PS_vonObenNachUnten()
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "50,10", "60,30", "10,80", "20,110", "30,40", "40,70")
+        Dim H = CadLogZeilen(Log).Where(Function(z) z.Contains(" MULTILEADER ")).Select(Function(z) z.Split(" "c)(1)).ToArray
+        Dim Zeilen = Sortieren(Log, 1)
+        ' Top to bottom by the label point: y 110, 70, 30.
+        Assert.Equal({H(1) & " (ZENDERO_POS_NR 11 ", H(2) & " (ZENDERO_POS_NR 12 ", H(0) & " (ZENDERO_POS_NR 13 "},
+                     Zeilen.Select(Function(z) z.Substring(6, H(0).Length + 20)).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub PositionenSortieren_mitAutomatik_AnfangHinterLetzterNummer()
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "50,10", "60,30", "10,80", "20,110")
+        Reg.Schreiben(PosSort.Key, "PosAuto", True)
+        Assert.Equal(2, Sortieren(Log, 1).Length)
+        Assert.Equal(13, CInt(Reg.Lesen(PosSort.Key, "PosNrAnfang")))
+    End Sub
+
+    <Fact>
+    Public Sub Stückliste_V_ST_ExcelMitSichtbarenSpalten()
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "10,10", "20,20", "30,30", "40,40")
+        Dim Ziel = Ordner()
+        Reg.Schreiben("Pfad", "Stücklisten", Ziel)
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            Assert.Equal(2, F.StkListe.Rows.Count)
+            F.U_ZN.Text = "ZN-7"
+            F.StkListe.Columns("Bemerkung").Visible = False
+            F.mnuTsExcel.PerformClick()
+            Dim Blatt = File.ReadAllLines(Ziel & "ZN-7")
+            Dim Sichtbar = F.StkListe.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.Index).Select(Function(c) c.HeaderText).ToArray
+            Assert.Equal(String.Join(vbTab, Sichtbar), Blatt(0))
+            Assert.Equal(3, Blatt.Length)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
 End Class
