@@ -89,10 +89,8 @@ Partial Public Class Zahnrad
     End Sub
 
     Private Sub AnimationStart_Click_1(sender As Object, e As EventArgs) Handles AnimationStart.Click
-        ' The dialog stays hidden while the modal animation runs.
-        Me.Visible = False
-
-        ZahnradAnimation.ShowDialog()
+        ' Das Animationsfenster ist nicht Teil des Programms: Hinweis wie für ein nicht vorhandenes Modul.
+        MsgBox(Te(44) & vbNewLine & Te(45) & vbNewLine & "ZahnradAnimation", vbInformation, "PM-Info")
     End Sub
 
     Private Sub mnuTsMin_Click(sender As Object, e As EventArgs) Handles mnuTsMin.Click
