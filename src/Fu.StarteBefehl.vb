@@ -31,6 +31,15 @@ Partial Module Fu
             ' ---- issue 7: standard parts I ----
 
             ' ---- issue 8: standard parts II ----
+            Case Federn.StartCode
+                My.Forms.Federn.Show()
+                My.Forms.Federn.Activate()
+            Case Wälzlager.StartCode
+                My.Forms.Wälzlager.Show()
+                My.Forms.Wälzlager.Activate()
+            Case Zahnrad.StartCode
+                My.Forms.Zahnrad.Show()
+                My.Forms.Zahnrad.Activate()
 
             ' ---- issue 9: drawing management ----
 
