@@ -191,6 +191,7 @@ Partial Public Class Wälzlager
     ''' separator is trimmed so splitting on reload yields no empty record.
     ''' </summary>
     Private Sub Form_Closing(eventSender As Object, eventArgs As FormClosingEventArgs) Handles Me.FormClosing
+        aktuall = False ' beim Freigeben leert das Raster seine Auswahl; L2_SelectionChanged bleibt dann still
         Dim s As String
         s = AkWahl.PosDatenSatz.ToString & "♪"
         For i As Short = 0 To CShort(AkWahl.Daten.Length - 1)
