@@ -97,6 +97,7 @@ Partial Public Class Wälzlager
             L1.Enabled = L2.RowCount > 0
             If L2.RowCount > 0 Then
                 L1.Text = CStr(L1.Items(.PosListe))
+                L2.ClearSelection()
                 L2.Rows(.PosListe).Selected = True
                 If L2.FirstDisplayedScrollingRowIndex >= 0 Then L2.FirstDisplayedScrollingRowIndex = .PosListe
             End If

@@ -512,7 +512,7 @@ Partial Public Class Wälzlager
     End Sub
 
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
-        If aktuall = False Then Exit Sub
+        If aktuall = False OrElse L2.SelectedRows.Count = 0 Then Exit Sub ' ein Klick leert die Auswahl, bevor er die neue Zeile wählt
         ' aktuall is cleared so that setting L1.Text does not fire L1_SelectedIndexChanged, which
         ' would select the grid row again.
         aktuall = False
