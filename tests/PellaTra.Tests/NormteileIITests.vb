@@ -37,7 +37,6 @@ Public Class NormteileIITests
         Dim F = Öffnen(Of Federn)(Federn.StartCode)
         F.mnuTsOK.PerformClick()
         Dim Z = CadLogZeilen(Log)
-        Console.WriteLine(String.Join(vbLf, Z.Where(Function(l) Not l.StartsWith("VAR"))))
         Assert.Contains(Z, Function(l) l.Contains("LWPOLYLINE"))
     End Sub
 
@@ -50,7 +49,6 @@ Public Class NormteileIITests
         Assert.Equal("6204", F.L1.Text)
         F.mnuTsOK.PerformClick()
         Dim Z = CadLogZeilen(Log)
-        Console.WriteLine(String.Join(vbLf, Z.Where(Function(l) Not l.StartsWith("VAR"))))
         Assert.Contains(Z, Function(l) l.Contains("OBVAZA|000015"))
     End Sub
 
@@ -62,8 +60,82 @@ Public Class NormteileIITests
         Dim F = Öffnen(Of Zahnrad)(Zahnrad.StartCode)
         F.mnuTsOK.PerformClick()
         Dim Z = CadLogZeilen(Log)
-        Console.WriteLine(String.Join(vbLf, Z.Where(Function(l) Not l.StartsWith("VAR"))))
         Assert.Contains(Z, Function(l) l.StartsWith("ADD"))
+    End Sub
+
+    ' Druckfeder: Windungsdurchmesser mindestens 3 d, Länge mindestens 4 d, Windungen höchstens L/d - 1.
+    <Fact>
+    Public Sub Federn_DruckfederEingabeWirdKorrigiert()
+        Reg.Schreiben("Feder", "WahlA", 1)
+        Reg.Schreiben("Feder", "D_d", "2,00") : Reg.Schreiben("Feder", "D_Dm", 20)
+        Reg.Schreiben("Feder", "D_Lg", 50) : Reg.Schreiben("Feder", "D_n", 8)
+        Dim F = Öffnen(Of Federn)(Federn.StartCode)
+        F.D_Dm.Value = 4
+        Assert.Equal(6D, F.D_Dm.Value)
+        F.D_Lg.Value = 5
+        Assert.Equal(8D, F.D_Lg.Value)
+        Assert.Equal(3D, F.D_n.Value)
+        Assert.Equal("6", CStr(Reg.Lesen("Feder", "D_Dm")))
+        Assert.Equal("3", CStr(Reg.Lesen("Feder", "D_n")))
+    End Sub
+
+    ' Zugfeder: Länge mindestens 3 Windungsdurchmesser, Windungen höchstens (L - 2 D) / d - 1.
+    <Fact>
+    Public Sub Federn_ZugfederEingabeWirdKorrigiert()
+        Reg.Schreiben("Feder", "WahlA", 2)
+        Reg.Schreiben("Feder", "Z_d", "1,00") : Reg.Schreiben("Feder", "Z_Dm", 10)
+        Reg.Schreiben("Feder", "Z_Lg", 40) : Reg.Schreiben("Feder", "Z_n", 4)
+        Dim F = Öffnen(Of Federn)(Federn.StartCode)
+        Assert.True(F.ZF.Visible)
+        F.Z_Dm.Value = 20
+        Assert.Equal(60D, F.Z_Lg.Value)
+        F.Z_n.Value = 30
+        Assert.Equal(19D, F.Z_n.Value)
+    End Sub
+
+    ' Die Federliste: mit Filter und ganzer Zelle nur die gesuchte Feder; ohne Filter alle.
+    <Fact>
+    Public Sub Federn_ListeMitFilter()
+        Reg.Schreiben("Feder", "WahlA", 1) : Reg.Schreiben("Feder", "FilterEin", 1)
+        Reg.Schreiben("Feder", "NGZ", 1) : Reg.Schreiben("Feder", "SuchEingabe", "D-2004")
+        Dim F = Öffnen(Of Federn)(Federn.StartCode)
+        Assert.Equal("1", F.AnzahlFedern.Text)
+        Assert.Equal("D-2004", CStr(F.L1.Rows(0).Cells(0).Value).Trim)
+        F.FilterEin.Checked = False
+        Assert.True(CInt(F.AnzahlFedern.Text) > 1000)
+    End Sub
+
+    ' Kugellager: Kurzzeichen mit Ausführung; ein Filter ohne Treffer leert die Liste und sperrt OK.
+    <Fact>
+    Public Sub Wälzlager_KurzzeichenUndLeererFilter()
+        Dim Log = NeuesCadLog()
+        Reg.Schreiben("Lager", "Wahl", "0♪ISO15|1|4♪ISO104|1|1♪ISO335|1|1♪ISO2795J|1|1♪ISO2795V|1|1")
+        Reg.Schreiben("Lager", "FilterEin", 0) : Reg.Schreiben("Lager", "NGZ", 0)
+        Reg.Schreiben("Lager", "RiKuAusf", "2RS")
+        Dim F = Öffnen(Of Wälzlager)(Wälzlager.StartCode)
+        Assert.Equal("6204-2RS   20.000 x 47.000 x 14", F.KurzBez.Text)
+        Assert.True(F.mnuTsOK.Enabled)
+        F.SuchEingabe.Text = "9999"
+        F.FilterEin.Checked = True
+        Assert.Equal(0, F.L2.RowCount)
+        Assert.Equal("0", F.AnzahlKugellager.Text)
+        Assert.False(F.mnuTsOK.Enabled)
+        F.FilterEin.Checked = False
+        Assert.Equal(17, F.L2.RowCount)
+        Reg.Schreiben("Lager", "RiKuAusf", "")
+        Assert.DoesNotContain(CadLogZeilen(Log), Function(l) l.StartsWith("ADD"))
+    End Sub
+
+    ' Zahnrad: die Anzeige rechnet Kopfkreis m (z + 2) und Teilkreis m z.
+    <Fact>
+    Public Sub Zahnrad_BerechnungInDerAnzeige()
+        Reg.Schreiben("ZahnRad", "Wahl", "0♪ZA780|1♪ZAN780|1♪ZANN780|1♪ZI780|1♪ZS780|1♪ZSR780|1")
+        Reg.Schreiben("ZahnRad", "m", "2") : Reg.Schreiben("ZahnRad", "z", "20")
+        Dim F = Öffnen(Of Zahnrad)(Zahnrad.StartCode)
+        Assert.Contains("da........: 44,0000", F.InfoText.Text)
+        F.Z_E.Value = 30
+        Assert.Contains("da........: 64,0000", F.InfoText.Text)
+        Assert.Contains("d.........: 60,0000", F.InfoText.Text)
     End Sub
 
 End Class
