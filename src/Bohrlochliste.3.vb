@@ -1,5 +1,5 @@
 Imports PellaTra.CAx
-Imports PellaTra.Constales
+Imports Constales = PellaTra
 Imports System.IO
 
 Partial Public Class Bohrlochliste
