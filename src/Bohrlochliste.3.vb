@@ -9,7 +9,7 @@ Partial Public Class Bohrlochliste
 
     'CncStrings
 
-    Private Sub mnuTsStartpunkt_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsStartpunkt_Click(sender As Object, e As EventArgs) Handles mnuTsStartpunkt.Click
         Dim PfadApp As String = Reg.Lesen("Pfad", "App")
         ' Row 0 holds the old insertion point and row 1 the picked point, as passed to MoveObjekt.
         Dim InsPosIst(1, 3) As Double
@@ -103,7 +103,7 @@ Partial Public Class Bohrlochliste
     End Sub   'Ende von mnuBmkàFNachObenClick()
 
     Private Sub mnuTsLöschen_Click(ByVal sender As System.Object,       'markierte Zeile Löschen
-                                   ByVal e As System.EventArgs)
+                                   ByVal e As System.EventArgs) Handles mnuTsLöschen.Click
         Dim ZeilenIndex As Int16
         Dim ReihenOZeile As DataGridViewRow
 
@@ -127,7 +127,7 @@ Partial Public Class Bohrlochliste
     End Sub
 
     Private Sub mnuTsAkNurEinst_Click(ByVal sender As System.Object,
-                                      ByVal e As System.EventArgs)
+                                      ByVal e As System.EventArgs) Handles mnuTsAkNurEinst.Click
         BohrlochTextLinienZeichnen()
     End Sub
 

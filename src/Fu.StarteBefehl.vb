@@ -33,6 +33,18 @@ Partial Module Fu
             ' ---- issue 10: project management ----
 
             ' ---- issue 11: programs ----
+            Case ElementeReduzieren.StartCode
+                My.Forms.ElementeReduzieren.Show()
+                My.Forms.ElementeReduzieren.Activate()
+            Case Stapelverarbeitung.StartCode
+                My.Forms.Stapelverarbeitung.Show()
+                My.Forms.Stapelverarbeitung.Activate()
+            Case Bohrlochliste.StartCode
+                My.Forms.Bohrlochliste.Show()
+                My.Forms.Bohrlochliste.Activate()
+            Case Design.StartCode
+                My.Forms.Design.Show()
+                My.Forms.Design.Activate()
 
             ' ---- issue 12: options ----
 
