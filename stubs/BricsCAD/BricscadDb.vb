@@ -710,6 +710,32 @@ Namespace BricscadDb
             MyBase.Delete()
             Besitzer?.Elemente.Remove(Me)
         End Sub
+        ''' <summary>Circle: twice the radius.</summary>
+        Public Property Diameter As Double
+            Get
+                Return 2 * Radius
+            End Get
+            Set(value As Double)
+                Radius = value / 2
+            End Set
+        End Property
+        ''' <summary>Normal of a planar entity; (0,0,1) until set.</summary>
+        Public Property Normal As Object
+            Get
+                Return CType(W("Normal", New Double() {0, 0, 1}), Double()).Clone
+            End Get
+            Set(value As Object)
+                S("Normal", Protokoll.Pt(value))
+            End Set
+        End Property
+        ''' <summary>Line: angle from start to end point in the XY plane, 0 to 2 pi.</summary>
+        Public ReadOnly Property Angle As Double
+            Get
+                Dim A() As Double = Punkte(0), B() As Double = Punkte(Punkte.Count - 1)
+                Dim Wi As Double = Math.Atan2(B(1) - A(1), B(0) - A(0))
+                Return If(Wi < 0, Wi + 2 * Math.PI, Wi)
+            End Get
+        End Property
     End Class
 
     Public Class AcadBlockReference
