@@ -182,6 +182,7 @@ Partial Module Fu
     ''' den Pfad für ZoomBildAnzeigen. Ein fehlendes Bild lässt das Feld leer.
     ''' </summary>
     Public Sub BildAnzeigen(ByVal Datei As String, ByVal Bild As PictureBox)
+        If Datei Is Nothing Then Datei = ""
         Dim Pfad As String = BildPfad(Datei)
         Bild.Image = BildLaden(Pfad)
         Bild.Tag = Pfad

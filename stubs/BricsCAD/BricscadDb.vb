@@ -182,11 +182,6 @@ Namespace BricscadDb
                 S("Visible", value)
             End Set
         End Property
-        Public ReadOnly Property Hyperlinks As Object
-            Get
-                Return New List(Of Object)
-            End Get
-        End Property
 
         ' -- points by kind
         Public Property StartPoint As Object
@@ -741,6 +736,48 @@ Namespace BricscadDb
         Public Function GetLeaderLineVertices(LeaderLineIndex As Integer) As Double()
             Return Punkte.SelectMany(Function(P) P).ToArray
         End Function
+
+        Public ReadOnly Property Hyperlinks As AcadHyperlinks
+            Get
+                Return New AcadHyperlinks With {.Element = Me}
+            End Get
+        End Property
+    End Class
+
+    ' The hyperlink of an entity; its values are kept (and logged) on the entity.
+    Public Class AcadHyperlinks
+        Friend Element As AcadEntity
+        Public Function Add(Name As String, Optional Description As Object = Nothing, Optional NamedLocation As Object = Nothing) As AcadHyperlink
+            Element.S("Hyperlink", Name)
+            Return New AcadHyperlink With {.Element = Element}
+        End Function
+    End Class
+    Public Class AcadHyperlink
+        Friend Element As AcadEntity
+        Public Property URL As String
+            Get
+                Return CStr(Element.W("URL", ""))
+            End Get
+            Set(value As String)
+                Element.S("URL", value)
+            End Set
+        End Property
+        Public Property URLDescription As String
+            Get
+                Return CStr(Element.W("URLDescription", ""))
+            End Get
+            Set(value As String)
+                Element.S("URLDescription", value)
+            End Set
+        End Property
+        Public Property URLNamedLocation As String
+            Get
+                Return CStr(Element.W("URLNamedLocation", ""))
+            End Get
+            Set(value As String)
+                Element.S("URLNamedLocation", value)
+            End Set
+        End Property
     End Class
 
     Public Class AcadBlockReference
