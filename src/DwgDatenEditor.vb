@@ -165,7 +165,7 @@ Public Class DwgDatenEditor
 
     End Sub
 
-    Private Sub DwgDatenEditor_HelpButtonClicked(sender As Object, e As ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+    Private Sub DwgDatenEditor_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         Dim HilfeDateiname As String = "dwg_daten-editor.html"
         Fu.HilfeDateiStart(HilfeDateiname)
     End Sub

@@ -31,6 +31,8 @@ Partial Module Fu
             ' ---- issue 9: drawing management ----
 
             ' ---- issue 10: project management ----
+            Case ProjektVerwaltung.StartCode : My.Forms.ProjektVerwaltung.Show() : My.Forms.ProjektVerwaltung.Activate()
+            Case DwgDatenEditor.StartCode : My.Forms.DwgDatenEditor.Show() : My.Forms.DwgDatenEditor.Activate()
 
             ' ---- issue 11: programs ----
 

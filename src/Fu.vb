@@ -417,4 +417,9 @@ Partial Module Fu
         End Try
     End Function
 
+    ''' <summary>Kurze Pause (eine halbe Sekunde), damit CAD eine Datei fertig schreibt.</summary>
+    Public Sub Anhalten()
+        Anhalten(0.5)
+    End Sub
+
 End Module

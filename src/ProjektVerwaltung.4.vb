@@ -415,7 +415,7 @@ Partial Public Class ProjektVerwaltung
         End Try
     End Sub
     Private Sub L1_Ts_DWT_Click(sender As Object, e As EventArgs) Handles L1_Ts_DWT.Click
-        ProjektverwaltungNeuErstellenDWT.ShowDialog()
+        MsgBox(Te(44) & vbNewLine & Te(45) & vbNewLine & "ProjektverwaltungNeuErstellenDWT", vbInformation, "PM-Info")
     End Sub
 #End Region
 End Class

@@ -128,6 +128,7 @@ Partial Public Class ProjektVerwaltung
 
                 While tp.EndOfData = False
 
+                    csv = tp.ReadFields()
                     PB.Value += 1
 
                     io = L1.Rows.Add
@@ -145,8 +146,6 @@ Partial Public Class ProjektVerwaltung
                     L1.Rows(io).Cells("L1_CadWerkstoff").Value = csv(10)
                     L1.Rows(io).Cells("L1_CadGewicht").Value = csv(11)
                     L1.Rows(io).Cells("L1_Bemerkung").Value = csv(12)
-
-                    csv = tp.ReadFields()
                 End While
 
                 tp.Close()
@@ -160,7 +159,7 @@ Partial Public Class ProjektVerwaltung
                 L1.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
 
                 Try
-                    L1_AnzahlAnzeigeAK(PB.Maximum - 1)
+                    L1_AnzahlAnzeigeAK(L1.RowCount)
                 Catch
 
                 End Try
