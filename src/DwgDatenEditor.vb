@@ -355,7 +355,7 @@ Public Class DwgDatenEditor
         Select Case True
             Case ist_SW = True
                 DWG = Definitionen.BCadObj.ActiveDocument.Name.ToUpper.Replace(".DWG", "")
-                PfadName = Definitionen.BCadObj.ActiveDocument.Path
+                PfadName = Definitionen.BCadObj.ActiveDocument.Path & "\"
                 Dateiname = Definitionen.BCadObj.ActiveDocument.FullName
             Case projekt_sw = True
                 DWG = ProjektVerwaltung.L1.SelectedRows(0).Cells("L1_DateiNamen").Value.ToString
@@ -1005,7 +1005,7 @@ Public Class DwgDatenEditor
                             For i_ze = 0 To Atts.length - 1
                                 'Analysieren der PM_spezifikation 
                                 If Atts(i_ze).tagstring.ToString = "ZK_INFO" Then  'Wert ist der Dateipfad
-                                    If L2TsPfad.Checked Then Dateiname = Definitionen.BCadObj.ActiveDocument.Path & Definitionen.BCadObj.ActiveDocument.Name Else Dateiname = ""
+                                    If L2TsPfad.Checked Then Dateiname = Definitionen.BCadObj.ActiveDocument.Path & "\" & Definitionen.BCadObj.ActiveDocument.Name Else Dateiname = ""
                                     Atts(i_ze).TextString = Dateiname
                                 End If
                                 For zx = 0 To L1.Rows.Count - 1
@@ -1083,7 +1083,7 @@ Public Class DwgDatenEditor
             If sw_projekt Then
                 Pfad = ProjektVerwaltung.L0_GewähltesProjektVerzeichnis
             ElseIf sw_cad Then
-                Pfad = Definitionen.BCadObj.ActiveDocument.Path
+                Pfad = Definitionen.BCadObj.ActiveDocument.Path & "\"
             Else
                 Pfad = ""
             End If

@@ -447,7 +447,7 @@ Partial Public Class ProjektVerwaltung
                 sr.Close()
 
             End If
-
+            DBF_Datei(False)
 
         End If
     End Sub

@@ -7,15 +7,23 @@ Partial Public Class ProjektVerwaltung
     ''' <summary>
     ''' Merkt die gewählte Zeichnung in der Infodatei des Benutzers (UserInfoDateinamen) im
     ''' Projektverzeichnis, eine Zeile mit TZ getrennt: 0 Benutzer, 1 Zeit, 2 Dateiname,
-    ''' 3 erste sichtbare Zeile, 4 Datensatz in PV.DBF (L1_Index).
+    ''' 3 erste sichtbare Zeile, 4 Nummer ihres Datensatzes in PV.DBF (ab 0, ohne Kopfzeile).
     ''' </summary>
     Public Sub DB_PosSchreiben()
         Try
             If L1.SelectedRows.Count = 0 Then Exit Sub
-            Dim Zeile As DataGridViewRow = L1.SelectedRows(0)
-            File.WriteAllText(L0_GewähltesProjektVerzeichnis() & UserInfoDateinamen,
-                My.User.Name & TZ & Now.ToString & TZ & Zeile.Cells("L1_DateiNamen").Value & TZ &
-                L1.FirstDisplayedScrollingRowIndex.ToString & TZ & Zeile.Cells("L1_Index").Value)
+            Dim Pfad As String = L0_GewähltesProjektVerzeichnis()
+            Dim Name As String = CStr(L1.SelectedRows(0).Cells("L1_DateiNamen").Value)
+            Dim Satz As Integer = CInt(L1.SelectedRows(0).Cells("L1_Index").Value)
+            If File.Exists(Pfad & DatenBankNamen) Then
+                Dim Zeilen() As String = File.ReadAllLines(Pfad & DatenBankNamen)
+                For i As Integer = 1 To Zeilen.Length - 1
+                    Dim F() As String = Zeilen(i).Split(New String() {TZ}, StringSplitOptions.None)
+                    If F.Length > 1 AndAlso String.Equals(F(1), Name, StringComparison.OrdinalIgnoreCase) Then Satz = i - 1 : Exit For
+                Next
+            End If
+            File.WriteAllText(Pfad & UserInfoDateinamen, My.User.Name & TZ & Now.ToString & TZ & Name & TZ &
+                L1.FirstDisplayedScrollingRowIndex.ToString & TZ & Satz.ToString)
         Catch ex As Exception
         End Try
     End Sub
