@@ -29,6 +29,27 @@ Partial Module Fu
             ' ---- issue 6: edit and dimension ----
 
             ' ---- issue 7: standard parts I ----
+            Case Scheiben.StartCode
+                My.Forms.Scheiben.Show()
+                My.Forms.Scheiben.Activate()
+            Case Muttern.StartCode
+                My.Forms.Muttern.Show()
+                My.Forms.Muttern.Activate()
+            Case Sicherungen.StartCode
+                My.Forms.Sicherungen.Show()
+                My.Forms.Sicherungen.Activate()
+            Case Sechskantschrauben.StartCode
+                My.Forms.Sechskantschrauben.Show()
+                My.Forms.Sechskantschrauben.Activate()
+            Case Senkschrauben.StartCode
+                My.Forms.Senkschrauben.Show()
+                My.Forms.Senkschrauben.Activate()
+            Case Gewindestift.StartCode
+                My.Forms.Gewindestift.Show()
+                My.Forms.Gewindestift.Activate()
+            Case Sicherungsringe.StartCode
+                My.Forms.Sicherungsringe.Show()
+                My.Forms.Sicherungsringe.Activate()
 
             ' ---- issue 8: standard parts II ----
 
