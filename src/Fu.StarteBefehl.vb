@@ -11,15 +11,11 @@ Partial Module Fu
     ''' </summary>
     Public Sub StarteBefehl(Aufrufer As String, Befehl As String, Optional Aufgabe As String = "")
         Dim Palette As Übersicht = Application.OpenForms.OfType(Of Übersicht)().FirstOrDefault()
-        If Aufrufer = "*L" AndAlso Palette IsNot Nothing Then Palette.Visible = False
+        If Aufrufer = "*L" AndAlso Palette IsNot Nothing Then FensterEinAus(Palette, False)
 
         Select Case Befehl
             Case "*L"
-                If Palette IsNot Nothing Then
-                    Palette.Visible = True
-                    If Palette.WindowState = FormWindowState.Minimized Then Palette.WindowState = FormWindowState.Normal
-                    Palette.Activate()
-                End If
+                If Palette IsNot Nothing Then FensterEinAus(Palette, True)
             Case Übersicht.StartCode
                 My.Forms.Übersicht.Show()
                 My.Forms.Übersicht.Activate()
@@ -52,12 +48,33 @@ Partial Module Fu
                 My.Forms.Sicherungsringe.Activate()
 
             ' ---- issue 8: standard parts II ----
+            Case Federn.StartCode
+                My.Forms.Federn.Show()
+                My.Forms.Federn.Activate()
+            Case Wälzlager.StartCode
+                My.Forms.Wälzlager.Show()
+                My.Forms.Wälzlager.Activate()
+            Case Zahnrad.StartCode
+                My.Forms.Zahnrad.Show()
+                My.Forms.Zahnrad.Activate()
 
             ' ---- issue 9: drawing management ----
 
             ' ---- issue 10: project management ----
 
             ' ---- issue 11: programs ----
+            Case ElementeReduzieren.StartCode
+                My.Forms.ElementeReduzieren.Show()
+                My.Forms.ElementeReduzieren.Activate()
+            Case Stapelverarbeitung.StartCode
+                My.Forms.Stapelverarbeitung.Show()
+                My.Forms.Stapelverarbeitung.Activate()
+            Case Bohrlochliste.StartCode
+                My.Forms.Bohrlochliste.Show()
+                My.Forms.Bohrlochliste.Activate()
+            Case Design.StartCode
+                My.Forms.Design.Show()
+                My.Forms.Design.Activate()
 
             ' ---- issue 12: options ----
 
