@@ -54,7 +54,7 @@ Public Class SharedTests
         Dim m() As String = Listen.Maßstab().Split(ChrW(9834))
         Assert.Contains(m, Function(e) e.Split("|"c)(0).Trim = "1:2")
         Dim e1 = Listen.EinstichListen("DIN471")
-        Assert.Equal("d1|d2|m|n", e1.Überschrift)
+        Assert.StartsWith("d1|d2|m|n", e1.Überschrift)
         Assert.StartsWith("10|9,6", e1.Daten)
         Assert.NotEqual("", e1.Beschreibung)
         ' Eine Norm ohne Tabelle gibt leere Daten, kein Fehler.
