@@ -736,6 +736,9 @@ Namespace BricscadDb
                 Return If(Wi < 0, Wi + 2 * Math.PI, Wi)
             End Get
         End Property
+        ''' <summary>For copies (AcadBlock.Kopieren makes the copy through the type's parameterless constructor).</summary>
+        Friend Sub New()
+        End Sub
     End Class
 
     Public Class AcadBlockReference

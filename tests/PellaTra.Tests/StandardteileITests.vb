@@ -48,6 +48,7 @@ Public Class StandardteileITests
         Dim Zeilen = OkUndLog(F, Log)
         Assert.Contains(Zeilen, Function(z) z.Contains("LWPOLYLINE") AndAlso z.Contains("pts=((-12 0 0) (12 0 0) (12 -2,5 0) (-12 -2,5 0))".Replace(",", ".")))
         Assert.Contains(CadLogZeilen(Log), Function(z) z.Contains("ZENDERO_TEILE_NR OBVAZA|007089 12"))
+        Assert.Contains(CadLogZeilen(Log), Function(z) z.Contains(" INSERT ") AndAlso z.Contains("ZENDERO_SCHEIBEN_") AndAlso z.Contains("(100 50 0)"))
     End Sub
 
     <Fact>
