@@ -25,8 +25,38 @@ Partial Module Fu
             ' ---- issue 6: edit and dimension ----
 
             ' ---- issue 7: standard parts I ----
+            Case Scheiben.StartCode
+                My.Forms.Scheiben.Show()
+                My.Forms.Scheiben.Activate()
+            Case Muttern.StartCode
+                My.Forms.Muttern.Show()
+                My.Forms.Muttern.Activate()
+            Case Sicherungen.StartCode
+                My.Forms.Sicherungen.Show()
+                My.Forms.Sicherungen.Activate()
+            Case Sechskantschrauben.StartCode
+                My.Forms.Sechskantschrauben.Show()
+                My.Forms.Sechskantschrauben.Activate()
+            Case Senkschrauben.StartCode
+                My.Forms.Senkschrauben.Show()
+                My.Forms.Senkschrauben.Activate()
+            Case Gewindestift.StartCode
+                My.Forms.Gewindestift.Show()
+                My.Forms.Gewindestift.Activate()
+            Case Sicherungsringe.StartCode
+                My.Forms.Sicherungsringe.Show()
+                My.Forms.Sicherungsringe.Activate()
 
             ' ---- issue 8: standard parts II ----
+            Case Federn.StartCode
+                My.Forms.Federn.Show()
+                My.Forms.Federn.Activate()
+            Case Wälzlager.StartCode
+                My.Forms.Wälzlager.Show()
+                My.Forms.Wälzlager.Activate()
+            Case Zahnrad.StartCode
+                My.Forms.Zahnrad.Show()
+                My.Forms.Zahnrad.Activate()
 
             ' ---- issue 9: drawing management ----
 
@@ -35,6 +65,18 @@ Partial Module Fu
             Case DwgDatenEditor.StartCode : My.Forms.DwgDatenEditor.Show() : My.Forms.DwgDatenEditor.Activate()
 
             ' ---- issue 11: programs ----
+            Case ElementeReduzieren.StartCode
+                My.Forms.ElementeReduzieren.Show()
+                My.Forms.ElementeReduzieren.Activate()
+            Case Stapelverarbeitung.StartCode
+                My.Forms.Stapelverarbeitung.Show()
+                My.Forms.Stapelverarbeitung.Activate()
+            Case Bohrlochliste.StartCode
+                My.Forms.Bohrlochliste.Show()
+                My.Forms.Bohrlochliste.Activate()
+            Case Design.StartCode
+                My.Forms.Design.Show()
+                My.Forms.Design.Activate()
 
             ' ---- issue 12: options ----
 
