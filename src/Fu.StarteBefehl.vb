@@ -25,6 +25,27 @@ Partial Module Fu
             ' ---- issue 6: edit and dimension ----
 
             ' ---- issue 7: standard parts I ----
+            Case Scheiben.StartCode
+                My.Forms.Scheiben.Show()
+                My.Forms.Scheiben.Activate()
+            Case Muttern.StartCode
+                My.Forms.Muttern.Show()
+                My.Forms.Muttern.Activate()
+            Case Sicherungen.StartCode
+                My.Forms.Sicherungen.Show()
+                My.Forms.Sicherungen.Activate()
+            Case Sechskantschrauben.StartCode
+                My.Forms.Sechskantschrauben.Show()
+                My.Forms.Sechskantschrauben.Activate()
+            Case Senkschrauben.StartCode
+                My.Forms.Senkschrauben.Show()
+                My.Forms.Senkschrauben.Activate()
+            Case Gewindestift.StartCode
+                My.Forms.Gewindestift.Show()
+                My.Forms.Gewindestift.Activate()
+            Case Sicherungsringe.StartCode
+                My.Forms.Sicherungsringe.Show()
+                My.Forms.Sicherungsringe.Activate()
 
             ' ---- issue 8: standard parts II ----
             Case Federn.StartCode
@@ -41,6 +62,9 @@ Partial Module Fu
             Case Neu.StartCode
                 My.Forms.Neu.Show()
                 My.Forms.Neu.Activate()
+            Case Rahmen.StartCode
+                My.Forms.Rahmen.Show()
+                My.Forms.Rahmen.Activate()
             Case Ansicht.StartCode
                 My.Forms.Ansicht.Show()
                 My.Forms.Ansicht.Activate()
@@ -55,6 +79,8 @@ Partial Module Fu
                 My.Forms.Stk.Activate()
 
             ' ---- issue 10: project management ----
+            Case ProjektVerwaltung.StartCode : My.Forms.ProjektVerwaltung.Show() : My.Forms.ProjektVerwaltung.Activate()
+            Case DwgDatenEditor.StartCode : My.Forms.DwgDatenEditor.Show() : My.Forms.DwgDatenEditor.Activate()
 
             ' ---- issue 11: programs ----
             Case ElementeReduzieren.StartCode

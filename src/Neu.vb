@@ -230,6 +230,7 @@ Friend Class Neu
         HilfeDateiStart(Datei)
     End Sub
     Private Sub Neu_FormClosing(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        aktuall = False ' beim Freigeben leert die Liste ihre Auswahl; FL_SelectionChanged bleibt dann still
         StarteBefehl(StartCode, "*L", "")
     End Sub
     Private Sub Form_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move

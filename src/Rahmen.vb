@@ -171,6 +171,7 @@ Friend Class Rahmen
 #Disable Warning IDE1006 ' Benennungsstile
     Private Sub Rahmen_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
 #Enable Warning IDE1006 ' Benennungsstile
+        aktuall = False ' beim Freigeben leeren die Listen ihre Auswahl; L0..L2_SelectionChanged bleiben dann still
         Fu.StarteBefehl(StartCode, "*L", "")
     End Sub
 
@@ -575,7 +576,7 @@ Friend Class Rahmen
         L0.Rows(zeile).Cells("L0_DPF").Value = ""
 
         For index = 0 To dtArray.Length - 1
-            dpf = dtArray(index).ToString.ToUpper
+            dpf = dtArray(index).ToString.ToUpper.Replace("/", "\")
             ' InStrRev is 1-based, so Substring from its result starts just past the last
             ' backslash. Example: "C:\R\FOR_A1_H.DWG" gives dna "FOR_A1_H" and dpf
             ' "C:\R\FOR_A1_H".
@@ -612,7 +613,7 @@ Friend Class Rahmen
         L1.Rows(zeile).Cells("L1_DPF").Value = ""
 
         For index = 0 To dtArray.Length - 1
-            dpf = dtArray(index).ToString.ToUpper
+            dpf = dtArray(index).ToString.ToUpper.Replace("/", "\")
             dna = dpf.Substring(InStrRev(dpf, "\")).Replace(".DWG", "")
             dpf = dpf.Substring(0, InStrRev(dpf, "\")).Replace(".DWG", "") + dna
             Bezeichnung = ""
@@ -657,7 +658,7 @@ Friend Class Rahmen
         L2.Rows(zeile).Cells("L2_DPF").Value = ""
 
         For index = 0 To dtArray.Length - 1
-            dpf = dtArray(index).ToString.ToUpper
+            dpf = dtArray(index).ToString.ToUpper.Replace("/", "\")
             dna = dpf.Substring(InStrRev(dpf, "\")).Replace(".DWG", "")
             dpf = dpf.Substring(0, InStrRev(dpf, "\")).Replace(".DWG", "") + dna
 

@@ -742,6 +742,9 @@ Namespace BricscadDb
                 Return New AcadHyperlinks With {.Element = Me}
             End Get
         End Property
+        ''' <summary>For copies (AcadBlock.Kopieren makes the copy through the type's parameterless constructor).</summary>
+        Friend Sub New()
+        End Sub
     End Class
 
     ' The hyperlink of an entity; its values are kept (and logged) on the entity.

@@ -90,6 +90,7 @@ Public Class ZeichnungsverwaltungTests
 
     <Fact>
     Public Sub Ansicht_V_AN_BasisansichtImMaßstab()
+        Programm.ProgArtWahl = 3
         Reg.Schreiben(Ansicht.Key, "Tab", 0)
         Reg.Schreiben(Ansicht.Key, "Ansicht", "H")
         Dim Log = NeuesCadLog()
@@ -107,6 +108,7 @@ Public Class ZeichnungsverwaltungTests
 
     <Fact>
     Public Sub Ansicht_ohneKörper_MeldungUndNichtsGezeichnet()
+        Programm.ProgArtWahl = 3
         Reg.Schreiben(Ansicht.Key, "Tab", 0)
         Dim Log = NeuesCadLog()
         Verbinden()
@@ -230,4 +232,63 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    Private Shared Function RahmenÖffnen() As Rahmen
+        ' The folder ends with a backslash as on Windows; the dialog cuts the names at it.
+        Dim Ordner1 = Ordner().TrimEnd(Path.DirectorySeparatorChar) & "\"
+        For Each N In {"FOR_A4_H", "FOR_A3_H", "SCHR_DIN", "SCHRATT", "LOGO_PM"}
+            File.WriteAllText(Ordner1 & N & ".DWG", "")
+        Next
+        Reg.Schreiben("Pfad", "Rahmen", Ordner1)
+        Dim F As Rahmen = Nothing
+        ' Without printers the dialog says so while loading.
+        MitMeldungen(Sub() F = Öffnen(Of Rahmen)(Rahmen.StartCode))
+        Return F
+    End Function
+
+    ''' <summary>Picks the row of the list L whose drawing is Name ("" the first row, no drawing) as a click does.</summary>
+    Private Shared Sub Wählen(L As DataGridView, Name As String)
+        Dim Z = L.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(L.Name & "_DNA").Value).EndsWith(Name))
+        Z.Selected = True
+        For Each Andere In L.SelectedRows.Cast(Of DataGridViewRow).Where(Function(r) r IsNot Z).ToArray
+            Andere.Selected = False
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Rahmen_V_RA_RahmenUndSchriftkopfEinfügen()
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        Dim F = RahmenÖffnen()
+        Try
+            Wählen(F.L0, "FOR_A4_H")
+            Wählen(F.L0, "FOR_A3_H")
+            Wählen(F.L1, "SCHR_DIN")
+            Dim Zeilen = CadLogZeilen(Log)
+            Dim A4 = Zeilen.First(Function(z) z.StartsWith("ADD ") AndAlso z.Contains("Name=FOR_A4_H")).Split(" "c)(1)
+            ' The second frame replaces the first.
+            Assert.Contains(Zeilen, Function(z) z.StartsWith("DEL " & A4 & " "))
+            Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" INSERT ") AndAlso z.Contains("Name=FOR_A3_H"))
+            Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" INSERT ") AndAlso z.Contains("Name=SCHR_DIN"))
+            Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" INSERT ") AndAlso z.Contains("Name=SCHRATT"))
+            ' The demo marks each inserted block with the maker's hyperlink.
+            Assert.Contains(Zeilen, Function(z) z.EndsWith(" URLDescription=Muster Software Homepage"))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Rahmen_ListeBenenntRahmenNachFormat()
+        NeuesCadLog()
+        Verbinden()
+        Dim F = RahmenÖffnen()
+        Try
+            ' Row 0 is "no frame"; FOR_A4_H reads as format A4 with binding margin.
+            Assert.Equal({Sp.Ra(9), "A4    mit Heftrand", "A3    mit Heftrand"},
+                         F.L0.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("L0_BEZ").Value)).ToArray)
+            Assert.Equal({"", "FOR_A4_H", "FOR_A3_H"}, F.L0.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("L0_DNA").Value)).ToArray)
+        Finally
+            F.Close()
+        End Try
+    End Sub
 End Class
