@@ -6,7 +6,6 @@ Imports System.ComponentModel
 Partial Friend Class Senkungen
     Inherits System.Windows.Forms.Form
 
-    Public Const Key As String = NameOf(Senkungen) & "1"
 
 #Region "Vom Windows Form-Designer generierter Code "
 #End Region
