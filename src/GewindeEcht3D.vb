@@ -1,3 +1,4 @@
+Imports PellaTra.Fu3D
 Public Class GewindeEcht3D
     '-------------------------------------------------Variablen-----------------------------------------------------------
     Public Const Key As String = "3DGC"
