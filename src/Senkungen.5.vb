@@ -43,7 +43,7 @@ Partial Friend Class Senkungen
         Fu.FensterEinAus(Me, False)
         ' BKS sichern, setzen
         CAD.ZurückAnfang()
-        CAD.StatusAnzeige(Sp.Se.Item(0), False)
+        CAD.StatusAnzeige(Sp.Se(0), False)
         CAD.BksSichernWsetzen()
         CAD.AltParameterSichern()
 
@@ -511,14 +511,14 @@ Partial Friend Class Senkungen
 
         ' Ende and Kreis bound the entities that go into the block.
         Kreis = CAD.LetztesElement
-        Name1 = Sp.Se.Item(0) & "-" & AkWahl.Daten(AkWahl.PosDatenSatz).Normnamen.ToUpper
+        Name1 = Sp.Se(0) & "-" & AkWahl.Daten(AkWahl.PosDatenSatz).Normnamen.ToUpper
 
         Select Case AkWahl.Daten(AkWahl.PosDatenSatz).AnsichsNr
 
             Case 1
-                Name1 = Name1 & Sp.Alle.Item(51)
+                Name1 = Name1 & Sp.Alle(51)
             Case 2
-                Name1 = Name1 & Sp.Alle.Item(50)
+                Name1 = Name1 & Sp.Alle(50)
                 ' This drops the first character of the L1 text, so the text needs at least one
                 ' character here.
                 Name2 = Name2.Substring(1)
@@ -555,9 +555,9 @@ Partial Friend Class Senkungen
                     If Normbez = "" Then Normbez = "90"
                 End If
             Case 3
-                Name1 = Name1 & Sp.Alle.Item(50)
+                Name1 = Name1 & Sp.Alle(50)
             Case 4
-                Name1 = Name1 & Sp.Alle.Item(52)
+                Name1 = Name1 & Sp.Alle(52)
         End Select
 
         Try
