@@ -21,6 +21,29 @@ Partial Module Fu
                 My.Forms.Übersicht.Activate()
 
             ' ---- issue 5: drawing features ----
+            Case Bohrungen.StartCode, "3_BO"
+                My.Forms.Bohrungen.Show() : My.Forms.Bohrungen.Activate()
+            Case Gewinde.StartCode, "3_GE", "3_GZ"
+                My.Forms.Gewinde.Show() : My.Forms.Gewinde.Activate()
+            Case Nuten.StartCode, "3_NT"
+                My.Forms.Nuten.Show() : My.Forms.Nuten.Activate()
+            Case Senkungen.StartCode, "3_SE"
+                My.Forms.Senkungen.Show() : My.Forms.Senkungen.Activate()
+            Case Einstiche.StartCode, "3_EI"
+                My.Forms.Einstiche.Show() : My.Forms.Einstiche.Activate()
+            Case Schraffur.StartCode
+                My.Forms.Schraffur.Show() : My.Forms.Schraffur.Activate()
+            Case Freistich.StartCode, "3_FS"
+                My.Forms.Freistich.Show() : My.Forms.Freistich.Activate()
+            Case Rändeln.StartCode, "3_RA"
+                My.Forms.Rändeln.Show() : My.Forms.Rändeln.Activate()
+            Case Zentrierbohrung.StartCode, "3_ZB"
+                My.Forms.Zentrierbohrung.Show() : My.Forms.Zentrierbohrung.Activate()
+            Case GewindeEcht3D.StartCode
+                My.Forms.GewindeEcht3D.Show() : My.Forms.GewindeEcht3D.Activate()
+            Case Bohrbild3Dumbenennen.Key
+                My.Forms.Bohrbild3D.ListeEinlesen()
+                My.Forms.Bohrbild3Dumbenennen.ShowDialog()
 
             ' ---- issue 6: edit and dimension ----
 
