@@ -30,13 +30,27 @@ Public Class ZzSurvey
                 Dim okm = F.GetType().GetMethod("OK", BindingFlags.NonPublic Or BindingFlags.Instance)
                 If okm IsNot Nothing AndAlso Environment.GetEnvironmentVariable("P5OK") = "1" Then
                     okm.Invoke(F, Nothing)
-                    IO.File.AppendAllText(outp, "  OK ran; log: " & String.Join(vbLf & "    ", Gemeinsam.CadLogZeilen(log).Take(8)) & vbLf)
+                    IO.File.WriteAllLines("/tmp/p5log_" & c & ".txt", Gemeinsam.CadLogZeilen(log)) : IO.File.AppendAllText(outp, "  OK ran; NEW: " & String.Join(", ", Gemeinsam.CadLogZeilen(log).Where(Function(z) z.StartsWith("NEW")).Select(Function(z) z.Split(" "c)(1)).GroupBy(Function(z) z).Select(Function(g) g.Key & "x" & g.Count())) & vbLf)
                 End If
                 F.Close()
             Catch ex As Exception
                 IO.File.AppendAllText(outp, c & ": " & ex.ToString().Substring(0, Math.Min(1500, ex.ToString().Length)) & vbLf)
             End Try
         Next
+        If Environment.GetEnvironmentVariable("P5PROBE") = "1" Then
+            Try
+                Gemeinsam.NeuesCadLog("5,5", "6,6")
+                CAD.Start(True, True)
+                Dim bE = CAD.LetztesElement()
+                Dim P(1, 3) As Double : P(1, 0) = 10
+                CAD.AddLine(P, 0, 1)
+                Dim lE = CAD.LetztesElement()
+                IO.File.AppendAllText(outp, "probe " & bE & " " & lE & vbLf)
+                IO.File.AppendAllText(outp, "probe insert " & CAD.InsertMR(bE, lE, "X_", 270, "", "", True, -1) & vbLf)
+            Catch ex As Exception
+                IO.File.AppendAllText(outp, "PROBE: " & ex.ToString() & vbLf)
+            End Try
+        End If
         Uhr.Stop()
     End Sub
 End Class
