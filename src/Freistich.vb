@@ -306,7 +306,7 @@ Partial Public Class Freistich
     End Sub
 
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
-        If Not aktuall Then Exit Sub
+        If Not aktuall OrElse L2.SelectedRows.Count = 0 Then Exit Sub
         Dim i As Short
         ' With aktuall cleared, setting L1.Text does not select the L2 row a second time through
         ' L1_SelectedIndexChanged.

@@ -629,7 +629,7 @@ Friend Class Gewinde
     ''' aktuall is off while G.Text is set, so G_SelectedIndexChanged does not select the row again.
     ''' </summary>
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
-        If aktuall = True Then
+        If aktuall = True AndAlso L2.SelectedRows.Count > 0 Then
             aktuall = False
             ' The row index is also the index into G.Items, since both are filled from the same
             ' list in the same order.

@@ -342,7 +342,7 @@ Friend Class Nuten
         If aktuall Then Reg.Schreiben("Einstellungen", "aB", 2)
     End Sub
     Private Sub L1_SelectionChanged(sender As Object, e As EventArgs) Handles L1.SelectionChanged
-        If aktuall Then
+        If aktuall AndAlso L1.SelectedRows.Count > 0 Then
             Dim L3 As String = Reg.Lesen(Key, "L3Pos")
             ' The row position is kept per table under L3Pos. SelectedRows(0) requires a selected
             ' row.

@@ -203,7 +203,7 @@ Partial Friend Class Senkungen
     End Sub
 
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
-        If aktuall = True Then
+        If aktuall = True AndAlso L2.SelectedRows.Count > 0 Then
             ' aktuall is cleared before L1.Text is set. Otherwise L1_SelectedIndexChanged would
             ' select and scroll the grid again, re-entering this handler. It is restored only
             ' after AnzeigeAK has run.

@@ -421,7 +421,7 @@ Public Class Zentrierbohrung
     End Sub
 
     Private Sub L2_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles L2.SelectionChanged
-        If aktuall Then
+        If aktuall AndAlso L2.SelectedRows.Count > 0 Then
             ' aktuall is cleared so that setting L1.Text does not run L1_SelectedIndexChanged,
             ' which would select the L2 row again.
             aktuall = False
