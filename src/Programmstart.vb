@@ -27,6 +27,7 @@ Module Programmstart
         Reg.Vorgabe("Einstellungen", "AkCode", "")
         Reg.Vorgabe("Einstellungen", "AkName", "")
         Reg.Vorgabe("Einstellungen", "WinView", "")
+        Reg.Vorgabe("Einstellungen", "De3D", 2) ' Nachkommastellen der 3D-Namen (Fu3D.TU, NKSt)
 
         ' 0 dark, 1 light (see Übersicht.DunklesFarbschema).
         ReDim CoTe.HD(1)
