@@ -242,4 +242,29 @@ Public Class ZeichnungsmerkmaleTests
         Assert.Equal(7, Listen.NutenListen(1).Überschrift.Split("|"c).Length)
     End Sub
 
+    <Fact>
+    Public Sub Bohrbild3DUmbenennen_BenenntZeichnungBildUndTextUm()
+        Vorbereiten()
+        Dim Ordner = IO.Path.Combine(IO.Path.GetTempPath(), "pellatra-tests", Guid.NewGuid().ToString("N")) & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(Ordner)
+        For Each Endung In {".dwg", ".wmf", ".txt"}
+            IO.File.WriteAllText(Ordner & "Flansch" & Endung, Endung)
+        Next
+        Reg.Schreiben("Pfad", "DWG3D", Ordner)
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim D = Application.OpenForms.OfType(Of Bohrbild3Dumbenennen)().FirstOrDefault(Function(x) x.Visible)
+                                 If D Is Nothing Then Return
+                                 Uhr.Stop()
+                                 Assert.Equal("Flansch", D.Eingabe.Text)
+                                 D.Eingabe.AppendText("/DN50")
+                                 D.OK_Button.PerformClick()
+                             End Sub
+        Uhr.Start()
+        Fu.StarteBefehl("", "3_BB", "")
+        Uhr.Dispose()
+        ' The slash is no file-name character; the dialog drops it as it is typed.
+        Assert.Equal({"FlanschDN50.dwg", "FlanschDN50.txt", "FlanschDN50.wmf"}, IO.Directory.GetFiles(Ordner).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x).ToArray)
+    End Sub
+
 End Class
