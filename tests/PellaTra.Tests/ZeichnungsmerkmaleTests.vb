@@ -160,6 +160,27 @@ Public Class ZeichnungsmerkmaleTests
         Assert.True(Hat(Zeilen, "INSERT", "ZENDERO_ZENTRIERBOHRUNG_", "(500 500 0)"))
     End Sub
 
+    <Fact>
+    Public Sub Bohrungen_3D_DrehtDieKonturZumKörper()
+        Dim Log = Vorbereiten("40,0,0")
+        Reg.Schreiben(Bohrungen.Key, "AnsichtsWahl", 4)
+        Reg.Schreiben(Bohrungen.Key, "D1", 20)
+        Reg.Schreiben(Bohrungen.Key, "Lg1", 15)
+        Reg.Schreiben(Bohrungen.Key, "Ls1", "21,0086")
+        Dim Zeilen = OkUndLog(Öffnen(Of Bohrungen)("3_BO"), Log)
+        Assert.True(Hat(Zeilen, "3DSOLID", "pts=((0 0 0) (10 0 0) (10 -15 0) (0 -21.0086 0)", "Aus=REVOLVE", "AxisDir=(0 1 0)"))
+        Assert.True(Hat(Zeilen, "INSERT", "ZENDERO_BOHRUNG_", "(40 0 0)"))
+    End Sub
+
+    <Fact>
+    Public Sub Gewinde_3D_ZeichnetGewindeAlsKörper()
+        Dim Log = Vorbereiten("0,0,0")
+        Reg.Schreiben(Gewinde.Key, "Wahl1", 8)
+        Dim Zeilen = OkUndLog(Öffnen(Of Gewinde)("3_GE"), Log)
+        Assert.True(Hat(Zeilen, "3DSOLID", "Aus=REVOLVE"))
+        Assert.True(Hat(Zeilen, "INSERT", "ZENDERO_GEWINDE_"))
+    End Sub
+
     ' ---- the rules the jobs rest on ----
 
     <Fact>
