@@ -204,6 +204,7 @@ Namespace BricscadApp
         Public Sub SendCommand(Command As String)
             Befehle.Add(Command)
             Protokoll.Schreiben("CMD " & Command.Replace(vbCr, "\r").Replace(vbLf, "\n"))
+            LispAusführen(Command)
         End Sub
         Public Sub Regen(WhichViewports As AcRegenType)
             Protokoll.Schreiben("REGEN")
@@ -265,6 +266,26 @@ Namespace BricscadApp
             L.AddRange(Blocks.Liste)
             Return L
         End Function
+
+        ''' <summary>Lisp symbols set by (setq NAME(entlast)): the entity that was last added then.</summary>
+        Private ReadOnly LispWerte As New Dictionary(Of String, AcadEntity)(StringComparer.OrdinalIgnoreCase)
+
+        ''' <summary>
+        ''' Runs the two command forms the program sends to build a swept solid: (setq NAME(entlast)) keeps
+        ''' the model space's last entity under NAME, (command "_SWEEP" PROFIL "" PFAD) sweeps PROFIL along
+        ''' PFAD (as AddExtrudedSolidAlongPath). Everything else stays recorded only.
+        ''' </summary>
+        Private Sub LispAusführen(Command As String)
+            Dim M = System.Text.RegularExpressions.Regex.Match(Command, "\(setq\s+(\w+)\s*\(entlast\)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If M.Success AndAlso ModelSpace.Elemente.Count > 0 Then
+                LispWerte(M.Groups(1).Value) = ModelSpace.Elemente(ModelSpace.Elemente.Count - 1)
+                Exit Sub
+            End If
+            M = System.Text.RegularExpressions.Regex.Match(Command, "\(command\s*""_SWEEP""\s*(\w+)\s*""""\s*(\w+)\s*\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If M.Success AndAlso LispWerte.ContainsKey(M.Groups(1).Value) AndAlso LispWerte.ContainsKey(M.Groups(2).Value) Then
+                ModelSpace.AddExtrudedSolidAlongPath(LispWerte(M.Groups(1).Value), LispWerte(M.Groups(2).Value))
+            End If
+        End Sub
     End Class
 
     ''' <summary>User input, answered from the PELLATRA_PICKS file; an empty file is the user pressing Esc.</summary>

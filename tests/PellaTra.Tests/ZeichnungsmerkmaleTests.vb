@@ -181,6 +181,20 @@ Public Class ZeichnungsmerkmaleTests
         Assert.True(Hat(Zeilen, "INSERT", "ZENDERO_GEWINDE_"))
     End Sub
 
+    <Fact>
+    Public Sub GewindeEcht3D_ZiehtProfilEntlangDerWendelUndFügtBlockEin()
+        Dim Log = Vorbereiten()
+        Reg.Schreiben(GewindeEcht3D.Key, "POS_Browser", "DIN13W")
+        Reg.Schreiben(GewindeEcht3D.Key, "KBEZ_DIN13W", 0) ' M 3
+        Reg.Schreiben(GewindeEcht3D.Key, "LG", "5,0")
+        Reg.Schreiben(GewindeEcht3D.Key, "aGG", 1)
+        Dim Zeilen = OkUndLog(Öffnen(Of GewindeEcht3D)("3_GC"), Log)
+        Dim Wendel = Zeilen.First(Function(z) z.Contains(" HELIX ")).Split(" "c)(1)
+        Assert.True(Hat(Zeilen, "3DSOLID", "Aus=SWEEP", "Path=" & Wendel))
+        Assert.True(Hat(CadLogZeilen(Log), "BOOLEAN", "SUBTRACT"))
+        Assert.True(Hat(CadLogZeilen(Log), "CMD", "_BMINSERT", "ZENDERO__GewindeEcht3D_DIN13 M3x5"))
+    End Sub
+
     ' ---- the rules the jobs rest on ----
 
     <Fact>
