@@ -124,7 +124,10 @@ Module Listen
 
     Public Function FreistichListen(ByVal Norm As String) As LiFrei
         Dim F = TabelleLesen("Freistich_" & Norm)
-        Return New LiFrei With {.Überschrift = F("Überschrift"), .Daten = F("Daten"), .Beschreibung = Feld(F, "Beschreibung")}
+        ' Der Dialog sucht die Spalten des Durchmesserbereichs unter Sp.Fre(11) und Sp.Fre(12), also in der aktuellen Sprache.
+        Dim Kopf() As String = F("Überschrift").Split("|"c)
+        Kopf(0) = Sp.Fre(11) : Kopf(1) = Sp.Fre(12)
+        Return New LiFrei With {.Überschrift = String.Join("|", Kopf), .Daten = F("Daten"), .Beschreibung = Feld(F, "Beschreibung")}
     End Function
 
     Public Function SenkungsListen(ByVal Norm As String) As LiSenk
