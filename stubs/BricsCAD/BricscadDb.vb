@@ -645,6 +645,7 @@ Namespace BricscadDb
         Public Sub [Boolean](Operation As Integer, Anderer As AcadEntity)
             Teile.Add(Anderer)
             Anderer.Gelöscht = True
+            Anderer.Besitzer?.Elemente.Remove(Anderer)
             Protokoll.Schreiben("BOOLEAN " & Handle & " " & {"UNION", "INTERSECT", "SUBTRACT"}(Operation) & " " & Anderer.Handle)
         End Sub
         ''' <summary>Points where the outlines meet; lines are extended as the option says.</summary>
