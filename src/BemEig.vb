@@ -3,8 +3,8 @@ Public Class BemEig
     Private aktuell As Boolean
 
     Private Sub BemEig_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Text = Bem(34)
-        Frage.Text = Bem(37)
+        Text = Sp.Bem(34)
+        Frage.Text = Sp.Bem(37)
         BemEigFenster.Text = Alle(43)
 
         BemEigFenster.Checked = CBool(Lesen("Einstellungen", "HinweisEin"))

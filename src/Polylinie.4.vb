@@ -12,7 +12,7 @@ Partial Public Class Polylinie
         mAw = Reg.Lesen(Key, "mAw")
         If CAD.Start(True, True) = False Then Exit Sub
 
-        Fu.FensterEinAus(Me)
+        Fu.FensterEinAus(Me, False)
         CAD.ZurückAnfang()
         CAD.StatusAnzeige(Sp.Pol(25))
         CAD.BksSichernWsetzen()
