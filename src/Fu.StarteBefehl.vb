@@ -23,6 +23,29 @@ Partial Module Fu
             ' ---- issue 5: drawing features ----
 
             ' ---- issue 6: edit and dimension ----
+            Case Radius.StartCode : My.Forms.Radius.Show() : My.Forms.Radius.Activate()
+            Case Fase.StartCode : My.Forms.Fase.Show() : My.Forms.Fase.Activate()
+            Case Polylinie.StartCode : My.Forms.Polylinie.Show() : My.Forms.Polylinie.Activate()
+            Case Bearbeitungstext.StartCode : My.Forms.Bearbeitungstext.Show() : My.Forms.Bearbeitungstext.Activate()
+            Case Kantensymbol.StartCode : My.Forms.Kantensymbol.Show() : My.Forms.Kantensymbol.Activate()
+            Case BemTxtBearbeitung.StartCode : My.Forms.BemTxtBearbeitung.Show() : My.Forms.BemTxtBearbeitung.Activate()
+            Case Toleranzen.StartCode : My.Forms.Toleranzen.Show() : My.Forms.Toleranzen.Activate()
+            Case ToleranzListe.StartCode : My.Forms.ToleranzListe.Show() : My.Forms.ToleranzListe.Activate()
+            Case "B_LI" : Bem.Linear()
+            Case "B_GE" : Bem.Ausgerichtet()
+            Case "B_RA" : Bem.Radius()
+            Case "B_DU" : Bem.Durchmesser()
+            Case "B_WI" : Bem.Winkel()
+            Case "B_WP" : Bem.WinkelP()
+            Case "B_BO" : Bem.Bogen()
+            Case "B_BA" : Bem.Basis()
+            Case "B_WE" : Bem.Weiter()
+            Case "B_HS" : Bem.HalbSchnittBemaßung()
+            Case "B_L3" : Bem.Linear3D()
+            Case "B_R3" : Bem.Radius3D()
+            Case "B_D3" : Bem.Durchmesser3D()
+            Case "B_W3" : Bem.Winkel3D()
+            Case "B_SO" : Bem.Sort()
 
             ' ---- issue 7: standard parts I ----
 

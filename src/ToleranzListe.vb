@@ -315,7 +315,7 @@ Public Class ToleranzListe
          '
          aktuall = False
          '
-         I = Reg.Schreiben(Key, "L2pos", L2.SelectedIndices(0))
+         Reg.Schreiben(Key, "L2pos", L2.SelectedIndices(0))
          '
          ListeErstellen()
          ' aktuall was False during the rebuild, so clearing and refilling L1 did not overwrite

@@ -453,7 +453,7 @@ Partial Friend Class Toleranzen
             aktuall = False
 
             ' Stores the selected item itself, not its index.
-            Dim Nr As System.Int16 = Reg.Schreiben(Key, "L1pos", L1.SelectedItem)
+            Reg.Schreiben(Key, "L1pos", L1.SelectedItem)
 
             TabellelErstellen()
 
