@@ -91,13 +91,12 @@ Partial Module CAD
         Return Satz
     End Function
 
-    ''' <summary>Der Benutzer wählt Elemente der Typen (und des Layers); Nothing, wenn nichts gewählt wurde.</summary>
+    ''' <summary>Der Benutzer wählt Elemente der Typen (und des Layers); der Satz kann leer sein (die Aufrufer prüfen Count).</summary>
     Public Function AuswahlsatzWählen(Typen As String, Optional Layer As String = "") As AcadSelectionSet
         Dim Satz As AcadSelectionSet = NeuerAuswahlsatz()
         Dim FT As Object = Nothing, FD As Object = Nothing
         Filter(Typen, Layer, FT, FD)
         Satz.SelectOnScreen(FT, FD)
-        If Satz.Count = 0 Then Return Nothing
         Return Satz
     End Function
 

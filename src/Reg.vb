@@ -66,7 +66,7 @@ Module Reg
     Private Function WertLesen(Pfad As String, Name As String) As Object
         Key = Pfad
         Using k As RegistryKey = Registry.CurrentUser.OpenSubKey(Pfad.TrimEnd("\"c))
-            Dim Wert As Object = If(k Is Nothing, Nothing, k.GetValue(Name))
+            Dim Wert As Object = If(k Is Nothing, Nothing, k.GetValue(WertName(k, Name)))
             Fehler = Wert Is Nothing
             Return Wert
         End Using
@@ -75,6 +75,7 @@ Module Reg
     Private Sub WertSchreiben(Pfad As String, Name As String, Wert As Object)
         Key = Pfad
         Using k As RegistryKey = Registry.CurrentUser.CreateSubKey(Pfad.TrimEnd("\"c))
+            Name = WertName(k, Name)
             ' Whole numbers stay numbers; everything else (True/False, decimals, text) is kept as text.
             Select Case True
                 Case Wert Is Nothing : k.SetValue(Name, "")
@@ -83,4 +84,16 @@ Module Reg
             End Select
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Name of the value as stored: the Windows registry finds "Lg" when "LG" was written (names
+    ''' ignore case), Mono's registry does not, so an existing value of another case is used.
+    ''' </summary>
+    Private Function WertName(k As RegistryKey, Name As String) As String
+        If k Is Nothing Then Return Name
+        For Each n As String In k.GetValueNames()
+            If String.Equals(n, Name, StringComparison.OrdinalIgnoreCase) Then Return n
+        Next
+        Return Name
+    End Function
 End Module

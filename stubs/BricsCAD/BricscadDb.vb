@@ -710,6 +710,10 @@ Namespace BricscadDb
             MyBase.Delete()
             Besitzer?.Elemente.Remove(Me)
         End Sub
+        ''' <summary>Breite am Anfang und Ende des Segments SegmentIndex einer Polylinie.</summary>
+        Public Sub SetWidth(SegmentIndex As Integer, StartWidth As Double, EndWidth As Double)
+            S("Width" & SegmentIndex, New Double() {StartWidth, EndWidth})
+        End Sub
     End Class
 
     Public Class AcadBlockReference
