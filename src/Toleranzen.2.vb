@@ -225,6 +225,8 @@ Partial Friend Class Toleranzen
     Private Sub Toleranzen_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
         Fu.StarteBefehl(StartCode, "*L", "")
+        ' Mono's grid raises SelectionChanged without a row while it is disposed; a closing form stores nothing.
+        aktuall = False
 
     End Sub
 
