@@ -35,6 +35,10 @@ Partial Module Fu
             ' ---- issue 11: programs ----
 
             ' ---- issue 12: options ----
+            Case LV.StartCode : My.Forms.LV.Show() : My.Forms.LV.Activate()
+            Case LSV.StartCode : My.Forms.LSV.Show() : My.Forms.LSV.Activate()
+            Case Referenzliste.StartCode : My.Forms.Referenzliste.Show() : My.Forms.Referenzliste.Activate()
+            Case Editor.StartCode : My.Forms.Editor.Show() : My.Forms.Editor.Activate()
 
             Case Else
                 MsgBox(Te(44) & vbNewLine & Te(45) & vbNewLine & Befehl & "  " & Aufgabe, vbInformation, "PM-Info")
