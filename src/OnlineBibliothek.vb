@@ -418,9 +418,9 @@ Public Class OnlineBibliothek
                                     ProjektVerwaltung.DB_PosSetzen() ' Alle Daten neu einlesen 22.1.2020
                                     Anhalten(0.1)
                                 Case "BS"
-                                    BuS.SVL_Hinzu(Verzeichnis)
+                                    CallByName(Application.OpenForms("BuS"), "SVL_Hinzu", CallType.Method, Verzeichnis)
                                 Case "TE"
-                                    TaEm.DatenEinlesen()
+                                    CallByName(Application.OpenForms("TaEm"), "DatenEinlesen", CallType.Method)
                             End Select
                             N.Item(i).BackColor = Color.White
                             L.Refresh()
