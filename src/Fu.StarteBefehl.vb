@@ -27,12 +27,33 @@ Partial Module Fu
             ' ---- issue 7: standard parts I ----
 
             ' ---- issue 8: standard parts II ----
+            Case Federn.StartCode
+                My.Forms.Federn.Show()
+                My.Forms.Federn.Activate()
+            Case Wälzlager.StartCode
+                My.Forms.Wälzlager.Show()
+                My.Forms.Wälzlager.Activate()
+            Case Zahnrad.StartCode
+                My.Forms.Zahnrad.Show()
+                My.Forms.Zahnrad.Activate()
 
             ' ---- issue 9: drawing management ----
 
             ' ---- issue 10: project management ----
 
             ' ---- issue 11: programs ----
+            Case ElementeReduzieren.StartCode
+                My.Forms.ElementeReduzieren.Show()
+                My.Forms.ElementeReduzieren.Activate()
+            Case Stapelverarbeitung.StartCode
+                My.Forms.Stapelverarbeitung.Show()
+                My.Forms.Stapelverarbeitung.Activate()
+            Case Bohrlochliste.StartCode
+                My.Forms.Bohrlochliste.Show()
+                My.Forms.Bohrlochliste.Activate()
+            Case Design.StartCode
+                My.Forms.Design.Show()
+                My.Forms.Design.Activate()
 
             ' ---- issue 12: options ----
             Case LV.StartCode : My.Forms.LV.Show() : My.Forms.LV.Activate()
