@@ -184,6 +184,33 @@ Public Class OptionenTests
         End Try
     End Sub
 
+    ''' <summary>Needs the local server of stubs/sftp/start.sh (started by .ci/run) and its settings.</summary>
+    <Fact>
+    Public Sub OnlineBibliothek_OrdnerListeVorschauUndDemo()
+        Reg.Schreiben("OB", "Programm", "PM")
+        Dim Temp = Path.Combine(Path.GetTempPath(), "pellatra-tests", Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Temp)
+        Reg.Schreiben("Pfad", "Temp", Temp & "\")
+        Dim F = PellaTra.My.MyProject.Forms.OnlineBibliothek
+        Try
+            F.Show()
+            Application.DoEvents()
+            Dim Ordner = F.L.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToList()
+            Assert.Equal({"Flansche", "Wellen"}, Ordner)
+            Assert.Equal("Flansch", F.L.Nodes(0).Nodes(0).Text)
+            Assert.Equal("Download/PM-Daten/Wellen/ObvazaPbl_Welle.wmf", F.L.Nodes(1).Nodes(0).Tag)
+            ' Selecting a block fetches its preview from the server.
+            F.L.SelectedNode = F.L.Nodes(1).Nodes(0)
+            Assert.True(File.Exists(Path.Combine(Temp, "TEMP.WMF")))
+            Assert.Equal(F.L.Nodes(1).Nodes(0).Tag, "Download/PM-Daten/Wellen/ObvazaPbl_Welle.wmf")
+            ' The demo copies no block files.
+            F.L.Nodes(1).Checked = True
+            Assert.Equal(Sp.Fe(6), Meldung(Sub() F.mnuTsOK1.PerformClick()))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Layervorgaben_NurFehlendeOderAlleNeu()
         Reg.Schreiben(LV.Key, "L03", "-EIGENER_LAYER__|  1|  1|  1|  CONTINUOUS|0.50|0.35|0.25|0.18|0.13| 0| True|x")
