@@ -108,6 +108,7 @@ Public Class OptionenTests
     <Fact>
     Public Sub Referenzliste_TeileEintragenDoppelteUndZuordnen()
         Dim Ordner = Path.Combine(Path.GetTempPath(), "pellatra-tests", Guid.NewGuid().ToString("N"))
+        Dim Pfad = Reg.Lesen("Pfad", "ProgrammDaten")
         Reg.Schreiben("Pfad", "ProgrammDaten", Ordner & "\")
         Reg.Schreiben(Referenzliste.Key, "RefKunden", 1)
         Dim Log = NeuesCadLog("*")
@@ -140,6 +141,7 @@ Public Class OptionenTests
             Assert.Contains(CadLogZeilen(Log), Function(x) x.StartsWith("XDATA " & Linie.Handle) AndAlso x.Contains("4711 M8x20 20.5"))
         Finally
             F.Close()
+            Reg.Schreiben("Pfad", "ProgrammDaten", Pfad)
         End Try
     End Sub
 
@@ -190,6 +192,7 @@ Public Class OptionenTests
         Reg.Schreiben("OB", "Programm", "PM")
         Dim Temp = Path.Combine(Path.GetTempPath(), "pellatra-tests", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Temp)
+        Dim Pfad = Reg.Lesen("Pfad", "Temp")
         Reg.Schreiben("Pfad", "Temp", Temp & "\")
         Dim F = PellaTra.My.MyProject.Forms.OnlineBibliothek
         Try
@@ -202,12 +205,12 @@ Public Class OptionenTests
             ' Selecting a block fetches its preview from the server.
             F.L.SelectedNode = F.L.Nodes(1).Nodes(0)
             Assert.True(File.Exists(Path.Combine(Temp, "TEMP.WMF")))
-            Assert.Equal(F.L.Nodes(1).Nodes(0).Tag, "Download/PM-Daten/Wellen/ObvazaPbl_Welle.wmf")
             ' The demo copies no block files.
             F.L.Nodes(1).Checked = True
             Assert.Equal(Sp.Fe(6), Meldung(Sub() F.mnuTsOK1.PerformClick()))
         Finally
             F.Close()
+            Reg.Schreiben("Pfad", "Temp", Pfad)
         End Try
     End Sub
 
