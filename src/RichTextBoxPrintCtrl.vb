@@ -14,10 +14,10 @@ Public Class RichTextBoxPrintCtrl
         Dim Rest As String = Text.Substring(charFrom, charTo - charFrom)
         Dim Fläche As New SizeF(e.MarginBounds.Width, e.MarginBounds.Height)
         Dim Zeichen As Integer, Zeilen As Integer
-        Using Format As New StringFormat(StringFormatFlags.LineLimit)
+        Using Format As New StringFormat(StringFormatFlags.LineLimit), Pinsel As New SolidBrush(ForeColor)
             e.Graphics.MeasureString(Rest, Font, Fläche, Format, Zeichen, Zeilen)
             If Zeichen < 1 Then Zeichen = 1
-            e.Graphics.DrawString(Rest.Substring(0, Zeichen), Font, New SolidBrush(ForeColor), e.MarginBounds, Format)
+            e.Graphics.DrawString(Rest.Substring(0, Zeichen), Font, Pinsel, e.MarginBounds, Format)
         End Using
         Return charFrom + Zeichen
     End Function
