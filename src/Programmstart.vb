@@ -15,6 +15,8 @@ Module Programmstart
         Reg.Vorgabe("Pfad", "Temp", IO.Path.GetTempPath().TrimEnd(IO.Path.DirectorySeparatorChar) & "\")
         For Each Ordner As String In {"DWG", "DWG3D", "Block", "Rahmen", "Vorlagen", "Stücklisten", "ProDaten", "Editor"}
             Reg.Vorgabe("Pfad", Ordner, App & "Daten\" & Ordner & "\")
+            ' Die Datenordner legt sonst die Installation an.
+            IO.Directory.CreateDirectory(CStr(Reg.Lesen("Pfad", Ordner)).Replace("\", IO.Path.DirectorySeparatorChar))
         Next
 
         Reg.Vorgabe("Einstellungen", "SpracheNr", 0)
