@@ -21,6 +21,29 @@ Partial Module Fu
                 My.Forms.Übersicht.Activate()
 
             ' ---- issue 5: drawing features ----
+            Case Bohrungen.StartCode, "3_BO"
+                My.Forms.Bohrungen.Show() : My.Forms.Bohrungen.Activate()
+            Case Gewinde.StartCode, "3_GE", "3_GZ"
+                My.Forms.Gewinde.Show() : My.Forms.Gewinde.Activate()
+            Case Nuten.StartCode, "3_NT"
+                My.Forms.Nuten.Show() : My.Forms.Nuten.Activate()
+            Case Senkungen.StartCode, "3_SE"
+                My.Forms.Senkungen.Show() : My.Forms.Senkungen.Activate()
+            Case Einstiche.StartCode, "3_EI"
+                My.Forms.Einstiche.Show() : My.Forms.Einstiche.Activate()
+            Case Schraffur.StartCode
+                My.Forms.Schraffur.Show() : My.Forms.Schraffur.Activate()
+            Case Freistich.StartCode, "3_FS"
+                My.Forms.Freistich.Show() : My.Forms.Freistich.Activate()
+            Case Rändeln.StartCode, "3_RA"
+                My.Forms.Rändeln.Show() : My.Forms.Rändeln.Activate()
+            Case Zentrierbohrung.StartCode, "3_ZB"
+                My.Forms.Zentrierbohrung.Show() : My.Forms.Zentrierbohrung.Activate()
+            Case GewindeEcht3D.StartCode
+                My.Forms.GewindeEcht3D.Show() : My.Forms.GewindeEcht3D.Activate()
+            Case Bohrbild3Dumbenennen.Key
+                My.Forms.Bohrbild3D.ListeEinlesen()
+                My.Forms.Bohrbild3Dumbenennen.ShowDialog()
 
             ' ---- issue 6: edit and dimension ----
             Case Radius.StartCode : My.Forms.Radius.Show() : My.Forms.Radius.Activate()
@@ -48,16 +71,64 @@ Partial Module Fu
             Case "B_SO" : Bem.Sort()
 
             ' ---- issue 7: standard parts I ----
+            Case Scheiben.StartCode
+                My.Forms.Scheiben.Show()
+                My.Forms.Scheiben.Activate()
+            Case Muttern.StartCode
+                My.Forms.Muttern.Show()
+                My.Forms.Muttern.Activate()
+            Case Sicherungen.StartCode
+                My.Forms.Sicherungen.Show()
+                My.Forms.Sicherungen.Activate()
+            Case Sechskantschrauben.StartCode
+                My.Forms.Sechskantschrauben.Show()
+                My.Forms.Sechskantschrauben.Activate()
+            Case Senkschrauben.StartCode
+                My.Forms.Senkschrauben.Show()
+                My.Forms.Senkschrauben.Activate()
+            Case Gewindestift.StartCode
+                My.Forms.Gewindestift.Show()
+                My.Forms.Gewindestift.Activate()
+            Case Sicherungsringe.StartCode
+                My.Forms.Sicherungsringe.Show()
+                My.Forms.Sicherungsringe.Activate()
 
             ' ---- issue 8: standard parts II ----
+            Case Federn.StartCode
+                My.Forms.Federn.Show()
+                My.Forms.Federn.Activate()
+            Case Wälzlager.StartCode
+                My.Forms.Wälzlager.Show()
+                My.Forms.Wälzlager.Activate()
+            Case Zahnrad.StartCode
+                My.Forms.Zahnrad.Show()
+                My.Forms.Zahnrad.Activate()
 
             ' ---- issue 9: drawing management ----
 
             ' ---- issue 10: project management ----
+            Case ProjektVerwaltung.StartCode : My.Forms.ProjektVerwaltung.Show() : My.Forms.ProjektVerwaltung.Activate()
+            Case DwgDatenEditor.StartCode : My.Forms.DwgDatenEditor.Show() : My.Forms.DwgDatenEditor.Activate()
 
             ' ---- issue 11: programs ----
+            Case ElementeReduzieren.StartCode
+                My.Forms.ElementeReduzieren.Show()
+                My.Forms.ElementeReduzieren.Activate()
+            Case Stapelverarbeitung.StartCode
+                My.Forms.Stapelverarbeitung.Show()
+                My.Forms.Stapelverarbeitung.Activate()
+            Case Bohrlochliste.StartCode
+                My.Forms.Bohrlochliste.Show()
+                My.Forms.Bohrlochliste.Activate()
+            Case Design.StartCode
+                My.Forms.Design.Show()
+                My.Forms.Design.Activate()
 
             ' ---- issue 12: options ----
+            Case LV.StartCode : My.Forms.LV.Show() : My.Forms.LV.Activate()
+            Case LSV.StartCode : My.Forms.LSV.Show() : My.Forms.LSV.Activate()
+            Case Referenzliste.StartCode : My.Forms.Referenzliste.Show() : My.Forms.Referenzliste.Activate()
+            Case Editor.StartCode : My.Forms.Editor.Show() : My.Forms.Editor.Activate()
 
             Case Else
                 MsgBox(Te(44) & vbNewLine & Te(45) & vbNewLine & Befehl & "  " & Aufgabe, vbInformation, "PM-Info")
