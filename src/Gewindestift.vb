@@ -157,6 +157,7 @@ Partial Public Class Gewindestift
 #End Region
 
     Private Sub Form_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        aktuall = False ' beim Freigeben leert das Raster seine Auswahl; L2_SelectionChanged bleibt dann still
 
         ' The selection is saved only on closing. A crash before this keeps the previous
         ' selection.
@@ -579,7 +580,7 @@ Partial Public Class Gewindestift
         End Try
     End Sub
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
-        If aktuall = True Then
+        If aktuall = True AndAlso L2.SelectedRows.Count > 0 Then ' ein Klick leert die Auswahl, bevor er die neue Zeile wählt
             ' aktuall is dropped while L1.Text is set, so L1_SelectedIndexChanged does not scroll
             ' the grid back.
             aktuall = False

@@ -125,6 +125,7 @@ Partial Friend Class Muttern
     End Sub
 
     Private Sub Form_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        aktuall = False ' beim Freigeben leert das Raster seine Auswahl; L2_SelectionChanged bleibt dann still
         StarteBefehl(StartCode, "*L")
     End Sub
 
@@ -305,7 +306,7 @@ Partial Friend Class Muttern
     End Sub
 
     Private Sub L2_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles L2.SelectionChanged
-        If aktuall Then
+        If aktuall AndAlso L2.SelectedRows.Count > 0 Then ' ein Klick leert die Auswahl, bevor er die neue Zeile wählt
             ' Assigning L1.Text below would raise L1_SelectedIndexChanged. Clearing aktuall stops
             ' it from selecting the row again.
             aktuall = False

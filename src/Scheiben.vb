@@ -137,6 +137,7 @@ Partial Public Class Scheiben
    End Sub
 
    Private Sub Form_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+      aktuall = False ' beim Freigeben leert das Raster seine Auswahl; L2_SelectionChanged bleibt dann still
       ' This writes back the format read in Form_Load, for example
       ' "0♪ISO7089|1|14♪...♪DIN6916|1|0". TrimEnd drops the trailing separator.
       Dim W1 As String = AkWahl.PosDatenSatz.ToString & "♪"
@@ -428,7 +429,7 @@ Partial Public Class Scheiben
    End Sub
 
    Private Sub L2_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles L2.SelectionChanged
-      If Me.aktuall Then
+      If Me.aktuall AndAlso L2.SelectedRows.Count > 0 Then ' ein Klick leert die Auswahl, bevor er die neue Zeile wählt
          ' aktuall is cleared so that setting L1.Text does not run L1_SelectedIndexChanged back
          ' into the grid.
          aktuall = False

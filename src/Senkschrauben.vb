@@ -171,6 +171,7 @@ Public Class Senkschrauben
     '*****************************************************************************************
     '*****************************************************************************************
     Private Sub Form_Closing(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        aktuall = False ' beim Freigeben leert das Raster seine Auswahl; L2_SelectionChanged bleibt dann still
 
         ' Saves AkWahl before closing, so the next opening restores norm, thread type, view, size
         ' and length.
@@ -515,7 +516,7 @@ Public Class Senkschrauben
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
         '*******************************************
         '*******************************************
-        If Not aktuall Then Exit Sub
+        If Not aktuall OrElse L2.SelectedRows.Count = 0 Then Exit Sub ' ein Klick leert die Auswahl, bevor er die neue Zeile wählt
 
         ' Cleared so that setting L1.Text does not run L1_SelectedIndexChanged back into the grid.
         aktuall = False

@@ -172,6 +172,7 @@ Public Class Sicherungen
     End Sub
 
     Private Sub Form_Closing(eventSender As System.Object, eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        aktuall = False ' beim Freigeben leert das Raster seine Auswahl; L2_SelectionChanged bleibt dann still
         ' Writes the same format that Form_Load reads. TrimEnd removes the separator after the
         ' last record, giving for example "0♪DIN127A|3|7♪...♪DIN6797V|4|4".
         Dim sParameter As String = AkWahl.PosDatenSatz & "♪"
@@ -458,7 +459,7 @@ Public Class Sicherungen
         End Try
     End Sub
     Private Sub L2_SelectionChanged(sender As Object, e As EventArgs) Handles L2.SelectionChanged
-        If Not aktuall Then Exit Sub
+        If Not aktuall OrElse L2.SelectedRows.Count = 0 Then Exit Sub ' ein Klick leert die Auswahl, bevor er die neue Zeile wählt
         ' Setting L1.Text raises L1_SelectedIndexChanged. aktuall stays False until this handler
         ' is done, to avoid re-entry.
         aktuall = False

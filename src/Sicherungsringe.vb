@@ -136,6 +136,7 @@ Partial Public Class Sicherungsringe
     '----------------------------------------- Form - Schliessen -------------------------------------------------------
     '----------------------------------------------------------------------------------------------------------------------
     Private Sub Form_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        aktuall = False ' beim Freigeben leert das Raster seine Auswahl; L2_SelectionChanged bleibt dann still
         ' This writes the same format that Form_Load parses. The trailing ♪ is trimmed so the next
         ' load does not see an empty record.
         Dim daten As String = AkWahl.PosDatenSatz.ToString() & "♪"
@@ -471,7 +472,7 @@ Partial Public Class Sicherungsringe
     End Sub
 
     Private Sub L2_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L2.SelectionChanged
-        If aktuall = True Then
+        If aktuall = True AndAlso L2.SelectedRows.Count > 0 Then ' ein Klick leert die Auswahl, bevor er die neue Zeile wählt
             ' Handlers are switched off so setting L1.Text does not trigger
             ' L1_SelectedIndexChanged and select the row again.
             aktuall = False
