@@ -640,6 +640,11 @@ Partial Public Class Sicherungsringe
 
         L1.Items.Clear()
         L2.Rows.Clear()
+        ' Eine Ausführung ohne Tabelle (Listen liefert Daten "") zeigt wie Case Else "nix gewählt"; die Liste bleibt leer.
+        If ListenErg.Daten = "" Then
+            If ListenErg.Daten IsNot Nothing Then MsgBox("nix gewählt")
+            Exit Sub
+        End If
         ' Auto-sizing is off during the fill so the grid is not re-measured for every row. It is
         ' turned back on after the loop.
         L2.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
@@ -763,7 +768,7 @@ Partial Public Class Sicherungsringe
     Private Sub OK()
         ' Only view nodes draw. A tagged node stops here before any CAD state is touched.
         If L.SelectedNode.Level > 0 Then
-            If L.SelectedNode.Tag IsNot Nothing Then Exit Sub
+            If L.SelectedNode.Tag IsNot Nothing OrElse L2.RowCount = 0 Then Exit Sub ' leere Liste: nichts zu zeichnen
             If Not CAD.Start(True, True) Then Exit Sub
             ' This is paired with CAD.ZurückEnde at the end of the method.
             CAD.ZurückAnfang()
