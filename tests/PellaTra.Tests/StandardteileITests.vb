@@ -28,12 +28,7 @@ Public Class StandardteileITests
         Return CadLogZeilen(Log).Where(Function(z) z.StartsWith("ADD ")).ToArray
     End Function
 
-    ''' <summary>
-    ''' Closes the dialog. Its change handlers are switched off first (aktuall): under Mono the grid raises
-    ''' SelectionChanged while it is disposed, which would leave the form undisposed for the next test.
-    ''' </summary>
     Private Shared Sub Schließen(F As Form)
-        CObj(F).aktuall = False
         F.Close()
         Application.DoEvents()
     End Sub
@@ -80,6 +75,7 @@ Public Class StandardteileITests
     Public Sub Sechskantschrauben_ZeichnetGrößeUndLänge()
         Dim Log = Vorbereiten("0,0")
         ' ISO 4014, view 1, row 10 (M 12, k 7.5, s 18), length entry 18 (80).
+        Reg.Schreiben("Sechskantschrauben", "Wahl", "0♪ISO4014|1|10|18♪ISO4017|1|9|22♪ISO7417|1|0|6♪ISO8076|1|2|2♪ISO8765|1|2|2")
         Dim F = Öffnen(Of Sechskantschrauben)("M_SA")
         Assert.Equal("M 12", F.L1.Text)
         Assert.Equal("80", F.L3.Text)
@@ -102,6 +98,7 @@ Public Class StandardteileITests
     <Fact>
     Public Sub Gewindestift_ZeichnetVorgabe()
         Dim Log = Vorbereiten("0,0")
+        Reg.Schreiben("Gewindestift", "Wahl", "0♪ISO4026|1|1|7|7♪ISO4026|2|1|0|5♪ISO4027|1|1|7|7♪ISO4027|2|1|0|5♪ISO4028|1|1|7|7♪ISO4028|2|1|0|5♪ISO4029|1|1|7|7♪ISO4029|2|1|0|5♪ISO4766|1|1|0|0♪ISO4766|2|1|0|0♪ISO7434|1|1|0|0♪ISO7434|2|1|0|0♪ISO7435|1|1|0|0♪ISO7435|2|1|0|0♪ISO7436|1|1|0|0♪ISO7436|2|1|0|0♪ISO2342|1|1|0|0♪ISO2342|2|1|0|0")
         Dim F = Öffnen(Of Gewindestift)("M_GS")
         Dim Zeilen = OkUndLog(F, Log)
         Assert.Contains(Zeilen, Function(z) z.Contains("LWPOLYLINE"))
@@ -121,6 +118,31 @@ Public Class StandardteileITests
     End Sub
 
     ' ---- rules the jobs rest on ----
+
+    <Fact>
+    Public Sub Dialoge_SchließenUndWiederÖffnen()
+        ' Under Mono the size grid raises SelectionChanged while the closing form is freed; the dialog
+        ' must still be disposed, so the palette item opens a new one.
+        Vorbereiten()
+        Reg.Schreiben("Sicherungsringe", "Wahl", "0♪DIN471|1|4♪DIN471-S|4|6♪DIN471-S06|1|0♪DIN471-S30|4|2♪DIN472|1|12♪DIN472-S|1|0")
+        For Each Code In {"M_SC", "M_MU", "M_SSI", "M_SA", "M_SS", "M_GS", "M_SR"}
+            Dim Erst As Form = Öffnen(Of Form)(Code)
+            Schließen(Erst)
+            Assert.True(Erst.IsDisposed, Code)
+            Dim Zweit As Form = Öffnen(Of Form)(Code)
+            Assert.NotSame(Erst, Zweit)
+            Schließen(Zweit)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Sicherungsringe_AusführungOhneTabelleLiestLeer()
+        ' The heavy and special ring types have no table: the list reads empty, which the dialog
+        ' shows as an empty size list (no throw), and OK then draws nothing.
+        For Each Norm In {"DIN471-S", "DIN471-S06", "DIN471-S30", "DIN472-S"}
+            Assert.Equal("", Listen.EinstichListen(Norm).Daten)
+        Next
+    End Sub
 
     <Fact>
     Public Sub Scheiben_NormknotenZeichnetNichts()
