@@ -129,8 +129,10 @@ Public Class StandardteileITests
             Dim Erst As Form = Öffnen(Of Form)(Code)
             Schließen(Erst)
             Assert.True(Erst.IsDisposed, Code)
+            Assert.DoesNotContain(Erst, Application.OpenForms.Cast(Of Form))
             Dim Zweit As Form = Öffnen(Of Form)(Code)
             Assert.NotSame(Erst, Zweit)
+            Assert.Equal(Erst.GetType, Zweit.GetType)
             Schließen(Zweit)
         Next
     End Sub
