@@ -88,6 +88,9 @@ Partial Module Fu
             Case DwgDatenEditor.StartCode : My.Forms.DwgDatenEditor.Show() : My.Forms.DwgDatenEditor.Activate()
 
             ' ---- issue 11: programs ----
+            Case TaEm.StartCode
+                My.Forms.TaEm.Show()
+                My.Forms.TaEm.Activate()
             Case ElementeReduzieren.StartCode
                 My.Forms.ElementeReduzieren.Show()
                 My.Forms.ElementeReduzieren.Activate()

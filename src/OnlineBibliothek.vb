@@ -420,7 +420,7 @@ Public Class OnlineBibliothek
                                 Case "BS"
                                     CallByName(Application.OpenForms("BuS"), "SVL_Hinzu", CallType.Method, Verzeichnis)
                                 Case "TE"
-                                    CallByName(Application.OpenForms("TaEm"), "DatenEinlesen", CallType.Method)
+                                    TaEm.DatenEinlesen()
                             End Select
                             N.Item(i).BackColor = Color.White
                             L.Refresh()
