@@ -83,6 +83,9 @@ Partial Module CAD
     End Sub
 
     Public Function ParameterGet(Name As String) As Object
+        ' Callers may ask before they connect (TaEm paints its marks and only then looks for BCadObj):
+        ' with no BricsCAD reached there is no value.
+        If BCadObj Is Nothing AndAlso ObjektSuchen() = 0 Then Return Nothing
         Return BCadObj.ActiveDocument.GetVariable(Name)
     End Function
 

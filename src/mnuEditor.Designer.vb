@@ -18,14 +18,14 @@ Partial Class mnuEditor
         Me.mnuTS = New System.Windows.Forms.ToolStrip()
         Me.mnuSpeichern = New System.Windows.Forms.ToolStripButton()
         Me.mnuTsAus = New System.Windows.Forms.ToolStripButton()
-        Me.mnuText = New System.Windows.Forms.ToolStripLabel()
+        Me.Status = New System.Windows.Forms.Label()
         Me.T = New System.Windows.Forms.TextBox()
         Me.mnuTS.SuspendLayout()
         Me.SuspendLayout()
         '
         'mnuTS
         '
-        Me.mnuTS.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSpeichern, Me.mnuTsAus, Me.mnuText})
+        Me.mnuTS.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSpeichern, Me.mnuTsAus})
         Me.mnuTS.Name = "mnuTS"
         '
         'mnuSpeichern
@@ -40,9 +40,11 @@ Partial Class mnuEditor
         Me.mnuTsAus.Image = My.Resources.Resources.mnuTsAus
         Me.mnuTsAus.Name = "mnuTsAus"
         '
-        'mnuText
+        'Status
         '
-        Me.mnuText.Name = "mnuText"
+        Me.Status.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Status.Name = "Status"
+        Me.Status.Size = New System.Drawing.Size(700, 60)
         '
         'T
         '
@@ -60,6 +62,7 @@ Partial Class mnuEditor
         Me.ClientSize = New System.Drawing.Size(700, 500)
         Me.Controls.Add(Me.T)
         Me.Controls.Add(Me.mnuTS)
+        Me.Controls.Add(Me.Status)
         Me.Name = "mnuEditor"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.mnuTS.ResumeLayout(False)
@@ -71,6 +74,6 @@ Partial Class mnuEditor
     Friend WithEvents mnuTS As System.Windows.Forms.ToolStrip
     Friend WithEvents mnuSpeichern As System.Windows.Forms.ToolStripButton
     Friend WithEvents mnuTsAus As System.Windows.Forms.ToolStripButton
-    Friend WithEvents mnuText As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Status As System.Windows.Forms.Label
     Friend WithEvents T As System.Windows.Forms.TextBox
 End Class

@@ -26,14 +26,14 @@ Public Class mnuEditor
         TaEm.B.Refresh()
         With TaEm.Menü.Datei(TaEm.Menü.aktiv)
             If .Fehler <> "" Then
-                mnuText.ForeColor = Color.Red
-                mnuText.Text = .Fehler.Replace(vbCrLf, "  ")
+                Status.ForeColor = Color.Red
+                Status.Text = .Fehler
             ElseIf .Hinweis <> "" Then
-                mnuText.ForeColor = Color.Red
-                mnuText.Text = .Hinweis.Replace(vbCrLf, "  ")
+                Status.ForeColor = Color.Red
+                Status.Text = .Hinweis
             Else
-                mnuText.ForeColor = Color.Black
-                mnuText.Text = "OK"
+                Status.ForeColor = Color.Black
+                Status.Text = "OK"
             End If
         End With
     End Sub
