@@ -187,6 +187,7 @@ Public Class TaEm
         If aktuall Then FormMove(Me)
     End Sub
     Private Sub TaEm_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        aktuall = False ' Mono's DataGridView clears its selection while disposed: mnuListe_SelectedIndexChanged must not run then
         mnuEditor.Close()
         StarteBefehl(StartCode, "*L", "")
     End Sub
