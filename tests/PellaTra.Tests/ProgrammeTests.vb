@@ -1,5 +1,5 @@
 ' Tests of the programs (issue 11): bore list with CNC output (P_BL), element reduction (P_ER),
-' batch processing (P_SV), design colours (P_DE). German number format, as the program is made for.
+' batch processing (P_SV), design colours (P_DE), tablet emulator and its menu editor (P_TE). German number format, as the program is made for.
 Imports System.Globalization
 Imports System.Reflection
 Imports System.Threading
@@ -9,20 +9,23 @@ Public Class ProgrammeTests
 
     Private ReadOnly Vorher As CultureInfo = Thread.CurrentThread.CurrentCulture
     Private ReadOnly ProgrammDaten As Object
+    Private ReadOnly VorlagenPfad As Object
 
     Public Sub New()
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         Programmstart.Init()
         ProgrammDaten = Reg.Lesen("Pfad", "ProgrammDaten")
+        VorlagenPfad = Reg.Lesen("Pfad", "Vorlagen")
         Sp.AktuelleSpracheEinlesen()
         Definitionen.BCadObj = Nothing
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is Bohrlochliste OrElse TypeOf x Is ElementeReduzieren OrElse TypeOf x Is Stapelverarbeitung OrElse TypeOf x Is Design).ToList
+        For Each F In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is Bohrlochliste OrElse TypeOf x Is ElementeReduzieren OrElse TypeOf x Is Stapelverarbeitung OrElse TypeOf x Is Design OrElse TypeOf x Is TaEm).ToList
             F.Close()
         Next
         Reg.Schreiben("Pfad", "ProgrammDaten", ProgrammDaten)
+        Reg.Schreiben("Pfad", "Vorlagen", VorlagenPfad)
         Thread.CurrentThread.CurrentCulture = Vorher
     End Sub
 
@@ -215,6 +218,119 @@ Public Class ProgrammeTests
         F.FilterEingabe.Text = "keine solche Farbe"
         Assert.Equal(0, F.L.Rows.Count)
         Assert.Equal("Es wurde keine Farbe gewählt", Meldung(Sub() F.mnuTsOk.PerformClick()))
+    End Sub
+
+    ' ---- Tablet emulator (P_TE): a .mnu template is a description, a grid line name;columns;rows;xF1;yF1;xF2;yF2
+    ' and areas name;S;Z;Xl;Yo;Xr;Yu, each followed by its commands (code TAB text), S per row.
+    Private Const TeMenü As String = "Test" & vbCrLf & "☻☻☻Testmenü|Test menu;8;4;0,1;0,1;0,9;0,9" & vbCrLf &
+        "☻☻☻#Fang|Snap;2;1;1;1;4;2" & vbCrLf & "#TE_OSNAPM 1;" & vbTab & "Endpunkt" & vbCrLf & "TE_OSNAPM 2;" & vbTab & "Mitte" & vbCrLf &
+        "☻☻☻Zeichnen;2;2;5;1;8;4" & vbCrLf & "_LINE;" & vbTab & "Linie|Line" & vbCrLf & "_CIRCLE;" & vbTab & "Kreis" & vbCrLf &
+        "TE_PMENU;" & vbTab & "Popup" & vbTab & "_ARC;" & vbTab & "Bogen" & vbCrLf & "_ARC;" & vbTab & "Bogen" & vbTab & "zuviel"
+
+    ''' <summary>A template folder (given as the program keeps it, ending with "\") holding Test.mnu; returns the file.</summary>
+    Private Shared Function Vorlage(Text As String, Optional Tooltip As Integer = 0) As String
+        Dim V = Ordner("vorlagen")
+        File.WriteAllText(V & "Test.mnu", Text)
+        Reg.Schreiben("Pfad", "Vorlagen", V.TrimEnd(Path.DirectorySeparatorChar) & "\")
+        Reg.Schreiben(TaEm.Key, "MENUNamen", "") : Reg.Schreiben(TaEm.Key, "Tooltip", Tooltip)
+        Return V & "Test.mnu"
+    End Function
+
+    ''' <summary>Moves the mouse over grid cell (column, row) of the tablet and, with Taste, clicks there.</summary>
+    Private Shared Sub Zelle(F As TaEm, Spalte As Double, Zeile As Double, Optional Taste As MouseButtons = MouseButtons.None)
+        Dim X = CInt(F.Menü.Rx1 + F.Menü.SpaltenAbstand * (Spalte - 0.5)), Y = CInt(F.Menü.Ry1 + F.Menü.ZeilenAbstand * (Zeile - 0.5))
+        Dim Art = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(Control).GetMethod("OnMouseMove", Art).Invoke(F.B, {New MouseEventArgs(MouseButtons.None, 0, X, Y, 0)})
+        If Taste <> MouseButtons.None Then GetType(Control).GetMethod("OnMouseClick", Art).Invoke(F.B, {New MouseEventArgs(Taste, 1, X, Y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub TaEm_MenüEditor_SpeichernLiestNeu_FehlerWirdGezeigt()
+        Dim Datei = Vorlage(TeMenü)
+        Dim F = Öffnen(Of TaEm)(TaEm.StartCode)
+        Assert.Equal(8, F.Menü.Datei(0).Spalten)
+        F.MnuÖffnen.PerformClick()
+        Application.DoEvents()
+        Dim E = Application.OpenForms.OfType(Of mnuEditor)().First()
+        ' While the editor is open the list and its buttons rest and the tooltip names area, command and cell.
+        Assert.False(F.MnuÖffnen.Enabled)
+        Assert.Equal(3, F.Menü.ToolTipWahl)
+        E.T.Text = E.T.Text.Replace(";8;4;", ";10;5;").Replace(vbCrLf, vbLf)
+        E.mnuSpeichern.PerformClick()
+        Assert.Contains("Testmenü|Test menu;10;5;0,1;0,1;0,9;0,9" & vbCrLf & "☻☻☻#Fang", File.ReadAllText(Datei))
+        Assert.Equal(New Short() {10, 5}, {F.Menü.Datei(0).Spalten, F.Menü.Datei(0).Zeilen})
+        ' A column count that is no number: TaEm marks the file red and the editor says why.
+        E.T.Text = E.T.Text.Replace("Zeichnen;2;", "Zeichnen;x;")
+        E.mnuSpeichern.PerformClick()
+        Assert.Contains("""x""", E.Status.Text)
+        Assert.Equal(Drawing.Color.Red, F.mnuListe.Rows(0).Cells(0).Style.ForeColor)
+        E.mnuTsAus.PerformClick()
+        Assert.True(F.MnuÖffnen.Enabled)
+        Assert.True(F.TooltipWahl1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub TaEm_Einlesen_MarkierungSpracheUndZeilenprüfung()
+        Vorlage(TeMenü)
+        Dim F = Öffnen(Of TaEm)(TaEm.StartCode)
+        With F.Menü.Datei(0)
+            Assert.Equal("", .Fehler)
+            Assert.Equal("Testmenü", .BereichsNamen)
+            Assert.Equal({"Fang", "Zeichnen"}, .Bereich.Select(Function(b) b.Namen))
+            ' "#" before an area or a code switches its mark on and is cut off.
+            Assert.True(.Bereich(0).markierenprüfen)
+            Assert.Equal({"TE_OSNAPM 1;", "TE_OSNAPM 2;"}, .Bereich(0).Befehle.Select(Function(b) b.Code))
+            Assert.Equal({True, False}, .Bereich(0).Befehle.Select(Function(b) b.markierenprüfen))
+            ' "German|English" gives the first part; three fields pass only for TE_PMENU, others are cleared with a hint.
+            Assert.Equal({"_LINE;", "_CIRCLE;", "TE_PMENU;", ""}, .Bereich(1).Befehle.Select(Function(b) b.Code))
+            Assert.Equal("Linie", .Bereich(1).Befehle(0).Bem)
+            Assert.Contains(Sp.Te(34), .Hinweis)
+        End With
+    End Sub
+
+    <Fact>
+    Public Sub TaEm_Zelle_GibtBefehlZeilenweise_AußerhalbKeinen()
+        Vorlage(TeMenü)
+        Dim F = Öffnen(Of TaEm)(TaEm.StartCode)
+        ' "Zeichnen" spans columns 5..8 and rows 1..4, S=2 and Z=2: each command covers 2x2 cells, row by row.
+        Zelle(F, 5, 1)
+        Assert.Equal("_LINE;", F.Menü.AktiverBefehle.Code)
+        Zelle(F, 8, 2)
+        Assert.Equal("_CIRCLE;", F.Menü.AktiverBefehle.Code)
+        Zelle(F, 6, 3)
+        Assert.Equal("TE_PMENU;", F.Menü.AktiverBefehle.Code)
+        ' "Fang" (columns 1..4, one command per two columns); outside every area there is no command.
+        Zelle(F, 3, 1)
+        Assert.Equal("TE_OSNAPM 2;", F.Menü.AktiverBefehle.Code)
+        Zelle(F, 2, 4)
+        Assert.False(F.Menü.BereichGefunden)
+        Assert.Null(F.Menü.AktiverBefehle.Code)
+    End Sub
+
+    <Fact>
+    Public Sub TaEm_Demo_KlickFührtKeinenBefehlAus()
+        Dim Log = NeuesCadLog()
+        Vorlage(TeMenü)
+        Programm.LizenzArtNr = 0
+        Dim F = Öffnen(Of TaEm)(TaEm.StartCode)
+        Assert.Equal(Sp.Fe(6), Meldung(Sub() Zelle(F, 5, 1, MouseButtons.Left)))
+        Assert.DoesNotContain(CadLogZeilen(Log), Function(l) l.Contains("_LINE"))
+    End Sub
+
+    <Fact>
+    Public Sub TaEm_RasterBearbeiten_EckenAlsAnteilInDieDatei()
+        Dim Datei = Vorlage(TeMenü, 1)
+        Dim F = Öffnen(Of TaEm)(TaEm.StartCode)
+        ' Mode 1: a left click sets the top-left grid corner, a right click the bottom-right, as parts of the picture.
+        Zelle(F, 2, 2, MouseButtons.Left)
+        Dim X1 As Single = F.Menü.eX / F.Menü.W, Y1 As Single = F.Menü.eY / F.Menü.H
+        Zelle(F, 5, 4, MouseButtons.Right)
+        Dim X2 As Single = F.Menü.eX / F.Menü.W, Y2 As Single = F.Menü.eY / F.Menü.H
+        Assert.Equal({X1, Y1, X2, Y2}, {F.Menü.Datei(0).xF1, F.Menü.Datei(0).yF1, F.Menü.Datei(0).xF2, F.Menü.Datei(0).yF2})
+        Dim Zeile = File.ReadAllLines(Datei)(1).Split(";"c)
+        Assert.Equal({"☻☻☻Testmenü|Test menu", "8", "4"}, Zeile.Take(3))
+        Assert.Equal(X1, CDbl(Zeile(3)), 5)
+        Assert.Equal(Y2, CDbl(Zeile(6)), 5)
     End Sub
 
 End Class
