@@ -46,6 +46,7 @@ Public Class OptionenTests
     End Sub
 
     Private Shared Sub LayerGrundstellung()
+        Definitionen.BCadObj = Nothing ' a new, empty drawing: the layers made here are not there yet
         PellaTra.My.MyProject.Forms.LV.LayerVorgaben(True)
         Reg.Schreiben(LV.Key, "W", 1)
         Reg.Schreiben(LV.Key, "LinieGruppe", 0)
