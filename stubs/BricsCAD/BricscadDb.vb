@@ -711,6 +711,10 @@ Namespace BricscadDb
             MyBase.Delete()
             Besitzer?.Elemente.Remove(Me)
         End Sub
+        ''' <summary>Breite am Anfang und Ende des Segments SegmentIndex einer Polylinie.</summary>
+        Public Sub SetWidth(SegmentIndex As Integer, StartWidth As Double, EndWidth As Double)
+            S("Width" & SegmentIndex, New Double() {StartWidth, EndWidth})
+        End Sub
         ''' <summary>Circle: twice the radius.</summary>
         Public Property Diameter As Double
             Get
