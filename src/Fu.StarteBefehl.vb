@@ -105,6 +105,21 @@ Partial Module Fu
                 My.Forms.Zahnrad.Activate()
 
             ' ---- issue 9: drawing management ----
+            Case Neu.StartCode
+                My.Forms.Neu.Show()
+                My.Forms.Neu.Activate()
+            Case Ansicht.StartCode
+                My.Forms.Ansicht.Show()
+                My.Forms.Ansicht.Activate()
+            Case Pos.StartCode
+                My.Forms.Pos.Show()
+                My.Forms.Pos.Activate()
+            Case PosSort.StartCode
+                My.Forms.PosSort.Show()
+                My.Forms.PosSort.Activate()
+            Case Stk.StartCode
+                My.Forms.Stk.Show()
+                My.Forms.Stk.Activate()
 
             ' ---- issue 10: project management ----
             Case ProjektVerwaltung.StartCode : My.Forms.ProjektVerwaltung.Show() : My.Forms.ProjektVerwaltung.Activate()
