@@ -15,6 +15,8 @@ Module Programmstart
         Reg.Vorgabe("Pfad", "Temp", IO.Path.GetTempPath().TrimEnd(IO.Path.DirectorySeparatorChar) & "\")
         For Each Ordner As String In {"DWG", "DWG3D", "Block", "Rahmen", "Vorlagen", "Stücklisten", "ProDaten", "Editor"}
             Reg.Vorgabe("Pfad", Ordner, App & "Daten\" & Ordner & "\")
+            ' Die Datenordner legt sonst die Installation an.
+            IO.Directory.CreateDirectory(CStr(Reg.Lesen("Pfad", Ordner)).Replace("\", IO.Path.DirectorySeparatorChar))
         Next
 
         Reg.Vorgabe("Einstellungen", "SpracheNr", 0)
@@ -27,6 +29,7 @@ Module Programmstart
         Reg.Vorgabe("Einstellungen", "AkCode", "")
         Reg.Vorgabe("Einstellungen", "AkName", "")
         Reg.Vorgabe("Einstellungen", "WinView", "")
+        Reg.Vorgabe("Einstellungen", "De3D", 2) ' Nachkommastellen der 3D-Namen (Fu3D.TU, NKSt)
 
         ' 0 dark, 1 light (see Übersicht.DunklesFarbschema).
         ReDim CoTe.HD(1)

@@ -136,6 +136,7 @@ Partial Public Class Sicherungsringe
     '----------------------------------------- Form - Schliessen -------------------------------------------------------
     '----------------------------------------------------------------------------------------------------------------------
     Private Sub Form_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        aktuall = False ' beim Freigeben leert das Raster seine Auswahl; L2_SelectionChanged bleibt dann still
         ' This writes the same format that Form_Load parses. The trailing ♪ is trimmed so the next
         ' load does not see an empty record.
         Dim daten As String = AkWahl.PosDatenSatz.ToString() & "♪"
@@ -471,7 +472,7 @@ Partial Public Class Sicherungsringe
     End Sub
 
     Private Sub L2_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles L2.SelectionChanged
-        If aktuall = True Then
+        If aktuall = True AndAlso L2.SelectedRows.Count > 0 Then ' ein Klick leert die Auswahl, bevor er die neue Zeile wählt
             ' Handlers are switched off so setting L1.Text does not trigger
             ' L1_SelectedIndexChanged and select the row again.
             aktuall = False
@@ -639,6 +640,11 @@ Partial Public Class Sicherungsringe
 
         L1.Items.Clear()
         L2.Rows.Clear()
+        ' Eine Ausführung ohne Tabelle (Listen liefert Daten "") zeigt wie Case Else "nix gewählt"; die Liste bleibt leer.
+        If ListenErg.Daten = "" Then
+            If ListenErg.Daten IsNot Nothing Then MsgBox("nix gewählt")
+            Exit Sub
+        End If
         ' Auto-sizing is off during the fill so the grid is not re-measured for every row. It is
         ' turned back on after the loop.
         L2.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None
@@ -762,7 +768,7 @@ Partial Public Class Sicherungsringe
     Private Sub OK()
         ' Only view nodes draw. A tagged node stops here before any CAD state is touched.
         If L.SelectedNode.Level > 0 Then
-            If L.SelectedNode.Tag IsNot Nothing Then Exit Sub
+            If L.SelectedNode.Tag IsNot Nothing OrElse L2.RowCount = 0 Then Exit Sub ' leere Liste: nichts zu zeichnen
             If Not CAD.Start(True, True) Then Exit Sub
             ' This is paired with CAD.ZurückEnde at the end of the method.
             CAD.ZurückAnfang()

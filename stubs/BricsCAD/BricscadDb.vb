@@ -640,6 +640,7 @@ Namespace BricscadDb
         Public Sub [Boolean](Operation As Integer, Anderer As AcadEntity)
             Teile.Add(Anderer)
             Anderer.Gelöscht = True
+            Anderer.Besitzer?.Elemente.Remove(Anderer)
             Protokoll.Schreiben("BOOLEAN " & Handle & " " & {"UNION", "INTERSECT", "SUBTRACT"}(Operation) & " " & Anderer.Handle)
         End Sub
         ''' <summary>Points where the outlines meet; lines are extended as the option says.</summary>
@@ -704,6 +705,10 @@ Namespace BricscadDb
         Public Overrides Sub Delete()
             MyBase.Delete()
             Besitzer?.Elemente.Remove(Me)
+        End Sub
+        ''' <summary>Breite am Anfang und Ende des Segments SegmentIndex einer Polylinie.</summary>
+        Public Sub SetWidth(SegmentIndex As Integer, StartWidth As Double, EndWidth As Double)
+            S("Width" & SegmentIndex, New Double() {StartWidth, EndWidth})
         End Sub
         ''' <summary>Circle: twice the radius.</summary>
         Public Property Diameter As Double
