@@ -217,6 +217,9 @@ Public Class ZeichnungsverwaltungTests
         PositionenSetzen(1, "10,10", "20,20", "30,30", "40,40")
         Dim Ziel = Ordner()
         Reg.Schreiben("Pfad", "Stücklisten", Ziel)
+        ' Numbers kept in the registry are read in the culture they were written in.
+        Reg.Schreiben(Stk.Key, "SpSk", 0.5)
+        Reg.Schreiben(Stk.Key, "StkBreiteSkalieren", 187.0)
         Dim F = Öffnen(Of Stk)(Stk.StartCode)
         Try
             Assert.Equal(2, F.StkListe.Rows.Count)
