@@ -1117,7 +1117,7 @@ Friend Class Neu
                 FL.Columns.Add("SP1", "SP1")
             End If
             For A = 0 To CShort(meineDateien.Count - 1)
-                S = meineDateien.Item(CInt(A)).ToString
+                S = meineDateien.Item(CInt(A)).ToString.Replace("/", "\")
                 ' InStrRev counts from 1 and Substring from 0, so these two lines strip the folder
                 ' and the extension. Example: "C:\Daten\NEU_0001.dwt" gives "NEU_0001.dwt", then
                 ' "NEU_0001".
