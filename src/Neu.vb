@@ -245,7 +245,7 @@ Friend Class Neu
         ÖffnenDWT()
     End Sub
     Private Sub FL_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FL.SelectionChanged
-        If aktuall Then
+        If aktuall AndAlso FL.SelectedCells.Count > 0 Then ' Mono leert die Auswahl beim Klick zuerst
             ' MultiSelect is off, so the first selected cell gives the single current row. It is
             ' stored as LiIn, which ÖffnenDWT and the rename read.
             Reg.Schreiben(Key, "LiIn", FL.SelectedCells(0).RowIndex)

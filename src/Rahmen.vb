@@ -198,7 +198,7 @@ Friend Class Rahmen
     End Sub
 
     Private Sub L0_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles L0.SelectionChanged
-        If aktuall Then
+        If aktuall AndAlso L0.SelectedRows.Count > 0 Then ' Mono leert die Auswahl beim Klick zuerst
             BlöckeAnzeigenUndBlöckeAktuallisieren(False)
         End If
 
@@ -212,7 +212,7 @@ Friend Class Rahmen
     End Sub
 
     Private Sub L1_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles L1.SelectionChanged
-        If aktuall Then
+        If aktuall AndAlso L1.SelectedRows.Count > 0 Then ' Mono leert die Auswahl beim Klick zuerst
             BlöckeAnzeigenUndBlöckeAktuallisieren(False)
         End If
     End Sub
@@ -222,7 +222,7 @@ Friend Class Rahmen
     End Sub
 
     Private Sub L2_SelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles L2.SelectionChanged
-        If aktuall Then
+        If aktuall AndAlso L2.SelectedRows.Count > 0 Then ' Mono leert die Auswahl beim Klick zuerst
             BlöckeAnzeigenUndBlöckeAktuallisieren(False)
         End If
     End Sub
