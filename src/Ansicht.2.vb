@@ -181,12 +181,13 @@ Partial Public Class Ansicht
         mnuTS.Cursor = Cursors.Hand
         mnuTsErw.Checked = Reg.Lesen(Key, "TsErw")
         mnuTsFix.Checked = Reg.Lesen(Key, "TsFix")
+        ' Input stays blocked until Shown has run. Shown re-enables the form on both of its paths.
+        ' Set before FensterAnpassen: it shows the form and pumps messages, and under Mono Shown runs there.
+        Enabled = False
         FensterAnpassen(Me, Key, 1, StartCode, Nothing, Nothing, Nothing, Nothing)
         ' Moves raised before this point, during loading and window fitting, do not reach
         ' FormMove.
         aktuall = True
-        ' Input stays blocked until Shown has run. Shown re-enables the form on both of its paths.
-        Enabled = False
     End Sub
 
     Private Sub Ansicht_Shown(sender As Object, e As EventArgs) Handles Me.Shown
