@@ -186,7 +186,7 @@ Public Class PosSort
         Reg.Schreiben(Key, "PosNrAnfang", PosNrAnfang.Value)
     End Sub
     Private Sub PosNrAnfang_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
-    Handles PosNrAnfang.Click
+    Handles PosNrAnfang.Click, PosNrAnfang.ValueChanged
         '
         ' Anfangsnummer anzeigen + eintragen
         '________________________________________________________________________________________________________
