@@ -186,7 +186,7 @@ Public Class PosSort
         Reg.Schreiben(Key, "PosNrAnfang", PosNrAnfang.Value)
     End Sub
     Private Sub PosNrAnfang_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
-    Handles PosNrAnfang.Click, PosNrAnfang.ValueChanged
+    Handles PosNrAnfang.Click
         '
         ' Anfangsnummer anzeigen + eintragen
         '________________________________________________________________________________________________________
