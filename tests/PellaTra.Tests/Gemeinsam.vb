@@ -18,4 +18,21 @@ Friend Module Gemeinsam
         If Not File.Exists(log) Then Return New String() {}
         Return File.ReadAllLines(log)
     End Function
+    ''' <summary>Runs Aktion; the message box it shows is closed and its text returned.</summary>
+    Friend Function Meldung(Aktion As Action) As String
+        Dim Text As String = Nothing
+        Dim Typ = GetType(MessageBox).GetNestedTypes(Reflection.BindingFlags.NonPublic).First(Function(x) x.Name = "MessageBoxForm")
+        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 Dim F = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) Typ.IsInstanceOfType(x))
+                                 If F Is Nothing Then Return
+                                 Uhr.Stop()
+                                 Text = CStr(Typ.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F))
+                                 F.Close()
+                             End Sub
+        Uhr.Start()
+        Aktion()
+        Uhr.Dispose()
+        Return Text
+    End Function
 End Module

@@ -16,24 +16,6 @@ Public Class OptionenTests
         Next
     End Sub
 
-    ''' <summary>Runs Aktion and gives back the text of the message box it shows (the box is closed).</summary>
-    Private Shared Function Meldung(Aktion As Action) As String
-        Dim Text As String = Nothing
-        Dim Typ = GetType(MessageBox).GetNestedTypes(BindingFlags.NonPublic).First(Function(x) x.Name = "MessageBoxForm")
-        Dim Uhr As New Timer With {.Interval = 200}
-        AddHandler Uhr.Tick, Sub()
-                                 Dim F = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) Typ.IsInstanceOfType(x))
-                                 If F Is Nothing Then Return
-                                 Uhr.Stop()
-                                 Text = CStr(Typ.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                 F.Close()
-                             End Sub
-        Uhr.Start()
-        Aktion()
-        Uhr.Dispose()
-        Return Text
-    End Function
-
     Private Shared Function Öffnen(Of T As Form)(Code As String) As T
         Fu.StarteBefehl("", Code, "")
         Application.DoEvents()

@@ -35,24 +35,6 @@ Public Class ProgrammeTests
         Return Application.OpenForms.OfType(Of T)().First()
     End Function
 
-    ''' <summary>Runs Aktion; the message box it shows is closed and its text returned.</summary>
-    Private Shared Function Meldung(Aktion As Action) As String
-        Dim Text As String = Nothing
-        Dim Typ = GetType(MessageBox).GetNestedTypes(BindingFlags.NonPublic).First(Function(x) x.Name = "MessageBoxForm")
-        Dim Uhr As New System.Windows.Forms.Timer With {.Interval = 200}
-        AddHandler Uhr.Tick, Sub()
-                                 Dim F = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) Typ.IsInstanceOfType(x))
-                                 If F Is Nothing Then Return
-                                 Uhr.Stop()
-                                 Text = CStr(Typ.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                 F.Close()
-                             End Sub
-        Uhr.Start()
-        Aktion()
-        Uhr.Dispose()
-        Return Text
-    End Function
-
     ''' <summary>Connects to the stand-in (a new drawing) and draws circles: x, y, diameter each.</summary>
     Private Shared Sub Kreise(ParamArray Werte As Double())
         Assert.True(CAD.Start(False, True))

@@ -28,23 +28,6 @@ Public Class StartTests
         Uhr.Dispose()
     End Sub
 
-    Private Shared Function Meldung(Aktion As Action) As String
-        Dim Text As String = Nothing
-        Dim Typ = GetType(MessageBox).GetNestedTypes(BindingFlags.NonPublic).First(Function(x) x.Name = "MessageBoxForm")
-        Dim Uhr As New Timer With {.Interval = 200}
-        AddHandler Uhr.Tick, Sub()
-                                 Dim F = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) Typ.IsInstanceOfType(x))
-                                 If F Is Nothing Then Return
-                                 Uhr.Stop()
-                                 Text = CStr(Typ.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F))
-                                 F.Close()
-                             End Sub
-        Uhr.Start()
-        Aktion()
-        Uhr.Dispose()
-        Return Text
-    End Function
-
     Private Shared Function PaletteÖffnen() As Übersicht
         Programm.ProgArtWahl = 0
         Fu.StarteBefehl("", Übersicht.StartCode, "")
