@@ -7,7 +7,7 @@ Public Class BemEig
         Frage.Text = Sp.Bem(37)
         BemEigFenster.Text = Alle(43)
 
-        BemEigFenster.Checked = CBool(Lesen("Einstellungen", "HinweisEin"))
+        BemEigFenster.Checked = CBool(Lesen("Einstellungen", "CAD_BemEig"))
 
         ' Set only after the checkbox has been loaded, so that the initial assignment does not
         ' write back to the registry or the main window option.

@@ -255,14 +255,17 @@ Partial Module CAD
         ParameterSet("TEXTSTYLE", StilNamen)
     End Sub
 
-    ''' <summary>Macht den Bemaßungsstil "PM mechanical" aktuell; False, wenn die Zeichnung ihn nicht hat.</summary>
+    ''' <summary>Macht den Bemaßungsstil "PM mechanical" aktuell; hat die Zeichnung ihn nicht, wird er mit den aktuellen Bemaßungseigenschaften angelegt.</summary>
     Public Function BemStyle_PM() As Boolean
+        Dim Doc As AcadDocument = BCadObj.ActiveDocument
+        Dim Stil As AcadDimStyle
         Try
-            BCadObj.ActiveDocument.DimStyles.Item(StilNamen)
+            Stil = Doc.DimStyles.Item(StilNamen)
         Catch ex As Exception
-            Return False
+            Stil = Doc.DimStyles.Add(StilNamen)
+            Stil.CopyFrom(Doc)
         End Try
-        ParameterSet("DIMSTYLE", StilNamen)
+        Doc.ActiveDimStyle = Stil
         Return True
     End Function
 

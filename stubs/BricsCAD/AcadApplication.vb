@@ -107,7 +107,7 @@ Namespace BricscadApp
         Public ReadOnly Property Materials As New AcadMaterials
         Public ReadOnly Property Dictionaries As New AcadDictionaries
         Public ReadOnly Property TextStyles As New AcadSammlung(Of AcadObject)
-        Public ReadOnly Property DimStyles As New AcadSammlung(Of AcadObject)
+        Public ReadOnly Property DimStyles As New AcadDimStyles
         Public ReadOnly Property SelectionSets As AcadSelectionSets
         Public ReadOnly Property SummaryInfo As New AcadSummaryInfo
         Public ReadOnly Property Utility As AcadUtility
@@ -141,7 +141,7 @@ Namespace BricscadApp
             Layouts.Liste.Add(Papier)
             Dictionaries.Liste.Add(New AcadDictionary With {.Document = Me}) : Dictionaries.Liste(0).Werte("Name") = "ACAD_TABLESTYLE"
             TextStyles.Liste.Add(New AcadObject With {.Document = Me}) : TextStyles.Liste(0).Werte("Name") = "Standard"
-            DimStyles.Liste.Add(New AcadObject With {.Document = Me}) : DimStyles.Liste(0).Werte("Name") = "Standard"
+            DimStyles.Liste.Add(New AcadDimStyle With {.Document = Me}) : DimStyles.Liste(0).Werte("Name") = "Standard"
         End Sub
 
         Public ReadOnly Property Name As String
@@ -180,6 +180,14 @@ Namespace BricscadApp
             End Get
             Set(value As Boolean)
                 SetVariable("MSPACE", value)
+            End Set
+        End Property
+        Public Property ActiveDimStyle As AcadDimStyle
+            Get
+                Return DimStyles.Item(CStr(GetVariable("DIMSTYLE")))
+            End Get
+            Set(value As AcadDimStyle)
+                SetVariable("DIMSTYLE", value.Name)
             End Set
         End Property
         Public Property ActiveLayer As AcadLayer
@@ -271,12 +279,23 @@ Namespace BricscadApp
         ''' <summary>Lisp symbols set by (setq NAME(entlast)): the entity that was last added then.</summary>
         Private ReadOnly LispWerte As New Dictionary(Of String, AcadEntity)(StringComparer.OrdinalIgnoreCase)
 
+        ''' <summary>Lisp commands defined by (defun C:NAME ...), by NAME.</summary>
+        Private ReadOnly LispBefehle As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+
         ''' <summary>
         ''' Runs the two command forms the program sends to build a swept solid: (setq NAME(entlast)) keeps
         ''' the model space's last entity under NAME, (command "_SWEEP" PROFIL "" PFAD) sweeps PROFIL along
-        ''' PFAD (as AddExtrudedSolidAlongPath). Everything else stays recorded only.
+        ''' PFAD (as AddExtrudedSolidAlongPath); and a defined command (C:NAME) whose loop draws with
+        ''' _dimlinear or _dimaligned. Everything else stays recorded only.
         ''' </summary>
         Private Sub LispAusführen(Command As String)
+            Dim D = System.Text.RegularExpressions.Regex.Match(Command, "^\(defun\s+C:(\w+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If D.Success Then LispBefehle(D.Groups(1).Value) = Command
+            D = System.Text.RegularExpressions.Regex.Match(Command, "^\(C:(\w+)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If D.Success AndAlso LispBefehle.ContainsKey(D.Groups(1).Value) Then
+                D = System.Text.RegularExpressions.Regex.Match(LispBefehle(D.Groups(1).Value), "\(command\s*""(_dimlinear|_dimaligned)""", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                If D.Success Then Bemaßen(D.Groups(1).Value.ToLower = "_dimaligned")
+            End If
             Dim M = System.Text.RegularExpressions.Regex.Match(Command, "\(setq\s+(\w+)\s*\(entlast\)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
             If M.Success AndAlso ModelSpace.Elemente.Count > 0 Then
                 LispWerte(M.Groups(1).Value) = ModelSpace.Elemente(ModelSpace.Elemente.Count - 1)
@@ -286,6 +305,28 @@ Namespace BricscadApp
             If M.Success AndAlso LispWerte.ContainsKey(M.Groups(1).Value) AndAlso LispWerte.ContainsKey(M.Groups(2).Value) Then
                 ModelSpace.AddExtrudedSolidAlongPath(LispWerte(M.Groups(1).Value), LispWerte(M.Groups(2).Value))
             End If
+        End Sub
+
+        ''' <summary>
+        ''' The user's loop of the dimension command: two points and the place of the dimension line each
+        ''' time, until Esc. _dimlinear measures along X, or along Y where the place lies beside the two
+        ''' points; _dimaligned measures along the line between them.
+        ''' </summary>
+        Private Sub Bemaßen(Ausgerichtet As Boolean)
+            Do
+                Dim A As String = Protokoll.Antwort(), B As String = If(A Is Nothing, Nothing, Protokoll.Antwort())
+                Dim Ort As String = If(B Is Nothing, Nothing, Protokoll.Antwort())
+                If Ort Is Nothing Then Exit Sub
+                Dim P1 = Protokoll.Punkt(A), P2 = Protokoll.Punkt(B), Lage = Protokoll.Punkt(Ort)
+                Dim Winkel As Double = 0
+                If Ausgerichtet Then
+                    Winkel = Math.Atan2(P2(1) - P1(1), P2(0) - P1(0))
+                ElseIf Lage(1) > Math.Min(P1(1), P2(1)) AndAlso Lage(1) < Math.Max(P1(1), P2(1)) Then
+                    Winkel = Math.PI / 2
+                End If
+                Dim Maß As AcadEntity = ModelSpace.AddDimRotated(P1, P2, Lage, Winkel)
+                If Ausgerichtet Then Maß.Werte("DimArt") = "ALIGNED"
+            Loop
         End Sub
     End Class
 

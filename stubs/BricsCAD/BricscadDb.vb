@@ -112,7 +112,7 @@ Namespace BricscadDb
                     Case "INSERT" : Return "AcDbBlockReference"
                     Case "TEXT" : Return "AcDbText"
                     Case "MTEXT" : Return "AcDbMText"
-                    Case "DIMENSION" : Return If(CStr(W("DimArt", "")) = "ANGULAR", "AcDb3PointAngularDimension", "AcDbRotatedDimension")
+                    Case "DIMENSION" : Return If(CStr(W("DimArt", "")) = "ANGULAR", "AcDb3PointAngularDimension", If(CStr(W("DimArt", "")) = "ALIGNED", "AcDbAlignedDimension", "AcDbRotatedDimension"))
                     Case "REGION" : Return "AcDbRegion"
                     Case "3DSOLID" : Return "AcDb3dSolid"
                     Case "HATCH" : Return "AcDbHatch"
@@ -1192,6 +1192,28 @@ Namespace BricscadDb
         Inherits AcadSammlung(Of AcadLayout)
         Public Function Add(Name As String) As AcadLayout
             Return Neu(Name, New AcadLayout With {.Block = New AcadPaperSpace With {.Document = Dokument}, .TabOrder = Liste.Count})
+        End Function
+    End Class
+    ''' <summary>A dimension style: the dimension variables (DIM...) it took over with CopyFrom.</summary>
+    Public Class AcadDimStyle
+        Inherits AcadObject
+        Public Overrides ReadOnly Property ObjectName As String
+            Get
+                Return "AcDbDimStyleTableRecord"
+            End Get
+        End Property
+        Public Sub CopyFrom(StyleSource As Object)
+            Dim Doc As AcadDocument = CType(StyleSource, AcadDocument)
+            For Each Paar In Doc.Variablen
+                If Paar.Key.StartsWith("DIM", StringComparison.OrdinalIgnoreCase) AndAlso Paar.Key.ToUpper <> "DIMSTYLE" Then Werte(Paar.Key) = Paar.Value
+            Next
+            Protokoll.Schreiben("SET " & Handle & " CopyFrom=" & Doc.Name)
+        End Sub
+    End Class
+    Public Class AcadDimStyles
+        Inherits AcadSammlung(Of AcadDimStyle)
+        Public Function Add(Name As String) As AcadDimStyle
+            Return Neu(Name, New AcadDimStyle)
         End Function
     End Class
     Public Class AcadLineType

@@ -170,6 +170,7 @@ Public Class BearbeitenBemaßenTests
 
     <Fact>
     Public Sub Bemaßung_linear_schickt_ihr_Lisp()
+        Antworten("0,0", "0,30", "-10,15")
         Fu.StarteBefehl("*L", "B_LI", "")
         Fu.StarteBefehl("*O", "*L", "")
         Dim L = Log()
@@ -177,6 +178,7 @@ Public Class BearbeitenBemaßenTests
         Assert.Contains("(command""_dimlinear""ep1 ep2""\\"")", L)
         Assert.Contains("CMD (C:PM_Bem_Linear) ", L)
         Assert.Contains("VAR CMDECHO=0", L)
+        Assert.Matches("ADD (\w+) DIMENSION .*layer=09-BEMASSUNG.* Rotation=1.5708 Measurement=30\n(.*\n)*SET \1 ScaleFactor=1", L)
     End Sub
 
     <Fact>
@@ -206,6 +208,7 @@ Public Class BearbeitenBemaßenTests
         Uhr.Dispose()
         Dim L = Log()
         Assert.Equal(Sp.Bem(37), Frage)
+        Assert.Contains("VAR DIMSTYLE=PM mechanical", L)
         Assert.Contains("CMD (C:PM_Bem_Radius) ", L)
     End Sub
 
