@@ -62,7 +62,7 @@ Module Listen
         Return ""
     End Function
 
-    ''' <summary>Gewindetabelle der Art: nd | Mutter außen | Mutter Kern | Bolzen außen | Bolzen Kern | P | Flankenwinkel.</summary>
+    ''' <summary>Gewindetabelle der Art: nd | MutterAußen d | MutterKern D1 | BolzenAußen d3 (der Kern des Bolzens, wie die Dialoge ihn lesen) | BolzenKern d4 | P | Flankenwinkel; bei Kegelgewinde (8, 9) Bolzen außen, dann Bolzen Kern.</summary>
     Public Function GewindeListen(ByVal Art As Gewindeart) As LiGe
         Dim F = TabelleLesen("Gewinde" & CInt(Art).ToString)
         Dim L As LiGe

@@ -80,8 +80,9 @@ Public Class StandardteileITests
         Assert.Equal("M 12", F.L1.Text)
         Assert.Equal("80", F.L3.Text)
         Dim Zeilen = OkUndLog(F, Log)
-        ' The shank ends at -80; the corner size e = 1.1544 * 18 gives the head's half-width 20.779 / 2.
-        Assert.Contains(Zeilen, Function(z) z.Contains("LWPOLYLINE") AndAlso z.Contains("(6 -80 0)") AndAlso z.Contains("(10.3895 7.109 0)"))
+        ' The shank (d/2 = 6) is chamfered to the thread core d3/2 = 4.9265 at -80; the corner size
+        ' e = 1.1544 * 18 gives the head's half-width 20.779 / 2.
+        Assert.Contains(Zeilen, Function(z) z.Contains("LWPOLYLINE") AndAlso z.Contains("(6 -78.9265 0) (4.9265 -80 0)") AndAlso z.Contains("(10.3895 7.109 0)"))
     End Sub
 
     <Fact>
@@ -171,7 +172,7 @@ Public Class StandardteileITests
         Dim Regel = Listen.GewindeListen(Listen.Gewindeart.DIN13)
         Dim M12 = Regel.LG.First(Function(g) g.nd = "12")
         Assert.Equal(1.75, M12.P)
-        Assert.Equal(12 - 1.226869 * 1.75, M12.BolzenKern, 3)
+        Assert.Equal(12 - 1.226869 * 1.75, M12.BolzenAußen, 3)
         Assert.Equal(12 - 1.082532 * 1.75, M12.MutterKern, 3)
         Assert.Contains(Listen.GewindeListen(Listen.Gewindeart.DIN13Fein).LG, Function(g) g.nd = "10x1,25" AndAlso g.P = 1.25)
         Dim R1 = Listen.GewindeListen(Listen.Gewindeart.ISO1).LG.First(Function(g) g.nd = "1")
