@@ -194,13 +194,13 @@ Public Class BearbeitenBemaßenTests
     Public Sub Bemaßungseigenschaften_fragt_und_setzt_Stil()
         Reg.Schreiben("Einstellungen", "CAD_BemEig", True)
         BCadObj.ActiveDocument.SetVariable("DIMSTYLE", "Standard")
-        Dim Frage As String = Nothing
+        Dim Frage As String = Nothing, Ein As Boolean
         Dim Uhr As New Timer With {.Interval = 200}
         AddHandler Uhr.Tick, Sub()
                                  Dim F = Application.OpenForms.OfType(Of BemEig)().FirstOrDefault(Function(x) x.Visible)
                                  If F Is Nothing Then Return
                                  Uhr.Stop()
-                                 Frage = F.Frage.Text
+                                 Frage = F.Frage.Text : Ein = F.BemEigFenster.Checked
                                  F.Ja.PerformClick()
                              End Sub
         Uhr.Start()
@@ -208,6 +208,7 @@ Public Class BearbeitenBemaßenTests
         Uhr.Dispose()
         Dim L = Log()
         Assert.Equal(Sp.Bem(37), Frage)
+        Assert.True(Ein)
         Assert.Contains("VAR DIMSTYLE=PM mechanical", L)
         Assert.Contains("CMD (C:PM_Bem_Radius) ", L)
     End Sub
