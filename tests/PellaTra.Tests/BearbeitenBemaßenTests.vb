@@ -206,6 +206,7 @@ Public Class BearbeitenBemaßenTests
         Uhr.Start()
         Fu.StarteBefehl("*O", "B_RA", "")
         Uhr.Dispose()
+        Reg.Schreiben("Einstellungen", "CAD_BemEig", False)   ' other classes' dimension commands would ask too
         Dim L = Log()
         Assert.Equal(Sp.Bem(37), Frage)
         Assert.True(Ein)

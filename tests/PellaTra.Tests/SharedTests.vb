@@ -73,7 +73,10 @@ Public Class SharedTests
         Assert.Equal(-0.006F, g6.OberesAbmaß, 5)
         Assert.Equal(-0.017F, g6.UnteresAbmaß, 5)
         Assert.True(Listen.ListenToleranzen("10", "H", "3").Fehler)     ' Qualität fehlt
-        Assert.True(Listen.ListenToleranzen("500", "H", "7").Fehler)    ' Nennmaß außerhalb
+        ' s hat über 50 feinere Bereiche: 65 liegt in "über 50 bis 65", 70 in "über 65 bis 80".
+        Assert.Equal(0.072F, Listen.ListenToleranzen("65", "s", "6").OberesAbmaß, 5)
+        Assert.Equal(0.059F, Listen.ListenToleranzen("70", "s", "6").UnteresAbmaß, 5)
+        Assert.True(Listen.ListenToleranzen("501", "H", "7").Fehler)    ' Nennmaß außerhalb
         Assert.True(Listen.ListenToleranzen("10", "ZC", "7").Fehler)    ' keine Tabelle
     End Sub
 
