@@ -678,6 +678,13 @@ Namespace BricscadDb
                     For i As Integer = 0 To n
                         L.Add(BogenPunkt(a0 + Ges * i / n))
                     Next
+                Case "TEXT"
+                    ' The text's box from its insertion point: each character 0.7 times the text height wide
+                    ' (%%u/%%o switch underline or overline and take no room, %%c, %%d and %%p are one sign).
+                    Dim H As Double = CDbl(W("Height", 2.5))
+                    Dim T As String = System.Text.RegularExpressions.Regex.Replace(CStr(W("TextString", "")), "%%[uo]", "", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                    T = System.Text.RegularExpressions.Regex.Replace(T, "%%.", "x")
+                    L.Add(Punkte(0)) : L.Add({Punkte(0)(0) + T.Length * H * 0.7, Punkte(0)(1) + H, Punkte(0)(2)})
                 Case Else
                     L.AddRange(Punkte)
                     If Closed AndAlso Punkte.Count > 2 Then L.Add(Punkte(0))
