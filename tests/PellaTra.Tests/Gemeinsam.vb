@@ -14,6 +14,12 @@ Friend Module Gemeinsam
         Return log
     End Function
 
+    ''' <summary>Opens the dialog of Code as the palette item does, lets Load and Shown run and hands it back.</summary>
+    Friend Function Öffnen(Of T As Form)(Code As String) As T
+        Fu.StarteBefehl("", Code, "")
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
     Friend Function CadLogZeilen(log As String) As String()
         If Not File.Exists(log) Then Return New String() {}
         Return File.ReadAllLines(log)

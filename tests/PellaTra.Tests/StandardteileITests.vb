@@ -14,13 +14,6 @@ Public Class StandardteileITests
         Return NeuesCadLog(picks)
     End Function
 
-    ''' <summary>Opens the dialog of Code as the palette item does and lets Load and Shown run.</summary>
-    Private Shared Function Öffnen(Of T As Form)(Code As String) As T
-        Fu.StarteBefehl("", Code, "")
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
     ''' <summary>Presses OK in the dialog's tool strip, closes it and returns the ADD lines of the log.</summary>
     Private Shared Function OkUndLog(F As Form, Log As String) As String()
         CType(F.Controls.Find("mnuTS", True)(0), ToolStrip).Items("mnuTsOK").PerformClick()

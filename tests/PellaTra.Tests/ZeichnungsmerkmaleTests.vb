@@ -17,12 +17,6 @@ Public Class ZeichnungsmerkmaleTests
         Return NeuesCadLog(picks)
     End Function
 
-    Private Shared Function Öffnen(Of T As Form)(Code As String) As T
-        Fu.StarteBefehl("", Code, "")
-        Application.DoEvents()
-        Return Application.OpenForms.OfType(Of T)().Last()
-    End Function
-
     ''' <summary>Presses OK in the tool strip, closes the dialog and returns the ADD lines of the log.</summary>
     Private Shared Function OkUndLog(F As Form, Log As String) As String()
         CType(F.Controls.Find("mnuTS", True)(0), ToolStrip).Items("mnuTsOK").PerformClick()
