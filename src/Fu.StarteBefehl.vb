@@ -20,7 +20,7 @@ Partial Module Fu
                 My.Forms.Übersicht.Show()
                 My.Forms.Übersicht.Activate()
 
-            ' ---- issue 5: drawing features ----
+            ' ---- drawing features ----
             Case Bohrungen.StartCode, "3_BO"
                 My.Forms.Bohrungen.Show() : My.Forms.Bohrungen.Activate()
             Case Gewinde.StartCode, "3_GE", "3_GZ"
@@ -45,7 +45,7 @@ Partial Module Fu
                 My.Forms.Bohrbild3D.ListeEinlesen()
                 My.Forms.Bohrbild3Dumbenennen.ShowDialog()
 
-            ' ---- issue 6: edit and dimension ----
+            ' ---- edit and dimension ----
             Case Radius.StartCode : My.Forms.Radius.Show() : My.Forms.Radius.Activate()
             Case Fase.StartCode : My.Forms.Fase.Show() : My.Forms.Fase.Activate()
             Case Polylinie.StartCode : My.Forms.Polylinie.Show() : My.Forms.Polylinie.Activate()
@@ -70,7 +70,7 @@ Partial Module Fu
             Case "B_W3" : Bem.Winkel3D()
             Case "B_SO" : Bem.Sort()
 
-            ' ---- issue 7: standard parts I ----
+            ' ---- standard parts I ----
             Case Scheiben.StartCode
                 My.Forms.Scheiben.Show()
                 My.Forms.Scheiben.Activate()
@@ -93,7 +93,7 @@ Partial Module Fu
                 My.Forms.Sicherungsringe.Show()
                 My.Forms.Sicherungsringe.Activate()
 
-            ' ---- issue 8: standard parts II ----
+            ' ---- standard parts II ----
             Case Federn.StartCode
                 My.Forms.Federn.Show()
                 My.Forms.Federn.Activate()
@@ -104,7 +104,7 @@ Partial Module Fu
                 My.Forms.Zahnrad.Show()
                 My.Forms.Zahnrad.Activate()
 
-            ' ---- issue 9: drawing management ----
+            ' ---- drawing management ----
             Case Neu.StartCode
                 My.Forms.Neu.Show()
                 My.Forms.Neu.Activate()
@@ -124,11 +124,11 @@ Partial Module Fu
                 My.Forms.Stk.Show()
                 My.Forms.Stk.Activate()
 
-            ' ---- issue 10: project management ----
+            ' ---- project management ----
             Case ProjektVerwaltung.StartCode : My.Forms.ProjektVerwaltung.Show() : My.Forms.ProjektVerwaltung.Activate()
             Case DwgDatenEditor.StartCode : My.Forms.DwgDatenEditor.Show() : My.Forms.DwgDatenEditor.Activate()
 
-            ' ---- issue 11: programs ----
+            ' ---- programs ----
             Case TaEm.StartCode
                 My.Forms.TaEm.Show()
                 My.Forms.TaEm.Activate()
@@ -145,7 +145,7 @@ Partial Module Fu
                 My.Forms.Design.Show()
                 My.Forms.Design.Activate()
 
-            ' ---- issue 12: options ----
+            ' ---- options ----
             Case LV.StartCode : My.Forms.LV.Show() : My.Forms.LV.Activate()
             Case LSV.StartCode : My.Forms.LSV.Show() : My.Forms.LSV.Activate()
             Case Referenzliste.StartCode : My.Forms.Referenzliste.Show() : My.Forms.Referenzliste.Activate()

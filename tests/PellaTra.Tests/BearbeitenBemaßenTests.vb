@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Edit and dimension (issue 6): radius, chamfer, polyline, machining text, edge symbol, dimensions, tolerances.</summary>
+''' <summary>Edit and dimension: radius, chamfer, polyline, machining text, edge symbol, dimensions, tolerances.</summary>
 Public Class BearbeitenBemaßenTests
 
     Public Sub New()

@@ -1,4 +1,4 @@
-' Tests of the options (issue 12): layer manager, layer pages, reference list, text editor with
+' Tests of the options: layer manager, layer pages, reference list, text editor with
 ' find/replace and print, online library.
 Imports System.Drawing
 Imports System.Drawing.Printing

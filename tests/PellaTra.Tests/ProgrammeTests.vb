@@ -1,4 +1,4 @@
-' Tests of the programs (issue 11): bore list with CNC output (P_BL), element reduction (P_ER),
+' Tests of the programs: bore list with CNC output (P_BL), element reduction (P_ER),
 ' batch processing (P_SV), design colours (P_DE), tablet emulator and its menu editor (P_TE). German number format, as the program is made for.
 Imports System.Globalization
 Imports System.Reflection

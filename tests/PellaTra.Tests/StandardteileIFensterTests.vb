@@ -1,4 +1,4 @@
-' Issue 7, standard parts I: the dialogs' layout comes from their .resx; under Mono every control of the
+' Standard parts I: the dialogs' layout comes from their .resx; under Mono every control of the
 ' left panel (size and length lists, check boxes, thread-type buttons, insert options) must lie inside it.
 Public Class StandardteileIFensterTests
 

@@ -1,4 +1,4 @@
-' Tests of issue 7, standard parts I: each dialog opened through Fu.StarteBefehl as the palette does, a size
+' Tests of standard parts I: each dialog opened through Fu.StarteBefehl as the palette does, a size
 ' chosen through the registry values it reads, OK, and the BricsCAD stand-in's log read; then the rules the
 ' jobs rest on. The program works in German number format (decimal comma in its tables).
 Public Class StandardteileITests

@@ -1,7 +1,7 @@
 Imports System.Collections.ObjectModel
 Imports System.Reflection
 
-''' <summary>The start: welcome dialog, language, licence code, palette (issue 2).</summary>
+''' <summary>The start: welcome dialog, language, licence code, palette.</summary>
 Public Class StartTests
 
     Public Sub New()

@@ -1,4 +1,4 @@
-' Tests of issue 5, the 3D palette codes that open the drawing-feature dialogs in their 3D views
+' Tests of the 3D palette codes that open the drawing-feature dialogs in their 3D views
 ' (3_GZ, 3_NT, 3_SE, 3_EI), then the rules the countersink and undercut tables rest on.
 ' 3_FS, 3_RA and 3_ZB open the same dialogs as S_FS, S_RA and S_ZB, which have no 3D view.
 Partial Public Class ZeichnungsmerkmaleTests

@@ -1,4 +1,4 @@
-' Tests of issue 5, drawing features: each dialog opened through Fu.StarteBefehl as the palette does, its
+' Tests of drawing features: each dialog opened through Fu.StarteBefehl as the palette does, its
 ' input given through the registry values it reads or its controls, OK, and the BricsCAD stand-in's log
 ' read; then the rules the jobs rest on. The program works in German number format.
 Public Class ZeichnungsmerkmaleTests

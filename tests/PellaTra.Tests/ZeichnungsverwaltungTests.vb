@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-''' <summary>Drawing management (issue 9): new drawing, views, position numbers, sorting, parts list with Excel.</summary>
+''' <summary>Drawing management: new drawing, views, position numbers, sorting, parts list with Excel.</summary>
 Public Class ZeichnungsverwaltungTests
 
     Public Sub New()
