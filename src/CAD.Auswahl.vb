@@ -134,7 +134,8 @@ Partial Module CAD
 
     ''' <summary>
     ''' Macht aus der Auswahl den Block Name (Basispunkt Basis, Nothing = 0,0,0) und schreibt sie,
-    ''' wenn Datei gegeben, als Zeichnung; die ausgewählten Elemente werden dabei entfernt.
+    ''' wenn Datei gegeben, als Zeichnung Datei &amp; Name (mit Name ist Datei der Ordner); die
+    ''' ausgewählten Elemente werden dabei entfernt.
     ''' </summary>
     Public Function AddWBlock(Auswahl As Object, Datei As String, Name As String, Basis As Object) As AcadBlock
         Dim Doc As AcadDocument = BCadObj.ActiveDocument
@@ -148,7 +149,7 @@ Partial Module CAD
             Block = Doc.Blocks.Add(B, Name)
             Doc.CopyObjects(Elemente.ToArray, Block)
         End If
-        If Datei <> "" Then Doc.Wblock(Datei, Auswahl)
+        If Datei <> "" Then Doc.Wblock(Datei & Name, Auswahl)
         For Each E As Object In Elemente
             E.Delete()
         Next

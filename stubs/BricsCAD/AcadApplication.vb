@@ -243,8 +243,10 @@ Namespace BricscadApp
         Public Sub PurgeAll()
             Protokoll.Schreiben("PURGE")
         End Sub
-        ''' <summary>Writes the selection as a drawing file (recorded, the file itself is not made).</summary>
+        ''' <summary>Writes the selection as a drawing file (.dwg added as BricsCAD does; the file holds handle and kind of each entity).</summary>
         Public Sub Wblock(FileName As String, SelectionSet As AcadSelectionSet)
+            If Not FileName.EndsWith(".dwg", StringComparison.OrdinalIgnoreCase) Then FileName &= ".dwg"
+            IO.File.WriteAllLines(FileName, SelectionSet.Elemente.Select(Function(E) E.Handle & " " & E.Art).ToArray)
             Protokoll.Schreiben("WBLOCK " & FileName & " " & Protokoll.Text(SelectionSet.Elemente.ToArray))
         End Sub
         ''' <summary>Copies the entities into the block Owner (model space when not given).</summary>

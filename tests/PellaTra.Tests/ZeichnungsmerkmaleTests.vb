@@ -186,7 +186,10 @@ Public Class ZeichnungsmerkmaleTests
         Dim Wendel = Zeilen.First(Function(z) z.Contains(" HELIX ")).Split(" "c)(1)
         Assert.True(Hat(Zeilen, "3DSOLID", "Aus=SWEEP", "Path=" & Wendel))
         Assert.True(Hat(CadLogZeilen(Log), "BOOLEAN", "SUBTRACT"))
-        Assert.True(Hat(CadLogZeilen(Log), "CMD", "_BMINSERT", "ZENDERO__GewindeEcht3D_DIN13 M3x5"))
+        ' The block file is written where _BMINSERT takes it from: the temp folder and the block name.
+        Dim Datei As String = Reg.Lesen("Pfad", "Temp") & "ZENDERO__GewindeEcht3D_DIN13 M3x5_0"
+        Assert.True(Hat(CadLogZeilen(Log), "CMD", "_BMINSERT", """" & Datei.Replace("\", "\\") & """"))
+        Assert.True(Hat(CadLogZeilen(Log), "WBLOCK " & Datei & ".dwg "))
     End Sub
 
     ' ---- the rules the jobs rest on ----
