@@ -130,9 +130,10 @@ Partial Public Class Stk
                 ' Position zur Tabelle
                 Definitionen.BCadObj.ActiveDocument.PaperSpace.AddTable(Pos, Zeilen, Spalten, SpaltenBreite, TextBlockLänge)
 
-                ' The new table is read back as the entry just before CAD.LetztesElement, so
-                ' nothing may be added to the drawing between these steps.
-                Tabelle = CAD.Bereich.Item(CAD.LetztesElement - 1)
+                ' The new table is read back as the last entry of the paper space it was added to
+                ' (CAD.Bereich is the active space, in model space not this one), so nothing may be
+                ' added there between these steps.
+                Tabelle = Definitionen.BCadObj.ActiveDocument.PaperSpace.Item(Definitionen.BCadObj.ActiveDocument.PaperSpace.Count - 1)
                 Tabelle.StyleName = StyleName
 
 

@@ -230,6 +230,16 @@ Public Class ZeichnungsverwaltungTests
             Dim Sichtbar = F.StkListe.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).OrderBy(Function(c) c.Index).Select(Function(c) c.HeaderText).ToArray
             Assert.Equal(String.Join(vbTab, Sichtbar), Blatt(0))
             Assert.Equal(3, Blatt.Length)
+            ' The table in the drawing (put in paper space while model space is active) holds the same cells.
+            F.mnuTsTabelle.PerformClick()
+            Dim Zeilen = CadLogZeilen(Log)
+            Dim Tabelle = Zeilen.Last(Function(z) z.Contains(" ACAD_TABLE ")).Split(" "c)(1)
+            For r = 1 To 2
+                Dim Werte = Blatt(r).Split(CChar(vbTab))
+                For s = 0 To Werte.Length - 1
+                    Assert.Contains("SET " & Tabelle & " Zelle" & (r - 1) & "_" & s & "=" & Werte(s), Zeilen)
+                Next
+            Next
         Finally
             F.Close()
         End Try
