@@ -204,6 +204,19 @@ Public Class ZeichnungsmerkmaleTests
     End Sub
 
     <Fact>
+    Public Sub Bohrungen_TabellenzeileFülltD1()
+        Vorbereiten()
+        Reg.Schreiben(Bohrungen.Key, "AnsichtsWahl", 1)
+        Reg.Schreiben(Bohrungen.Key, "REIHE", 0) ' fein
+        Dim F = Öffnen(Of Bohrungen)("Z_BO")
+        F.L2.CurrentCell = F.L2.Rows(5).Cells(0) ' M10: 10,5
+        F.DatenKopieren.PerformClick()
+        Assert.Equal(10.5D, F.D1.Value)
+        Assert.Equal("10,5", CStr(Reg.Lesen(Bohrungen.Key, "D1")))
+        Schließen(F)
+    End Sub
+
+    <Fact>
     Public Sub Gewinde_BohrtiefeWächstMitDerGewindelänge()
         Vorbereiten()
         Reg.Schreiben(Gewinde.Key, "Lw", 0)
