@@ -285,8 +285,8 @@ Partial Module CAD
         Return M
     End Function
 
-    ''' <summary>Winkelmaß mit Scheitel Punkt m zwischen den Schenkeln nach i und j; der Bogen liegt um Abstand vom Scheitel.</summary>
-    Public Function AddDimAngular(P As Array, m As Integer, i As Integer, j As Integer, Abstand As Double, Text As String) As AcadEntity
+    ''' <summary>Winkelmaß mit Scheitel Punkt m (dem mittleren der drei Punkte, wie die Aufrufer sie geben) zwischen den Schenkeln nach i und j; der Bogen liegt um Abstand vom Scheitel.</summary>
+    Public Function AddDimAngular(P As Array, i As Integer, m As Integer, j As Integer, Abstand As Double, Text As String) As AcadEntity
         Dim wi As Double = Angle(P, m, i), wj As Double = Angle(P, m, j)
         Dim Mitte As Double = (wi + wj) / 2
         If Math.Abs(wj - wi) > Math.PI Then Mitte += Math.PI

@@ -39,6 +39,7 @@ Public Class ZeichnungsmerkmaleTests
     <Fact>
     Public Sub Bohrungen_ZeichnetBohrungMitSpitzeUndFügtEin()
         Dim Log = Vorbereiten("100,50")
+        Reg.Schreiben("Einstellungen", "mB", 1)
         Reg.Schreiben(Bohrungen.Key, "AnsichtsWahl", 1)
         Reg.Schreiben(Bohrungen.Key, "LgW1", 0)
         Reg.Schreiben(Bohrungen.Key, "D1", 12)
@@ -46,6 +47,8 @@ Public Class ZeichnungsmerkmaleTests
         Reg.Schreiben(Bohrungen.Key, "Ls1", "23,6052") ' Lg1 + Spitze bei 118°
         Dim Zeilen = OkUndLog(Öffnen(Of Bohrungen)("Z_BO"), Log)
         Assert.True(Hat(Zeilen, "LWPOLYLINE", "pts=((-6 0 0) (-6 -20 0) (0 -23.6052 0) (6 -20 0) (6 0 0))"))
+        ' The point angle is dimensioned at the tip: 118° = 2.0595 rad.
+        Assert.True(Hat(Zeilen, "DIMENSION", "pts=((0 -23.6052 0)", "DimArt=ANGULAR Measurement=2.0595"))
         Assert.True(Hat(Zeilen, "INSERT", "ZENDERO_BOHRUNG_", "(100 50 0)"))
     End Sub
 
