@@ -41,11 +41,12 @@ Partial Public Class ZeichnungsmerkmaleTests
         Dim Wahl = Reg.Lesen(Senkungen.Key, "Wahl")
         Dim F = Öffnen(Of Senkungen)("3_SE")
         F.L.SelectedNode = F.L.Nodes.Find("DIN74Em_4", True)(0)
-        F.L1.Text = "M8" ' DIN 74 E m: d1 9, d2 17,2
+        F.L1.Text = "M12" ' DIN 74 E m: d1 13,5, d2 24, 75°
         F.Lg.Value = 15
         Dim Zeilen = OkUndLog(F, Log)
         Reg.Schreiben(Senkungen.Key, "Wahl", Wahl)
-        Assert.True(Hat(Zeilen, "3DSOLID", "pts=((0 0 0) (8.6 0 0) (4.5 -4.1 0) (4.5 -15 0) (0 -15 0)", "Aus=REVOLVE"))
+        ' The cone keeps the table's 75°: depth 5,25 / tan 37,5° = 6,8419.
+        Assert.True(Hat(Zeilen, "3DSOLID", "pts=((0 0 0) (12 0 0) (6.75 -6.8419 0) (6.75 -15 0) (0 -15 0)", "Aus=REVOLVE"))
         Assert.True(Hat(Zeilen, "INSERT", "ZENDERO_SENKUNG_", "(500 100 0)"))
     End Sub
 
