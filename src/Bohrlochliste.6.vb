@@ -263,7 +263,7 @@ Partial Public Class Bohrlochliste
                                         .LG = pkt(8),
                                         .LS = pkt(9),
                                         .SW = pkt(10),
-                                        .Bem = Sp.BL(63) & BemFormat(pkt(6), "D") & pkt(2) & BemFormat(pkt(8), "LG") & BemFormat(pkt(9), "LS") & BemFormat(pkt(10), "G"),
+                                        .Bem = Sp.BL(63) & BemFormat(pkt(6), "D") & pkt(7) & BemFormat(pkt(8), "LG") & BemFormat(pkt(9), "LS") & BemFormat(pkt(10), "G"),
                                         .Obj = PXYZ})
                                     j += 1
 
@@ -511,6 +511,7 @@ Partial Public Class Bohrlochliste
                                 .X = CDbl(BlObj.X),
                                 .Y = CDbl(BlObj.y),
                                 .Z = CDbl(BlObj.Z),
+                                .Tol = CStr(BlObj.Tol), .LG = CDbl(BlObj.LG), .LS = CDbl(BlObj.LS), .SW = CDbl(BlObj.SW),
                                 .Bem = Bem,
                                 .Obj = BlObj.obj,
                                 .ST = St})

@@ -106,6 +106,35 @@ Public Class ProgrammeTests
         Assert.Equal("5,00", CStr(F.L.Rows(0).Cells("L_X").Value))
     End Sub
 
+    ''' <summary>Draws a bore with Z_BO in view Ansicht as a block with its drill data; Werte are name, value pairs of its registry input.</summary>
+    Private Shared Sub Bohrung(Ansicht As Integer, ParamArray Werte As Object())
+        Reg.Schreiben("Einstellungen", "aB", 1)
+        Reg.Schreiben(Bohrungen.Key, "AnsichtsWahl", Ansicht)
+        For i As Integer = 0 To Werte.Length - 1 Step 2
+            Reg.Schreiben(Bohrungen.Key, CStr(Werte(i)), Werte(i + 1))
+        Next
+        Dim F = Öffnen(Of Bohrungen)("Z_BO")
+        F.mnuTsOK.PerformClick()
+        F.aktuall = False
+        F.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Bohrlochliste_BohrungenAusZ_BO_ZeigenIhreDaten()
+        NeuesCadLog("50,50", "80,50")
+        Bohrung(9, "D1", 10, "T1", "", "Lg1", 9)
+        Bohrung(7, "D1", 12, "T1", "H7", "D2", 8, "T2", "H8")
+        Bohrlochliste_Vorgaben(1)
+        Dim F = Öffnen(Of Bohrlochliste)(Bohrlochliste.StartCode)
+        ' Shortest path: the plain bore first, with the length it was drawn with.
+        Assert.Equal("9,00", CStr(F.L.Rows(0).Cells("L_LG").Value))
+        ' By diameter both steps of the through bore are listed, each with its own tolerance.
+        F.SoW2.Checked = True
+        F.mnuTsAktu.PerformClick()
+        Dim Stufe2 = F.L.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("L_ART").Value) = "B3K")
+        Assert.Contains("H8", CStr(Stufe2.Cells("L_BEM").Value))
+    End Sub
+
     Private Shared Function Linien(ParamArray Werte As Double()) As String()
         Assert.True(CAD.Start(False, True))
         Dim H As New List(Of String)
