@@ -358,8 +358,8 @@ Public Class Fase
       ' dot, e.g. 2,5 becomes "2.5".
       sRa1 = """" & sRa1.Replace(",", ".") & """"
       sRa2 = """" & sRa2.Replace(",", ".") & """"
-      sLa = """" & Lg.Value & """"
-      sWa = """" & Wi.Value & """"
+      sLa = """" & Lg.Value.ToString.Replace(",", ".") & """"
+      sWa = """" & Wi.Value.ToString.Replace(",", ".") & """"
       b = True
       ' Runs once when mMW is off. With mMW on, the loop only ends when a pick or send throws and
       ' the Catch takes over.

@@ -92,7 +92,7 @@ Public Class BearbeitenBemaßenTests
 
     <Fact>
     Public Sub Fase_Länge_und_Winkel_ohne_Stutzen()
-        Reg.Schreiben(Fase.Key, "ABWAHL", 1) : Reg.Schreiben(Fase.Key, "LG", 4) : Reg.Schreiben(Fase.Key, "W", 45)
+        Reg.Schreiben(Fase.Key, "ABWAHL", 1) : Reg.Schreiben(Fase.Key, "LG", 2.5) : Reg.Schreiben(Fase.Key, "W", 45)
         Reg.Schreiben(Fase.Key, "mMW", False)
         Dim A = Linie(0, 0, 10, 0), B = Linie(10, 0, 10, 10)
         Antworten(A & " 5,0", B & " 10,5")
@@ -102,7 +102,8 @@ Public Class BearbeitenBemaßenTests
         F.Close()
         Dim L = Log()
         Assert.Contains("VAR TRIMMODE=0", L)
-        Assert.Contains("CMD (Command""_CHAMFER"" ""_A""""4""""45""(List 5 0 0)(List 10 5 0)) ", L)
+        ' Lisp reads numbers with a decimal point, whatever the culture.
+        Assert.Contains("CMD (Command""_CHAMFER"" ""_A""""2.5""""45""(List 5 0 0)(List 10 5 0)) ", L)
     End Sub
 
     ' ---- Polylinie (A_PO) ----
