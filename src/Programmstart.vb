@@ -5,7 +5,8 @@ Module Programmstart
 
     ''' <summary>
     ''' Sets the defaults the start reads (paths beside the program, the "Einstellungen" values of
-    ''' the start), the colour sets of the windows and the program variant chosen last.
+    ''' the start), those that only the settings windows not held would write, the colour sets
+    ''' of the windows and the program variant chosen last.
     ''' </summary>
     Public Sub Init()
         Dim App As String = IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location) & "\"
@@ -30,6 +31,19 @@ Module Programmstart
         Reg.Vorgabe("Einstellungen", "AkName", "")
         Reg.Vorgabe("Einstellungen", "WinView", "")
         Reg.Vorgabe("Einstellungen", "De3D", 2) ' Nachkommastellen der 3D-Namen (Fu3D.TU, NKSt)
+        ' Sonst schreibt sie nur das Einstellungsfenster (O_EI):
+        Reg.Vorgabe("Einstellungen", "MlÜs", 2)          ' Überstand der Mittellinien
+        Reg.Vorgabe("Einstellungen", "AbVollBem", 10)    ' Abstand der ersten Maßlinie vom Körper
+        Reg.Vorgabe("Einstellungen", "AbBemBem", 7)      ' Abstand der Maßlinien voneinander
+        Reg.Vorgabe("Einstellungen", "FileFont", "isocp.shx")   ' Schrift des Textstils (CAD.TextStyle_PM)
+        ' Sonst schreibt sie nur das Fenster der Positionseigenschaften (V_PE):
+        Reg.Vorgabe("PosEi", "Texthöhe", 5)
+        Reg.Vorgabe("PosEi", "TextPosition", 0)
+        Reg.Vorgabe("PosEi", "Symbol", 0)
+        Reg.Vorgabe("PosEi", "Trennzeichen", "/")
+        Reg.Vorgabe("PosEi", "Umranden", False)
+        Reg.Vorgabe("PosEi", "FarbeAnpassen", True)
+        Reg.Vorgabe("PosEi", "WA", 2)                    ' Umrandung wie Pos "UmrandungsArt" (Kreis)
 
         ' 0 dark, 1 light (see Übersicht.DunklesFarbschema).
         ReDim CoTe.HD(1)

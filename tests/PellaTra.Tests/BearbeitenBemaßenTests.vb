@@ -183,6 +183,18 @@ Public Class BearbeitenBemaßenTests
     End Sub
 
     <Fact>
+    Public Sub Bemaßungen_sortieren_mit_den_Abständen_der_Vorgabe()
+        ' Only the settings window (not held) would write the distances; the start gives them.
+        Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & "Einstellungen", True)
+            K.DeleteValue("AbVollBem", False) : K.DeleteValue("AbBemBem", False)
+        End Using
+        Programmstart.Init()
+        Fu.StarteBefehl("*L", "B_SO", "")
+        Fu.StarteBefehl("*O", "*L", "")
+        Assert.Contains("(setq AB1 10.000)(setq AB2 7.000)", Log())
+    End Sub
+
+    <Fact>
     Public Sub Bemaßung_3D_nur_ab_Programmart_1()
         Fu.StarteBefehl("*O", "B_L3", "")
         Assert.DoesNotContain("PM_Bem_3D_Linear", Log())

@@ -151,6 +151,9 @@ Public Class ZeichnungsverwaltungTests
             F.E_5.Value = 3
             Dim Zeilen = CadLogZeilen(Log)
             Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" MULTILEADER ") AndAlso z.Contains("pts=((10 20 0) (40 50 0))"))
+            ' The text height is the start's default (only the absent item settings window writes it).
+            Dim H = Zeilen.First(Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" MULTILEADER ")).Split(" "c)(1)
+            Assert.Contains("SET " & H & " TextHeight=5", Zeilen)
             Assert.Contains(Zeilen, Function(z) z.Contains("XDATA") AndAlso z.Contains("(ZENDERO_POS_NR 7 "))
             Dim Letzte = Zeilen.Last(Function(z) z.Contains("(ZENDERO_POS_NR "))
             Assert.Contains("(ZENDERO_POS_NR 7 ZN-100 Welle  3 ", Letzte)
