@@ -94,6 +94,8 @@ Public Class StandardteileITests
         Dim Log = Vorbereiten("0,0")
         Reg.Schreiben("Gewindestift", "Wahl", "0♪ISO4026|1|1|7|7♪ISO4026|2|1|0|5♪ISO4027|1|1|7|7♪ISO4027|2|1|0|5♪ISO4028|1|1|7|7♪ISO4028|2|1|0|5♪ISO4029|1|1|7|7♪ISO4029|2|1|0|5♪ISO4766|1|1|0|0♪ISO4766|2|1|0|0♪ISO7434|1|1|0|0♪ISO7434|2|1|0|0♪ISO7435|1|1|0|0♪ISO7435|2|1|0|0♪ISO7436|1|1|0|0♪ISO7436|2|1|0|0♪ISO2342|1|1|0|0♪ISO2342|2|1|0|0")
         Dim F = Öffnen(Of Gewindestift)("M_GS")
+        ' View 1 is drawn as the side view (the outline with the length), view 2 as the top view.
+        Assert.Equal({"Seitenansicht", "Draufsicht"}, {F.L.Nodes.Find("ISO4026_1", True)(0).Text, F.L.Nodes.Find("ISO4026_2", True)(0).Text})
         Dim Zeilen = OkUndLog(F, Log)
         Assert.Contains(Zeilen, Function(z) z.Contains("LWPOLYLINE"))
     End Sub
