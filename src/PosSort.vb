@@ -186,12 +186,12 @@ Public Class PosSort
         Reg.Schreiben(Key, "PosNrAnfang", PosNrAnfang.Value)
     End Sub
     Private Sub PosNrAnfang_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
-    Handles PosNrAnfang.Click
+    Handles PosNrAnfang.Click, PosNrAnfang.ValueChanged
         '
         ' Anfangsnummer anzeigen + eintragen
         '________________________________________________________________________________________________________
         '
-        Reg.Schreiben(Key, "PosNrAnfang", PosNrAnfang.Value)
+        If aktuall Then Reg.Schreiben(Key, "PosNrAnfang", PosNrAnfang.Value)
     End Sub
     ''' <summary>
     ''' This handler is bound to KeyUp despite its name.

@@ -180,12 +180,14 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
-    Private Shared Function Sortieren(Log As String, Auswahl As Integer) As String()
+    Private Shared Function Sortieren(Log As String, Auswahl As Integer, Optional Anfang As Integer = 0) As String()
         Reg.Schreiben(PosSort.Key, "PosAuswahl", Auswahl)
         Reg.Schreiben(PosSort.Key, "SortWahl", 1)
         Reg.Schreiben(PosSort.Key, "PosNrAnfang", 11)
         File.WriteAllText(Log, "")
         Dim F = Öffnen(Of PosSort)(PosSort.StartCode)
+        ' A start number typed (and confirmed), spun or wheeled into the field changes its value.
+        If Anfang > 0 Then F.PosNrAnfang.Value = Anfang
         MitMeldungen(Sub() F.mnuTsOK.PerformClick())
         F.Close()
         Return CadLogZeilen(Log).Where(Function(z) z.StartsWith("XDATA ")).ToArray
@@ -209,8 +211,8 @@ Public Class ZeichnungsverwaltungTests
         Verbinden()
         PositionenSetzen(1, "50,10", "60,30", "10,80", "20,110")
         Reg.Schreiben(PosSort.Key, "PosAuto", True)
-        Assert.Equal(2, Sortieren(Log, 1).Length)
-        Assert.Equal(13, CInt(Reg.Lesen(PosSort.Key, "PosNrAnfang")))
+        Assert.Equal(2, Sortieren(Log, 1, 5).Length)
+        Assert.Equal(7, CInt(Reg.Lesen(PosSort.Key, "PosNrAnfang")))
     End Sub
 
     <Fact>
