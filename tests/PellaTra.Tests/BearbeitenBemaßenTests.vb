@@ -92,7 +92,7 @@ Public Class BearbeitenBemaßenTests
 
     <Fact>
     Public Sub Fase_Länge_und_Winkel_ohne_Stutzen()
-        Reg.Schreiben(Fase.Key, "ABWAHL", 1) : Reg.Schreiben(Fase.Key, "LG", 4) : Reg.Schreiben(Fase.Key, "W", 45)
+        Reg.Schreiben(Fase.Key, "ABWAHL", 1) : Reg.Schreiben(Fase.Key, "LG", 2.5) : Reg.Schreiben(Fase.Key, "W", 45)
         Reg.Schreiben(Fase.Key, "mMW", False)
         Dim A = Linie(0, 0, 10, 0), B = Linie(10, 0, 10, 10)
         Antworten(A & " 5,0", B & " 10,5")
@@ -102,7 +102,8 @@ Public Class BearbeitenBemaßenTests
         F.Close()
         Dim L = Log()
         Assert.Contains("VAR TRIMMODE=0", L)
-        Assert.Contains("CMD (Command""_CHAMFER"" ""_A""""4""""45""(List 5 0 0)(List 10 5 0)) ", L)
+        ' Lisp reads numbers with a decimal point, whatever the culture.
+        Assert.Contains("CMD (Command""_CHAMFER"" ""_A""""2.5""""45""(List 5 0 0)(List 10 5 0)) ", L)
     End Sub
 
     ' ---- Polylinie (A_PO) ----
@@ -179,6 +180,18 @@ Public Class BearbeitenBemaßenTests
         Assert.Contains("CMD (C:PM_Bem_Linear) ", L)
         Assert.Contains("VAR CMDECHO=0", L)
         Assert.Matches("ADD (\w+) DIMENSION .*layer=09-BEMASSUNG.* Rotation=1.5708 Measurement=30\n(.*\n)*SET \1 ScaleFactor=1", L)
+    End Sub
+
+    <Fact>
+    Public Sub Bemaßungen_sortieren_mit_den_Abständen_der_Vorgabe()
+        ' Only the settings window (not held) would write the distances; the start gives them.
+        Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & "Einstellungen", True)
+            K.DeleteValue("AbVollBem", False) : K.DeleteValue("AbBemBem", False)
+        End Using
+        Programmstart.Init()
+        Fu.StarteBefehl("*L", "B_SO", "")
+        Fu.StarteBefehl("*O", "*L", "")
+        Assert.Contains("(setq AB1 10.000)(setq AB2 7.000)", Log())
     End Sub
 
     <Fact>
