@@ -71,8 +71,10 @@ Partial Friend Class Übersicht
             If Not CType(Lesen(Key, "TsErw"), Boolean) Then
 
                 ' The first strip item's height is also used as the button width, so buttons are
-                ' taken to be square.
-                HoheIcon = CType(mnuÜbersicht.Items(0).Height, Int16)
+                ' taken to be square. Its preferred size is the size the strip lays it out at (the
+                ' icon plus 4 px under Mono); Height still holds the icon size IconGrößeAnpasen set
+                ' while the window is hidden.
+                HoheIcon = CType(mnuÜbersicht.Items(0).GetPreferredSize(Size.Empty).Height, Int16)
 
                 Select Case Programm.ProgArtWahl
                     Case 0, 1, 2
@@ -143,6 +145,10 @@ Partial Friend Class Übersicht
             End If
 
             Call FensterAnpassen(Me, Key, 1, StartCode, Nothing, Nothing, Nothing, Nothing)
+            ' The strip wraps its rows at the width of Panel1 (the splitter distance, 400 in the
+            ' designer), which stays as the window narrows; Panel1 gets the window's width worked
+            ' out above, Panel2 lies past the right edge (no minimum) until the extended view.
+            If FensterBreiteFix > 0 Then SC1.Panel2MinSize = 0 : SC1.SplitterDistance = ClientSize.Width - SC1.SplitterWidth
 
         Catch ex As Exception
             ' keine Fehlermeldung ausgeben

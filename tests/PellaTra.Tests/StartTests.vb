@@ -28,8 +28,8 @@ Public Class StartTests
         Uhr.Dispose()
     End Sub
 
-    Private Shared Function PaletteÖffnen() As Übersicht
-        Programm.ProgArtWahl = 0
+    Private Shared Function PaletteÖffnen(Optional Art As Short = 0) As Übersicht
+        Programm.ProgArtWahl = Art
         Fu.StarteBefehl("", Übersicht.StartCode, "")
         Return Application.OpenForms.OfType(Of Übersicht)().Single()
     End Function
@@ -109,6 +109,22 @@ Public Class StartTests
         Assert.Equal(48, Palette.IconGröße.Value)
         Assert.Equal(New Drawing.Size(48, 48), Palette.mnuÜbersicht.ImageScalingSize)
         Palette.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Palette_zeigt_jeden_Punkt_über_der_unteren_Leiste()
+        ' 2D and 3D at the default icon size, and the smallest size the slider offers.
+        For Each Wahl In {(0S, 36), (2S, 36), (2S, 20)}
+            Reg.Schreiben(Übersicht.Key, "IG", Wahl.Item2)
+            Dim Palette = PaletteÖffnen(Wahl.Item1)
+            Dim Sichtbar As New Drawing.Rectangle(0, 0, Palette.ClientSize.Width, Palette.mnuTS.Top)
+            For Each Knopf In Palette.mnuÜbersicht.Items.OfType(Of ToolStripButton)().Where(Function(x) x.Available)
+                Dim Lage = Palette.RectangleToClient(Palette.mnuÜbersicht.RectangleToScreen(Knopf.Bounds))
+                Assert.True(Sichtbar.Contains(Lage), $"{Knopf.Name} {Lage} {Wahl}")
+            Next
+            Palette.Close()
+        Next
+        Reg.Schreiben(Übersicht.Key, "IG", 36)
     End Sub
 
     <Fact>
