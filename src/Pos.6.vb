@@ -423,7 +423,6 @@ Partial Public Class Pos
         If LeaderObjAK Is Nothing Then
         Else
             With TI
-                .PosAnzeige = E_0.Text
                 .Positionsnummer = E_1.Text
                 .ZeichnungNr = E_2.Text
                 .Bezeichnung1 = E_3.Text
@@ -446,6 +445,10 @@ Partial Public Class Pos
                 .DichteEinheit = E_20.Text
                 .Material = E_21.Text
                 .Objekthöhe = Convert.ToDouble(E_22.Value)
+                ' The handlers ran AnzeigeAK before the fields above reached TI, so the shown text
+                ' is built again from them before it goes to the label.
+                AnzeigeAK()
+                .PosAnzeige = E_0.Text
 
                 CAD.OBVAZA_PosNrSchreiben(LeaderObjAK, .Positionsnummer, .ZeichnungNr, .Bezeichnung1, .Bezeichnung2, .Stückzahl, .Länge, .Breite,
                                        .Höhe, .LängenEinheit, .Gewicht, .GewichtsEinheit, .PreisStück, .PreisStückEinheit,
