@@ -46,7 +46,8 @@ Partial Public Class Pos
         ' DialogResult.None cancels before the form is hidden or anything is read. LeaderObjWahl
         ' has already been cleared at this point.
         If CAD.ObjektSuchen() = DialogResult.None Then Exit Sub
-        ' TI is reassigned inside this block, so the fields are read after OBVAZA_PosNrLesen has run.
+        ' TI is reassigned inside this block once a read succeeds, so the fields are read after
+        ' OBVAZA_PosNrLesen has run; a failed pick keeps TI with the leader that stays current.
         With TI
             ' The form is hidden during the pick unless it is pinned with mnuTsFix.
             If mnuTsFix.Checked = False Then Me.Visible = False
@@ -59,8 +60,9 @@ Partial Public Class Pos
 
             Catch oExept As System.Exception
             End Try
-            TI = CAD.OBVAZA_PosNrLesen(LeaderObjWahl)
-            If TI.Fehler = False Then
+            Dim Gelesen As PosNrSatz = CAD.OBVAZA_PosNrLesen(LeaderObjWahl)
+            If Gelesen.Fehler = False Then
+                TI = Gelesen
                 ' Handlers check aktuall, so with it False, filling the fields below writes
                 ' nothing to the registry and never calls AnzeigeAK or DwgAK. The old value is
                 ' restored only on success, and only after AnzeigeAK has run.
@@ -135,10 +137,11 @@ Partial Public Class Pos
 
             Catch oExept As System.Exception
             End Try
-            TI = CAD.OBVAZA_PosNrLesen(LeaderObjWahl)
+            Dim Gelesen As PosNrSatz = CAD.OBVAZA_PosNrLesen(LeaderObjWahl)
             Fu.FensterEinAus(Me, True)
 
-            If TI.Fehler = False Then
+            If Gelesen.Fehler = False Then
+                TI = Gelesen
                 ' Fields are overwritten only when the user answers Yes.
                 If PosÄndernAnzeigen.ShowDialog() = DialogResult.Yes Then
                     If PosDatenSteuerung.Zeile(0).Sichtbar = True Then E_0.Text = .PosAnzeige
