@@ -1134,8 +1134,8 @@ Friend Class Einstiche
 
     ''' <summary>
     ''' Builds the MText tolerance suffix appended to a dimension text. \S stacks TolWertOben over
-    ''' TolWertUnten, and \C sets the colour read from the Toleranz settings. The alignment code is
-    ''' \A0 when no upper value is given and \A1 otherwise.
+    ''' TolWertUnten, and \C sets the colour chosen in the tolerance dialog (Toleranz\WahlC). The
+    ''' alignment code is \A0 when no upper value is given and \A1 otherwise.
     ''' </summary>
     Private Function BemTol(ByRef TolWertOben As Object, ByRef TolWertUnten As Object) As Object
         Dim Check As String
@@ -1145,7 +1145,7 @@ Friend Class Einstiche
         Else
             Check = "1"
         End If
-        BemTol = "\A" & Check & ";{\H0.3x; \H2.367x;\C" & Reg.Lesen("Toleranz", "TF") & ";\S" & TolWertOben & "^" & TolWertUnten & ";}"
+        BemTol = "\A" & Check & ";{\H0.3x; \H2.367x;\C" & Reg.Lesen("Toleranz", "WahlC") & ";\S" & TolWertOben & "^" & TolWertUnten & ";}"
     End Function
     Private Sub FormVordergrund(ByVal sender As Object, ByVal e As System.EventArgs) Handles WahlA.MouseMove, mnuTS.MouseMove, Panel_Eingabe.MouseMove, mnuTsAus.MouseMove
         Fu.FormVordergrund(Me)

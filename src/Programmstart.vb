@@ -44,6 +44,8 @@ Module Programmstart
         Reg.Vorgabe("PosEi", "Umranden", False)
         Reg.Vorgabe("PosEi", "FarbeAnpassen", True)
         Reg.Vorgabe("PosEi", "WA", 2)                    ' Umrandung wie Pos "UmrandungsArt" (Kreis)
+        ' Sonst erst beim ersten Öffnen des Toleranzfensters (B_TO); die Einstiche lesen sie für \C:
+        Reg.Vorgabe("Toleranz", "WahlC", 1)              ' Farbe der Toleranzen (wie Toleranzen_Load)
 
         ' 0 dark, 1 light (see Übersicht.DunklesFarbschema).
         ReDim CoTe.HD(1)

@@ -97,10 +97,18 @@ Public Class ZeichnungsmerkmaleTests
         Reg.Schreiben(Einstiche.Key, "Wahl1", "471_1")
         Reg.Schreiben(Einstiche.Key, "Ein_10", 20)
         Reg.Schreiben(Einstiche.Key, "Ein_11", 19)
+        Reg.Schreiben("Einstellungen", "mB", 1)
+        ' A user who never opened the tolerance dialog: its colour comes from the start.
+        Using K = Microsoft.Win32.Registry.CurrentUser.OpenSubKey(AppSubKey & Toleranzen.Key, True)
+            K?.DeleteValue("WahlC", False)
+        End Using
+        Programmstart.Init()
         Dim Zeilen = OkUndLog(Öffnen(Of Einstiche)("Z_EI"), Log)
         Assert.True(Hat(Zeilen, "CIRCLE", "01-SICHTBARE_KANTE", "Radius=10"))
         Assert.True(Hat(Zeilen, "CIRCLE", "03-VERDECKTE_KANTE", "Radius=9.5"))
         Assert.True(Hat(Zeilen, "INSERT", "ZENDERO_EINSTICH_", "(300 300 0)"))
+        ' The tolerance in the dimension takes the colour of the tolerance dialog.
+        Assert.True(Hat(CadLogZeilen(Log), "TextOverride=%%c<>\A0;{\H0.3x; \H2.367x;\C1;\S^f7;}"))
     End Sub
 
     <Fact>
