@@ -209,7 +209,8 @@ Partial Public Class Ansicht
             XY = 100000
             ZB = 100000
             a = CAD.AuswahlsatzAlles("VIEWPORT")
-            Dim vpLG As String = "04" & Reg.Lesen("Layerverwaltung", "NA4") & "01"
+            ' Layer 4 (section edge) on page 01; its name is the first field of Layerverwaltung\L04.
+            Dim vpLG As String = "04" & Layer.RegLesen(4).Namen & "01"
             For I1 As Short = 0 To a.count - 1
                 If a.item(I1).Layer = "Drafting Viewports" Then
                     e = a.item(I1)
