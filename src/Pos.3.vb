@@ -316,10 +316,9 @@ Partial Public Class Pos
     ''' aktuall is not cleared here, so resetting E_20–E_22 runs their handlers and saves the empty
     ''' values when aktuall is True.
     ''' </summary>
-    Private Sub EingabeLöschen(Optional PosNrBehalten As Boolean = False)
-        ' With PosAuto on, the position number survives a reset; so does the number typed for a
-        ' new 2D label (PosNrBehalten), which the label is to get.
-        If Reg.Lesen(Key, "PosAuto") = False And Not PosNrBehalten Then E_1.Text = "0"
+    Private Sub EingabeLöschen()
+        ' With PosAuto on, the position number survives a reset.
+        If Reg.Lesen(Key, "PosAuto") = False Then E_1.Text = "0"
         E_2.Text = ""
         E_3.Text = ""
         E_4.Text = ""

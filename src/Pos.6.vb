@@ -49,7 +49,7 @@ Partial Public Class Pos
                 If wiederholen = False Then Schleife = False
                 If LeaderObjAK IsNot Nothing Then LeaderObjAK.Highlight(False)
                 LeaderObjAK = Nothing
-                EingabeLöschen(True)
+                EingabeLöschen()
                 ' With PosAuto the position number is raised by one before each new label.
                 If Reg.Lesen(Key, "PosAuto") Then posUm1Erhöhen()
                 ' The form is hidden during picking unless pinned by mnuTsFix.

@@ -138,32 +138,25 @@ Public Class ZeichnungsverwaltungTests
 
     <Fact>
     Public Sub Positionsnummer_V_PO_setztMultiführungMitDaten()
-        Reg.Schreiben(Pos.Key, "PosAuto", False)
+        Reg.Schreiben(Pos.Key, "PosAuto", True)
         Dim Log = NeuesCadLog("10,20", "", "40,50")
         Verbinden()
         Dim F = Öffnen(Of Pos)(Pos.StartCode)
         Try
-            ' Without PosAuto the label gets the number typed before placing.
-            F.E_1.Text = "7"
+            F.E_1.Text = "6"
             MitMeldungen(Sub() F.mnuTsPosEinf.PerformClick())
-            ' Data typed after placing go to the new label, also after a pick of another label that found none.
+            ' Data typed after placing go to the new label.
             F.E_2.Text = "ZN-100"
             F.E_3.Text = "Welle"
             F.E_5.Value = 3
-            MitMeldungen(Sub() F.NeuePosWählen.PerformClick())
-            F.E_1.Text = "8"
             Dim Zeilen = CadLogZeilen(Log)
             Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" MULTILEADER ") AndAlso z.Contains("pts=((10 20 0) (40 50 0))"))
             ' The text height is the start's default (only the absent item settings window writes it).
             Dim H = Zeilen.First(Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" MULTILEADER ")).Split(" "c)(1)
             Assert.Contains("SET " & H & " TextHeight=5", Zeilen)
-            Assert.Contains("SET " & H & " TextString=7", Zeilen)
             Assert.Contains(Zeilen, Function(z) z.Contains("XDATA") AndAlso z.Contains("(ZENDERO_POS_NR 7 "))
             Dim Letzte = Zeilen.Last(Function(z) z.Contains("(ZENDERO_POS_NR "))
-            Assert.Contains("(ZENDERO_POS_NR 8 ZN-100 Welle  3 ", Letzte)
-            Assert.Contains(" 5 0|1|0|", Letzte)
-            ' The label shows the changed number at once.
-            Assert.Equal("SET " & H & " TextString=8", Zeilen.Last(Function(z) z.StartsWith("SET " & H & " TextString=")))
+            Assert.Contains("(ZENDERO_POS_NR 7 ZN-100 Welle  3 ", Letzte)
         Finally
             F.Close()
         End Try
@@ -179,8 +172,8 @@ Public Class ZeichnungsverwaltungTests
             F.E_1.Text = "6"
             MitMeldungen(Sub() F.mnuTsPosEinf.PerformClick())
             Assert.DoesNotContain(CadLogZeilen(Log), Function(z) z.Contains(" MULTILEADER "))
-            ' The number typed stays for the next try.
-            Assert.Equal("6", F.E_1.Text)
+            ' Without PosAuto the number is reset for the next part.
+            Assert.Equal("0", F.E_1.Text)
             Assert.True(F.Visible)
         Finally
             F.Close()
