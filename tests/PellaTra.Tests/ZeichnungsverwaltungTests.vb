@@ -145,10 +145,12 @@ Public Class ZeichnungsverwaltungTests
         Try
             F.E_1.Text = "6"
             MitMeldungen(Sub() F.mnuTsPosEinf.PerformClick())
-            ' Data typed after placing go to the new label.
+            ' Data typed after placing go to the new label, also after a pick of another label that found none.
             F.E_2.Text = "ZN-100"
             F.E_3.Text = "Welle"
             F.E_5.Value = 3
+            MitMeldungen(Sub() F.NeuePosWählen.PerformClick())
+            F.E_1.Text = "8"
             Dim Zeilen = CadLogZeilen(Log)
             Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" MULTILEADER ") AndAlso z.Contains("pts=((10 20 0) (40 50 0))"))
             ' The text height is the start's default (only the absent item settings window writes it).
@@ -156,7 +158,10 @@ Public Class ZeichnungsverwaltungTests
             Assert.Contains("SET " & H & " TextHeight=5", Zeilen)
             Assert.Contains(Zeilen, Function(z) z.Contains("XDATA") AndAlso z.Contains("(ZENDERO_POS_NR 7 "))
             Dim Letzte = Zeilen.Last(Function(z) z.Contains("(ZENDERO_POS_NR "))
-            Assert.Contains("(ZENDERO_POS_NR 7 ZN-100 Welle  3 ", Letzte)
+            Assert.Contains("(ZENDERO_POS_NR 8 ZN-100 Welle  3 ", Letzte)
+            Assert.Contains(" 5 0|1|0|", Letzte)
+            ' The label shows the changed number at once.
+            Assert.Equal("SET " & H & " TextString=8", Zeilen.Last(Function(z) z.StartsWith("SET " & H & " TextString=")))
         Finally
             F.Close()
         End Try
