@@ -36,13 +36,30 @@ Partial Module Fu
 
     ''' <summary>
     ''' Stellt Lage und Größe eines Dialoges aus seinem Registry-Abschnitt her: L, T, Wmin/Hmin
-    ''' (kompakt) oder Wmax/Hmax (erweitert, TsErw), dazu die Splitter SC2 bis SC5 aus den Werten
-    ''' gleichen Namens. Art ist die FormBorderStyle des Dialoges; TsFix hält ihn im Vordergrund.
+    ''' (kompakt) oder Wmax/Hmax (erweitert, TsErw) in den Maßen des Designers; jeder Splitter behält
+    ''' seine Lage, SC2 bis SC5 nehmen die Werte gleichen Namens. Art ist die FormBorderStyle des
+    ''' Dialoges; TsFix hält ihn im Vordergrund.
     ''' </summary>
     Public Sub FensterAnpassen(ByVal F As Form, ByVal Key As String, ByVal Art As Short, ByVal StartCode As String,
                                Optional ByVal SC2 As SplitContainer = Nothing, Optional ByVal SC3 As SplitContainer = Nothing,
                                Optional ByVal SC4 As SplitContainer = Nothing, Optional ByVal SC5 As SplitContainer = Nothing)
         Dim W, H As Integer
+        DesignerMaße(F)
+        ' Die Splitter behalten ihre Lage aus dem Designer (oder vom letzten Aufruf) und werden nach der
+        ' Fenstergröße wieder gesetzt; ein Splitter mit fester Panel2 rückte im schmaleren Fenster sonst
+        ' an den Rand. Solange das Fenster verborgen ist, rechnet Mono dessen Lage mit der Breite 0 für
+        ' Panel2, daher gilt dort die Größe der Panel2 selbst (Bounds).
+        Dim Splitter As List(Of SplitContainer) = ElementListe(Of SplitContainer)(F)
+        Dim Abstände As New List(Of Integer)
+        For Each SC As SplitContainer In Splitter
+            If SC.FixedPanel <> FixedPanel.Panel2 Then
+                Abstände.Add(SC.SplitterDistance)
+            ElseIf SC.Orientation = Orientation.Vertical Then
+                Abstände.Add(SC.Width - SC.SplitterWidth - SC.Panel2.Bounds.Width)
+            Else
+                Abstände.Add(SC.Height - SC.SplitterWidth - SC.Panel2.Bounds.Height)
+            End If
+        Next
         F.FormBorderStyle = CType(Art, FormBorderStyle)
         F.StartPosition = FormStartPosition.Manual
         F.Left = CInt(RegWert(Key, "L", 0))
@@ -57,15 +74,15 @@ Partial Module Fu
         If W > 0 Then F.Width = W
         If H > 0 Then F.Height = H
         F.TopMost = CBool(RegWert(Key, "TsFix", False))
-        For Each SC As SplitContainer In New SplitContainer() {SC2, SC3, SC4, SC5}
-            If SC IsNot Nothing Then
-                Dim d As Integer = CInt(RegWert(Key, SC.Name, SC.SplitterDistance))
-                Try
-                    If d > 0 Then SC.SplitterDistance = d
-                Catch ex As Exception
-                    ' Ein gespeicherter Wert außerhalb des Platzes bleibt unbeachtet.
-                End Try
-            End If
+        For i As Integer = 0 To Splitter.Count - 1
+            Dim SC As SplitContainer = Splitter(i)
+            Dim d As Integer = Abstände(i)
+            If Array.IndexOf(New SplitContainer() {SC2, SC3, SC4, SC5}, SC) >= 0 Then d = CInt(RegWert(Key, SC.Name, d))
+            Try
+                If d > 0 AndAlso d <> SC.SplitterDistance Then SC.SplitterDistance = d
+            Catch ex As Exception
+                ' Ein gespeicherter Wert außerhalb des Platzes bleibt unbeachtet.
+            End Try
         Next
         ' Ein Fenster außerhalb aller Bildschirme kommt auf den Hauptbildschirm zurück.
         Dim sichtbar As Boolean = False
@@ -74,6 +91,24 @@ Partial Module Fu
         Next
         If Not sichtbar Then F.Location = Screen.PrimaryScreen.WorkingArea.Location
         F.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' Gibt dem Dialog die Maße seines Designers zurück, in denen auch die Größen aus der Registry und
+    ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
+    ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
+    ''' nicht. Die Vergrößerung wird einmal zurückgenommen.
+    ''' </summary>
+    Public Sub DesignerMaße(ByVal F As Form)
+        If F.AutoScaleMode = AutoScaleMode.Font AndAlso Not F.AutoScaleDimensions.IsEmpty AndAlso F.AutoScaleDimensions <> New SizeF(6, 13) Then
+            F.Scale(New SizeF(6 / F.AutoScaleDimensions.Width, 13 / F.AutoScaleDimensions.Height))
+            F.AutoScaleMode = AutoScaleMode.None
+        End If
+        ' Mono dockt das Textfeld eines NumericUpDown vor dessen Pfeilen an, so dass diese die rechten
+        ' Ziffern verdecken (aus 20 wurde "2"); nach vorn gebracht, füllt es nur den Platz daneben.
+        For Each N As NumericUpDown In ElementListe(Of NumericUpDown)(F)
+            N.Controls.OfType(Of TextBox)().First().BringToFront()
+        Next
     End Sub
 
     ''' <summary>
@@ -124,16 +159,16 @@ Partial Module Fu
             Reg.Schreiben(Key, "Wmax", F.Width + i)
             Reg.Schreiben(Key, "Hmin", F.Height)
         End If
-        For Each SC As SplitContainer In SplitContainerListe(F)
+        For Each SC As SplitContainer In ElementListe(Of SplitContainer)(F)
             Reg.Schreiben(Key, SC.Name, SC.SplitterDistance)
         Next
     End Sub
 
-    Private Function SplitContainerListe(ByVal C As Control) As List(Of SplitContainer)
-        Dim l As New List(Of SplitContainer)
+    Private Function ElementListe(Of T As Control)(ByVal C As Control) As List(Of T)
+        Dim l As New List(Of T)
         For Each u As Control In C.Controls
-            If TypeOf u Is SplitContainer Then l.Add(CType(u, SplitContainer))
-            l.AddRange(SplitContainerListe(u))
+            If TypeOf u Is T Then l.Add(CType(u, T))
+            l.AddRange(ElementListe(Of T)(u))
         Next
         Return l
     End Function

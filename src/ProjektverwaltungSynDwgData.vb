@@ -100,6 +100,7 @@ Public Class ProjektverwaltungSynDwgData
         DataText.Visible = False
         DataVor.Visible = False
         SC1.Panel2Collapsed = True
+        Fu.DesignerMaße(Me)     ' FB gilt in den Maßen des Designers
         Me.Width = FB
         Erweitern.BackgroundImage = My.Resources.mnuTsErw0
         aktuall = True

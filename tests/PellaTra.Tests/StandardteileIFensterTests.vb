@@ -1,5 +1,6 @@
-' Standard parts I: the dialogs' layout comes from their .resx; under Mono every control of the
-' left panel (size and length lists, check boxes, thread-type buttons, insert options) must lie inside it.
+' Every dialog of the palette at its opening size, in the 2D and the 3D variant: under Mono every control of
+' its left panel (of the whole window if it has none) that starts inside the window can be seen and clicked,
+' no field or button is covered by a control in front of it, and a number field's digits lie beside its arrows.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -8,22 +9,59 @@ Public Class StandardteileIFensterTests
         Programmstart.Init()
         Sp.AktuelleSpracheEinlesen()
         NeuesCadLog()
-        For Each Code In {"M_SC", "M_MU", "M_SSI", "M_SA", "M_SS", "M_GS", "M_SR"}
-            Fu.StarteBefehl("", Code, "")
-            Application.DoEvents()
-            Dim F As Form = Application.OpenForms.Cast(Of Form)().Last()
-            Dim Links As Control = CType(F.Controls.Find("SC1", False)(0), SplitContainer).Panel1
-            Dim Prüfen As Action(Of Control) = Nothing
-            Prüfen = Sub(Behälter)
-                         For Each C As Control In Behälter.Controls
-                             Assert.True(Behälter.ClientRectangle.Contains(C.Bounds), Code & " " & C.Name & " " & C.Bounds.ToString & " in " & Behälter.ClientSize.ToString)
-                             If TypeOf C Is Panel Then Prüfen(C)
-                         Next
-                     End Sub
-            Prüfen(Links)
-            F.Close()
-            Application.DoEvents()
-        Next
+        Dim Fehler As New List(Of String)
+        Dim Prüfen As Action(Of Form, String) =
+            Sub(F, Code)
+                Dim SC1 = F.Controls.Find("SC1", False).OfType(Of SplitContainer)().FirstOrDefault()
+                Dim Innen As Action(Of Control) = Nothing
+                Innen = Sub(Behälter)
+                            Dim Rand = F.RectangleToClient(Behälter.RectangleToScreen(Behälter.ClientRectangle))
+                            Dim Vorn As New List(Of Control)
+                            For Each C As Control In Behälter.Controls
+                                If Not C.Visible Then Continue For
+                                Dim Ort = Code & " " & F.Name & "." & C.Name & "(" & C.GetType.Name & ") " & C.Bounds.ToString
+                                ' What starts inside the window shows half of it, or 40 x 10 px; the opening size may cut off the rest.
+                                Dim ImFenster = F.RectangleToClient(Behälter.RectangleToScreen(C.Bounds))
+                                Dim Sicht = Drawing.Rectangle.Intersect(Drawing.Rectangle.Intersect(ImFenster, Rand), F.ClientRectangle)
+                                If F.ClientRectangle.Contains(ImFenster.Location) AndAlso (Sicht.Width < Math.Min(C.Width / 2, 40) OrElse Sicht.Height < Math.Min(C.Height / 2, 10)) Then Fehler.Add(Ort & " nicht sichtbar in " & Behälter.ClientSize.ToString)
+                                Dim Feld = TypeOf C Is TextBoxBase OrElse TypeOf C Is UpDownBase OrElse TypeOf C Is ListControl OrElse TypeOf C Is DataGridView OrElse
+                                           TypeOf C Is TreeView OrElse (TypeOf C Is ButtonBase AndAlso Not TypeOf C Is CheckBox AndAlso Not TypeOf C Is RadioButton)
+                                If Feld AndAlso Vorn.Any(Function(V) V.Bounds.IntersectsWith(C.Bounds)) Then Fehler.Add(Ort & " verdeckt")
+                                Vorn.Add(C)
+                                If TypeOf C Is Panel OrElse TypeOf C Is GroupBox OrElse TypeOf C Is SplitContainer OrElse TypeOf C Is UpDownBase Then Innen(C)
+                            Next
+                        End Sub
+                Innen(If(SC1 Is Nothing, CType(F, Control), SC1.Panel1))
+            End Sub
+        ' Messages while a dialog loads (no printer, demo) are answered, modal dialogs checked and closed.
+        Dim Uhr As New Timer With {.Interval = 100}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each M In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
+                                     If M.GetType.Name <> "MessageBoxForm" Then Prüfen(M, "modal")
+                                     M.Close()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Try
+            For Each Variante As Short In {0, 1}
+                Programm.ProgArtWahl = Variante
+                For Each Code In {"Z_BO", "3_BO", "Z_GE", "3_GE", "3_GZ", "Z_NU", "3_NT", "Z_SE", "3_SE", "Z_EI", "3_EI", "Z_SR", "S_FS", "3_FS",
+                                  "S_RA", "3_RA", "S_ZB", "3_ZB", "3_GC", "3_BB", "A_RA", "A_FA", "A_PO", "S_TE", "S_KS", "B_TB", "B_TO", "B_TL",
+                                  "M_SC", "M_MU", "M_SSI", "M_SA", "M_SS", "M_GS", "M_SR", "M_FE", "M_KU", "M_ZA", "V_NE", "V_RA", "V_AN", "V_PO",
+                                  "V_PS", "V_ST", "V_OE", "V_DE", "P_TE", "P_ER", "P_SV", "P_BL", "P_DE", "O_LA", "O_LS", "O_RE", "O_ED"}
+                    Fu.StarteBefehl("", Code, "")
+                    Application.DoEvents()
+                    For Each F In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not TypeOf x Is Übersicht).ToList()
+                        Prüfen(F, Code)
+                        F.Close()
+                        Application.DoEvents()
+                    Next
+                Next
+            Next
+        Finally
+            Uhr.Dispose()
+        End Try
+        Assert.True(Fehler.Count = 0, String.Join(vbLf, Fehler))
     End Sub
 
 End Class
