@@ -122,6 +122,12 @@ Partial Module Fu
             If F.WindowState = FormWindowState.Minimized Then F.WindowState = FormWindowState.Normal
             F.Activate()
         Else
+            ' Windows nimmt dem gesperrten Dialog sofort den Fokus und übernimmt dabei eine getippte Zahl
+            ' (ValueChanged schreibt sie in die Registry, bevor der Befehl sie liest); Mono tut das erst
+            ' später. Das Lesen von Value übernimmt sie hier.
+            For Each N As NumericUpDown In ElementListe(Of NumericUpDown)(F)
+                Dim Übernommen As Decimal = N.Value
+            Next
             F.Enabled = False
             ' Ein modaler Dialog würde beim Ausblenden geschlossen, er bleibt nur gesperrt.
             If Not F.Modal Then F.Visible = False

@@ -65,15 +65,17 @@ Public Class ZeichnungsmerkmaleTests
     End Sub
 
     <Fact>
-    Public Sub Nuten_ÜbernimmtTabellenzeileUndZeichnet()
+    Public Sub Nuten_ÜbernimmtTabellenzeileUndGetippteTiefe()
         Dim Log = Vorbereiten("50,200")
         Reg.Schreiben(Nuten.Key, "L3Pos", 0)
         Reg.Schreiben(Nuten.Key, "L1Pos_0", 2) ' DIN 6885-1, d 10 - 12: b 4, t1 2,5
         Reg.Schreiben(Nuten.Key, "L2Pos_0", 7) ' Länge 20
         Dim F = Öffnen(Of Nuten)("Z_NU")
         F.DatenKopieren.PerformClick()
+        ' The depth typed over the row's t1 and not confirmed is drawn, as the field shows it.
+        F.Eingabe_2.Controls.OfType(Of TextBox)().First().Text = "3"
         Dim Zeilen = OkUndLog(F, Log)
-        Assert.True(Hat(Zeilen, "LWPOLYLINE", "pts=((0 0 0) (0 -2.5 0) (20 -2.5 0) (20 0 0))"))
+        Assert.True(Hat(Zeilen, "LWPOLYLINE", "pts=((0 0 0) (0 -3 0) (20 -3 0) (20 0 0))"))
         Assert.True(Hat(Zeilen, "INSERT", "ZENDERO_NUT_", "(50 200 0)"))
     End Sub
 
