@@ -109,6 +109,11 @@ Partial Module Fu
         For Each N As NumericUpDown In ElementListe(Of NumericUpDown)(F)
             N.Controls.OfType(Of TextBox)().First().BringToFront()
         Next
+        ' Windows öffnet die Liste einer ComboBox mindestens so breit wie das Feld, Mono genau so breit
+        ' wie DropDownWidth (Zahnrad 25, Ansicht 1): die Einträge waren abgeschnitten.
+        For Each C As ComboBox In ElementListe(Of ComboBox)(F)
+            If C.DropDownWidth < C.Width Then C.DropDownWidth = C.Width
+        Next
     End Sub
 
     ''' <summary>

@@ -1,6 +1,7 @@
 ' Every dialog of the palette at its opening size, in the 2D and the 3D variant: under Mono every control of
 ' its left panel (of the whole window if it has none) that starts inside the window can be seen and clicked,
-' no field or button is covered by a control in front of it, and a number field's digits lie beside its arrows.
+' no field or button is covered by a control in front of it, a number field's digits lie beside its arrows
+' and a list opens at least as wide as its box.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -27,6 +28,7 @@ Public Class StandardteileIFensterTests
                                 Dim Feld = TypeOf C Is TextBoxBase OrElse TypeOf C Is UpDownBase OrElse TypeOf C Is ListControl OrElse TypeOf C Is DataGridView OrElse
                                            TypeOf C Is TreeView OrElse (TypeOf C Is ButtonBase AndAlso Not TypeOf C Is CheckBox AndAlso Not TypeOf C Is RadioButton)
                                 If Feld AndAlso Vorn.Any(Function(V) V.Bounds.IntersectsWith(C.Bounds)) Then Fehler.Add(Ort & " verdeckt")
+                                If TypeOf C Is ComboBox AndAlso CType(C, ComboBox).DropDownWidth < C.Width Then Fehler.Add(Ort & " Liste schmaler als das Feld")
                                 Vorn.Add(C)
                                 If TypeOf C Is Panel OrElse TypeOf C Is GroupBox OrElse TypeOf C Is SplitContainer OrElse TypeOf C Is UpDownBase Then Innen(C)
                             Next
