@@ -114,6 +114,33 @@ Partial Module Fu
         For Each C As ComboBox In ElementListe(Of ComboBox)(F)
             If C.DropDownWidth < C.Width Then C.DropDownWidth = C.Width
         Next
+        ' Mono lässt den Text einer Tabellenzeile weg, die niedriger ist als ihre Schrift samt Rand,
+        ' Windows zeigt ihn: die Rahmenlisten (Zeilen 15 Punkte hoch) blieben leer. Solche Zeilen
+        ' werden so hoch wie nötig; Trennzeilen von 1 Punkt bleiben.
+        For Each G As DataGridView In ElementListe(Of DataGridView)(F)
+            For Each R As DataGridViewRow In G.Rows
+                ZeileHochGenug(R)
+            Next
+            RemoveHandler G.RowsAdded, AddressOf ZeilenHinzugefügt
+            AddHandler G.RowsAdded, AddressOf ZeilenHinzugefügt
+            RemoveHandler G.RowHeightChanged, AddressOf ZeilenhöheGeändert
+            AddHandler G.RowHeightChanged, AddressOf ZeilenhöheGeändert
+        Next
+    End Sub
+
+    Private Sub ZeileHochGenug(ByVal R As DataGridViewRow)
+        Dim Nötig As Integer = R.DataGridView.Font.Height + 5
+        If R.Height > 1 AndAlso R.Height < Nötig Then R.Height = Nötig
+    End Sub
+
+    Private Sub ZeilenHinzugefügt(ByVal sender As Object, ByVal e As DataGridViewRowsAddedEventArgs)
+        For i As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
+            ZeileHochGenug(CType(sender, DataGridView).Rows(i))
+        Next
+    End Sub
+
+    Private Sub ZeilenhöheGeändert(ByVal sender As Object, ByVal e As DataGridViewRowEventArgs)
+        ZeileHochGenug(e.Row)
     End Sub
 
     ''' <summary>

@@ -1,7 +1,7 @@
 ' Every dialog of the palette at its opening size, in the 2D and the 3D variant: under Mono every control of
 ' its left panel (of the whole window if it has none) that starts inside the window can be seen and clicked,
-' no field or button is covered by a control in front of it, a number field's digits lie beside its arrows
-' and a list opens at least as wide as its box.
+' no field or button is covered by a control in front of it, a number field's digits lie beside its arrows,
+' a list opens at least as wide as its box and a table's rows are high enough for Mono to draw their text.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -29,6 +29,7 @@ Public Class StandardteileIFensterTests
                                            TypeOf C Is TreeView OrElse (TypeOf C Is ButtonBase AndAlso Not TypeOf C Is CheckBox AndAlso Not TypeOf C Is RadioButton)
                                 If Feld AndAlso Vorn.Any(Function(V) V.Bounds.IntersectsWith(C.Bounds)) Then Fehler.Add(Ort & " verdeckt")
                                 If TypeOf C Is ComboBox AndAlso CType(C, ComboBox).DropDownWidth < C.Width Then Fehler.Add(Ort & " Liste schmaler als das Feld")
+                                If TypeOf C Is DataGridView AndAlso CType(C, DataGridView).Rows.Cast(Of DataGridViewRow).Any(Function(R) R.Height > 1 AndAlso R.Height < C.Font.Height + 5) Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
                                 Vorn.Add(C)
                                 If TypeOf C Is Panel OrElse TypeOf C Is GroupBox OrElse TypeOf C Is SplitContainer OrElse TypeOf C Is UpDownBase Then Innen(C)
                             Next
