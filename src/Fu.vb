@@ -126,6 +126,25 @@ Partial Module Fu
             RemoveHandler G.RowHeightChanged, AddressOf ZeilenhöheGeändert
             AddHandler G.RowHeightChanged, AddressOf ZeilenhöheGeändert
         Next
+        ' Mono legt die rechts ausgerichteten Knöpfe einer Werkzeugleiste an ihren Rand, auch wenn dort
+        ' der Überlaufpfeil steht: in der Layerverwaltung lag Schließen unter dem Pfeil, und ein Klick
+        ' auf den Pfeil schloss das Fenster. Die Leiste hält den Platz des Pfeils frei, solange er steht.
+        For Each T As ToolStrip In ElementListe(Of ToolStrip)(F)
+            RemoveHandler T.LayoutCompleted, AddressOf ÜberlaufpfeilFreihalten
+            AddHandler T.LayoutCompleted, AddressOf ÜberlaufpfeilFreihalten
+            ÜberlaufpfeilFreihalten(T, EventArgs.Empty)
+        Next
+    End Sub
+
+    Private Sub ÜberlaufpfeilFreihalten(ByVal sender As Object, ByVal e As EventArgs)
+        Dim T As ToolStrip = CType(sender, ToolStrip)
+        Dim Pfeil As Integer = T.OverflowButton.Width
+        If Not T.Items.Cast(Of ToolStripItem)().Any(Function(K) K.Alignment = ToolStripItemAlignment.Right) Then Exit Sub
+        If T.OverflowButton.Visible AndAlso T.Padding.Right < Pfeil Then
+            T.Padding = New Padding(T.Padding.Left, T.Padding.Top, T.Padding.Right + Pfeil, T.Padding.Bottom)
+        ElseIf Not T.OverflowButton.Visible AndAlso T.Padding.Right >= Pfeil Then
+            T.Padding = New Padding(T.Padding.Left, T.Padding.Top, T.Padding.Right - Pfeil, T.Padding.Bottom)
+        End If
     End Sub
 
     Private Sub ZeileHochGenug(ByVal R As DataGridViewRow)

@@ -1,7 +1,8 @@
 ' Every dialog of the palette at its opening size, in the 2D and the 3D variant: under Mono every control of
 ' its left panel (of the whole window if it has none) that starts inside the window can be seen and clicked,
 ' no field or button is covered by a control in front of it, a number field's digits lie beside its arrows,
-' a list opens at least as wide as its box and a table's rows are high enough for Mono to draw their text.
+' a list opens at least as wide as its box, a table's rows are high enough for Mono to draw their text and
+' no button of a window's tool strip lies under its overflow arrow.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -35,6 +36,9 @@ Public Class StandardteileIFensterTests
                             Next
                         End Sub
                 Innen(If(SC1 Is Nothing, CType(F, Control), SC1.Panel1))
+                For Each T In F.Controls.OfType(Of ToolStrip)().Where(Function(x) x.OverflowButton.Visible)
+                    If T.Items.Cast(Of ToolStripItem).Any(Function(K) K.Placement = ToolStripItemPlacement.Main AndAlso K.Available AndAlso K.Bounds.IntersectsWith(T.OverflowButton.Bounds)) Then Fehler.Add(Code & " " & F.Name & "." & T.Name & " Knopf unter dem Überlaufpfeil")
+                Next
             End Sub
         ' Messages while a dialog loads (no printer, demo) are answered, modal dialogs checked and closed.
         Dim Uhr As New Timer With {.Interval = 100}
