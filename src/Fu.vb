@@ -116,7 +116,7 @@ Partial Module Fu
         Next
         ' Mono lässt den Text einer Tabellenzeile weg, die niedriger ist als ihre Schrift samt Rand,
         ' Windows zeigt ihn: die Rahmenlisten (Zeilen 15 Punkte hoch) blieben leer. Solche Zeilen
-        ' werden so hoch wie nötig; Trennzeilen von 1 Punkt bleiben.
+        ' werden so hoch wie nötig; Trennzeilen (auf ihre Mindesthöhe gesetzt) bleiben.
         For Each G As DataGridView In ElementListe(Of DataGridView)(F)
             For Each R As DataGridViewRow In G.Rows
                 ZeileHochGenug(R)
@@ -149,7 +149,7 @@ Partial Module Fu
 
     Private Sub ZeileHochGenug(ByVal R As DataGridViewRow)
         Dim Nötig As Integer = R.DataGridView.Font.Height + 5
-        If R.Height > 1 AndAlso R.Height < Nötig Then R.Height = Nötig
+        If R.Height > R.MinimumHeight AndAlso R.Height < Nötig Then R.Height = Nötig
     End Sub
 
     Private Sub ZeilenHinzugefügt(ByVal sender As Object, ByVal e As DataGridViewRowsAddedEventArgs)

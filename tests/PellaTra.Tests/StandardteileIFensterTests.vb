@@ -30,7 +30,7 @@ Public Class StandardteileIFensterTests
                                            TypeOf C Is TreeView OrElse (TypeOf C Is ButtonBase AndAlso Not TypeOf C Is CheckBox AndAlso Not TypeOf C Is RadioButton)
                                 If Feld AndAlso Vorn.Any(Function(V) V.Bounds.IntersectsWith(C.Bounds)) Then Fehler.Add(Ort & " verdeckt")
                                 If TypeOf C Is ComboBox AndAlso CType(C, ComboBox).DropDownWidth < C.Width Then Fehler.Add(Ort & " Liste schmaler als das Feld")
-                                If TypeOf C Is DataGridView AndAlso CType(C, DataGridView).Rows.Cast(Of DataGridViewRow).Any(Function(R) R.Height > 1 AndAlso R.Height < C.Font.Height + 5) Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
+                                If TypeOf C Is DataGridView AndAlso CType(C, DataGridView).Rows.Cast(Of DataGridViewRow).Any(Function(R) R.Height > R.MinimumHeight AndAlso R.Height < C.Font.Height + 5) Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
                                 Vorn.Add(C)
                                 If TypeOf C Is Panel OrElse TypeOf C Is GroupBox OrElse TypeOf C Is SplitContainer OrElse TypeOf C Is UpDownBase Then Innen(C)
                             Next
