@@ -49,8 +49,9 @@ Public Class StandardteileIFensterTests
                                  Next
                              End Sub
         Uhr.Start()
+        Dim Vorher = Programm.ProgArtWahl
         Try
-            For Each Variante As Short In {0, 1}
+            For Each Variante As Short In {0, 2}
                 Programm.ProgArtWahl = Variante
                 For Each Code In {"Z_BO", "3_BO", "Z_GE", "3_GE", "3_GZ", "Z_NU", "3_NT", "Z_SE", "3_SE", "Z_EI", "3_EI", "Z_SR", "S_FS", "3_FS",
                                   "S_RA", "3_RA", "S_ZB", "3_ZB", "3_GC", "3_BB", "A_RA", "A_FA", "A_PO", "S_TE", "S_KS", "B_TB", "B_TO", "B_TL",
@@ -66,6 +67,7 @@ Public Class StandardteileIFensterTests
                 Next
             Next
         Finally
+            Programm.ProgArtWahl = Vorher
             Uhr.Dispose()
         End Try
         Assert.True(Fehler.Count = 0, String.Join(vbLf, Fehler))
