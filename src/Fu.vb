@@ -97,7 +97,8 @@ Partial Module Fu
     ''' Gibt dem Dialog die Maße seines Designers zurück, in denen auch die Größen aus der Registry und
     ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
     ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
-    ''' nicht. Die Vergrößerung wird einmal zurückgenommen.
+    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Zahlenfelder, Listen, Tabellen
+    ''' und Werkzeugleisten so, wie Windows es tut.
     ''' </summary>
     Public Sub DesignerMaße(ByVal F As Form)
         If F.AutoScaleMode = AutoScaleMode.Font AndAlso Not F.AutoScaleDimensions.IsEmpty AndAlso F.AutoScaleDimensions <> New SizeF(6, 13) Then

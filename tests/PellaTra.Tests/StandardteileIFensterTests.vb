@@ -40,12 +40,14 @@ Public Class StandardteileIFensterTests
                     If T.Items.Cast(Of ToolStripItem).Any(Function(K) K.Placement = ToolStripItemPlacement.Main AndAlso K.Available AndAlso K.Bounds.IntersectsWith(T.OverflowButton.Bounds)) Then Fehler.Add(Code & " " & F.Name & "." & T.Name & " Knopf unter dem Überlaufpfeil")
                 Next
             End Sub
-        ' Messages while a dialog loads (no printer, demo) are answered, modal dialogs checked and closed.
+        ' Messages while a dialog loads or closes (no printer, demo, save changes?) are answered No, modal
+        ' dialogs checked and closed.
         Dim Uhr As New Timer With {.Interval = 100}
         AddHandler Uhr.Tick, Sub()
                                  For Each M In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal AndAlso x.Visible).ToList()
                                      If M.GetType.Name <> "MessageBoxForm" Then Prüfen(M, "modal")
-                                     M.Close()
+                                     Dim Nein = M.Controls.OfType(Of Button)().FirstOrDefault(Function(b) b.DialogResult = DialogResult.No OrElse b.Text = "No")
+                                     If Nein IsNot Nothing Then Nein.PerformClick() Else M.Close()
                                  Next
                              End Sub
         Uhr.Start()
