@@ -61,9 +61,14 @@ Public Class StandardteileIFensterTests
                                   "V_PS", "V_ST", "V_OE", "V_DE", "P_TE", "P_ER", "P_SV", "P_BL", "P_DE", "O_LA", "O_LS", "O_RE", "O_ED"}
                     Fu.StarteBefehl("", Code, "")
                     Application.DoEvents()
-                    For Each F In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not TypeOf x Is Übersicht).ToList()
-                        Prüfen(F, Code)
-                        F.Close()
+                    ' A dialog that hid itself (the tolerance list in the demo) is freed, so later tests find one.
+                    For Each F In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is Übersicht).ToList()
+                        If F.Visible Then
+                            Prüfen(F, Code)
+                            F.Close()
+                        Else
+                            F.Dispose()
+                        End If
                         Application.DoEvents()
                     Next
                 Next
