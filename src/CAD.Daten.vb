@@ -5,8 +5,12 @@ Imports BricscadDb
 ''' </summary>
 Partial Module CAD
 
-    ''' <summary>Hängt die Werte unter dem Anwendungsnamen an (Text 1000, Ganzzahl/Wahrheitswert 1070, Zahl 1040).</summary>
+    ''' <summary>
+    ''' Hängt die Werte unter dem Anwendungsnamen an (Text 1000, Ganzzahl/Wahrheitswert 1070, Zahl 1040);
+    ''' ohne Element (Nothing, wie Wälzlager es für die Kreise des Schnitts gibt) bleibt es dabei.
+    ''' </summary>
     Private Sub XDatenSchreiben(Objekt As Object, Anwendung As String, ParamArray Werte As Object())
+        If Objekt Is Nothing Then Exit Sub
         Dim Typen(Werte.Length) As Short, Daten(Werte.Length) As Object
         Typen(0) = 1001 : Daten(0) = Anwendung
         For i As Integer = 0 To Werte.Length - 1

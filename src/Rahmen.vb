@@ -651,8 +651,8 @@ Friend Class Rahmen
         L2.Rows.Clear()
         zeile = CShort(L2.Rows.Add)
         L2.Rows(zeile).Height = ZeilenHöhe
-        ' This list is sorted by L2_DNA, where the empty string of row 0 sorts first; this text
-        ' does not affect the order.
+        ' Placeholder meant to sort first in the ascending sort, as in L1 (Mono sorts the empty
+        ' L2_DNA of this row last); it is replaced by Sp.Ra(9) afterwards.
         L2.Rows(zeile).Cells("L2_BEZ").Value = "AAAAAAAAAAAAAAAAA"
         L2.Rows(zeile).Cells("L2_DNA").Value = ""
         L2.Rows(zeile).Cells("L2_DPF").Value = ""
@@ -670,7 +670,7 @@ Friend Class Rahmen
             L2.Rows(zeile).Cells("L2_DNA").Value = dna
             L2.Rows(zeile).Cells("L2_DPF").Value = dpf
         Next
-        L2.Sort(L2.Columns("L2_DNA"), System.ComponentModel.ListSortDirection.Ascending)
+        L2.Sort(L2.Columns("L2_BEZ"), System.ComponentModel.ListSortDirection.Ascending)
         L2.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.AllCells
         L2.Rows.Item(0).Cells("L2_BEZ").Value = Sp.Ra(9)
         L2.Rows.Item(0).Cells("L2_BEZ").Style.Font = b

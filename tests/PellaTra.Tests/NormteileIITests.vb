@@ -42,14 +42,18 @@ Public Class NormteileIITests
 
     <Fact>
     Public Sub Wälzlager_RillenkugellagerWirdGezeichnet()
-        Dim Log = NeuesCadLog()
-        Reg.Schreiben("Lager", "Wahl", "0♪ISO15|1|4♪ISO104|1|1♪ISO335|1|1♪ISO2795J|1|1♪ISO2795V|1|1")
-        Reg.Schreiben("Lager", "FilterEin", 0)
-        Dim F = Öffnen(Of Wälzlager)(Wälzlager.StartCode)
-        Assert.Equal("6204", F.L1.Text)
-        F.mnuTsOK.PerformClick()
-        Dim Z = CadLogZeilen(Log)
-        Assert.Contains(Z, Function(l) l.Contains("OBVAZA|000015"))
+        ' View 1 the front view, view 3 the section (its two circles carry no part data).
+        For Each Ansicht In {"1", "3"}
+            Dim Log = NeuesCadLog()
+            Reg.Schreiben("Lager", "Wahl", "0♪ISO15|" & Ansicht & "|4♪ISO104|1|1♪ISO335|1|1♪ISO2795J|1|1♪ISO2795V|1|1")
+            Reg.Schreiben("Lager", "FilterEin", 0)
+            Dim F = Öffnen(Of Wälzlager)(Wälzlager.StartCode)
+            Assert.Equal("6204", F.L1.Text)
+            F.mnuTsOK.PerformClick()
+            Dim Z = CadLogZeilen(Log)
+            Assert.Contains(Z, Function(l) l.Contains("OBVAZA|000015"))
+            F.Close()
+        Next
     End Sub
 
     <Fact>

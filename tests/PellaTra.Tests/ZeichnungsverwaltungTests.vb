@@ -283,6 +283,8 @@ Public Class ZeichnungsverwaltungTests
         Verbinden()
         Dim F = RahmenÖffnen()
         Try
+            ' In model space the blocks grow with the drawing's scale (1:2).
+            Definitionen.BCadObj.ActiveDocument.SetVariable("CANNOSCALEVALUE", 0.5)
             Wählen(F.L0, "FOR_A4_H")
             Wählen(F.L0, "FOR_A3_H")
             Wählen(F.L1, "SCHR_DIN")
@@ -290,7 +292,7 @@ Public Class ZeichnungsverwaltungTests
             Dim A4 = Zeilen.First(Function(z) z.StartsWith("ADD ") AndAlso z.Contains("Name=FOR_A4_H")).Split(" "c)(1)
             ' The second frame replaces the first.
             Assert.Contains(Zeilen, Function(z) z.StartsWith("DEL " & A4 & " "))
-            Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" INSERT ") AndAlso z.Contains("Name=FOR_A3_H"))
+            Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" INSERT ") AndAlso z.Contains("Name=FOR_A3_H") AndAlso z.Contains("XScaleFactor=2 "))
             Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" INSERT ") AndAlso z.Contains("Name=SCHR_DIN"))
             Assert.Contains(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" INSERT ") AndAlso z.Contains("Name=SCHRATT"))
             ' The demo marks each inserted block with the maker's hyperlink.
@@ -310,6 +312,8 @@ Public Class ZeichnungsverwaltungTests
             Assert.Equal({Sp.Ra(9), "A4    mit Heftrand", "A3    mit Heftrand"},
                          F.L0.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("L0_BEZ").Value)).ToArray)
             Assert.Equal({"", "FOR_A4_H", "FOR_A3_H"}, F.L0.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("L0_DNA").Value)).ToArray)
+            ' So is row 0 of the logos ("no logo").
+            Assert.Equal({"", "LOGO_PM"}, F.L2.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("L2_DNA").Value)).ToArray)
         Finally
             F.Close()
         End Try
