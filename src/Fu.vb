@@ -98,7 +98,7 @@ Partial Module Fu
     ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
     ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
     ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Zahlenfelder, Listen, Tabellen
-    ''' und Werkzeugleisten so, wie Windows es tut.
+    ''' und Werkzeugleisten so, wie Windows es tut, und die Zahlenfelder übernehmen jede getippte Zahl.
     ''' </summary>
     Public Sub DesignerMaße(ByVal F As Form)
         If F.AutoScaleMode = AutoScaleMode.Font AndAlso Not F.AutoScaleDimensions.IsEmpty AndAlso F.AutoScaleDimensions <> New SizeF(6, 13) Then
@@ -107,8 +107,15 @@ Partial Module Fu
         End If
         ' Mono dockt das Textfeld eines NumericUpDown vor dessen Pfeilen an, so dass diese die rechten
         ' Ziffern verdecken (aus 20 wurde "2"); nach vorn gebracht, füllt es nur den Platz daneben.
+        ' Schreibt Mono den Wert ins Feld, setzt es ChangingText und nimmt es erst mit der nächsten
+        ' Textänderung zurück, Windows gleich danach. Stand der Text schon so da, hielt Mono die nächste
+        ' getippte Änderung für seine eigene und übernahm sie nie (eine Ziffer über der Auswahl ging
+        ' verloren); jede Taste im Feld nimmt ChangingText daher zurück.
         For Each N As NumericUpDown In ElementListe(Of NumericUpDown)(F)
-            N.Controls.OfType(Of TextBox)().First().BringToFront()
+            Dim Feld As TextBox = N.Controls.OfType(Of TextBox)().First()
+            Feld.BringToFront()
+            RemoveHandler Feld.KeyDown, AddressOf TasteImZahlenfeld
+            AddHandler Feld.KeyDown, AddressOf TasteImZahlenfeld
         Next
         ' Windows öffnet die Liste einer ComboBox mindestens so breit wie das Feld, Mono genau so breit
         ' wie DropDownWidth (Zahnrad 25, Ansicht 1): die Einträge waren abgeschnitten.
@@ -135,6 +142,10 @@ Partial Module Fu
             AddHandler T.LayoutCompleted, AddressOf ÜberlaufpfeilFreihalten
             ÜberlaufpfeilFreihalten(T, EventArgs.Empty)
         Next
+    End Sub
+
+    Private Sub TasteImZahlenfeld(ByVal sender As Object, ByVal e As KeyEventArgs)
+        GetType(UpDownBase).GetProperty("ChangingText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(CType(sender, Control).Parent, False)
     End Sub
 
     Private Sub ÜberlaufpfeilFreihalten(ByVal sender As Object, ByVal e As EventArgs)

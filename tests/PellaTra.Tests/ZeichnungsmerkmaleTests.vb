@@ -83,6 +83,21 @@ Public Class ZeichnungsmerkmaleTests
     End Sub
 
     <Fact>
+    Public Sub Nuten_ÜbernimmtEineGetippteZiffer()
+        Dim Log = Vorbereiten("50,200")
+        Reg.Schreiben(Nuten.Key, "Ein_2", 10)
+        Dim F = Öffnen(Of Nuten)("Z_NU")
+        ' One key typed over the depth shown and not confirmed, as Mono gets it: key down, then the character.
+        Dim Feld = F.Eingabe_2.Controls.OfType(Of TextBox)().First()
+        Feld.SelectAll()
+        Dim WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        WndProc.Invoke(Feld, New Object() {Message.Create(Feld.Handle, &H100, New IntPtr(Keys.D4), IntPtr.Zero)}) ' WM_KEYDOWN
+        WndProc.Invoke(Feld, New Object() {Message.Create(Feld.Handle, &H102, New IntPtr(AscW("4"c)), IntPtr.Zero)}) ' WM_CHAR
+        Dim Zeilen = OkUndLog(F, Log)
+        Assert.True(Hat(Zeilen, "LWPOLYLINE", "(0 -4 0)"))
+    End Sub
+
+    <Fact>
     Public Sub Senkungen_ZeichnetSenkungDerGewähltenZeile()
         Dim Log = Vorbereiten("20,300")
         Dim F = Öffnen(Of Senkungen)("Z_SE")
