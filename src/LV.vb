@@ -355,7 +355,7 @@ Friend Class LV
         Call Anhalten(0.5)
         ' The row index equals the layer number, because ListeEinlesen adds rows 0 to 15 in order
         ' and no column is sortable.
-        Layer.Setzen(L.SelectedRows(0).Index)
+        If CAD.Start(False, True) Then Layer.Setzen(L.SelectedRows(0).Index)
     End Sub
 
     Private Sub mnuLreset_Click(sender As Object, e As EventArgs) Handles mnuLreset.Click

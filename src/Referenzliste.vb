@@ -228,6 +228,9 @@ Public Class Referenzliste
     End Sub
 
     Private Sub Referenzliste_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' aktuall is dropped so that the grids emptied while the window is disposed do not write
+        ' the empty lists over the files.
+        aktuall = False
         StarteBefehl(StartCode, "*L", "")
     End Sub
 
@@ -302,11 +305,12 @@ Public Class Referenzliste
         End If
     End Sub
     ''' <summary>
-    ''' This runs without the aktuall check. It covers both the confirmed key delete and the menu
-    ''' delete.
+    ''' This covers both the confirmed key delete and the menu delete. Like the program list it
+    ''' writes only once aktuall is set, so emptying the grid to read the list in Shown does not
+    ''' write the empty list over the file.
     ''' </summary>
     Private Sub KuListeTeile_RowsRemoved(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowsRemovedEventArgs) Handles KuListeTeile.RowsRemoved
-        Call KundenRefListeSchreiben(KuListeTeile)
+        If aktuall Then Call KundenRefListeSchreiben(KuListeTeile)
     End Sub
 
     Private Sub ListeTeileNrKundeT_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles KuListeTeileEin.CheckedChanged

@@ -66,6 +66,22 @@ Public Class OptionenTests
     End Sub
 
     <Fact>
+    Public Sub Layerverwaltung_ErstellenGleichNachDemÖffnen()
+        LayerGrundstellung()
+        Dim Log = NeuesCadLog()
+        Dim F = Öffnen(Of LV)(LV.StartCode)
+        Try
+            ' Nothing has reached the drawing before: Erstellen connects itself.
+            F.L.Rows(3).Selected = True
+            F.mnuLErstellen.PerformClick()
+            Assert.Contains("NEW AcDbLayerTableRecord 03-VERDECKTE_KANTE_00", CadLogZeilen(Log))
+            Assert.Equal("VAR CLAYER=03-VERDECKTE_KANTE_00", CadLogZeilen(Log).Last(Function(x) x.StartsWith("VAR CLAYER")))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Layerseiten_NeueSeiteUndSetzen()
         LayerGrundstellung()
         Dim Log = NeuesCadLog()
@@ -122,6 +138,26 @@ Public Class OptionenTests
             G.ClearSelection() : G.Rows(0).Selected = True
             F.mnuTsOK.PerformClick()
             Assert.Contains(CadLogZeilen(Log), Function(x) x.StartsWith("XDATA " & Linie.Handle) AndAlso x.Contains("4711 M8x20 20.5"))
+        Finally
+            F.Close()
+            Reg.Schreiben("Pfad", "ProgrammDaten", Pfad)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Referenzliste_KundenlisteBleibtBeimÖffnenUndSchließen()
+        Dim Ordner = Path.Combine(Path.GetTempPath(), "pellatra-tests", Guid.NewGuid().ToString("N"))
+        Dim Pfad = Reg.Lesen("Pfad", "ProgrammDaten")
+        Reg.Schreiben("Pfad", "ProgrammDaten", Ordner & "\")
+        Directory.CreateDirectory(Ordner)
+        Dim Datei = Path.Combine(Ordner, "KundenRefListe.txt")
+        File.WriteAllLines(Datei, {"KT-4711" & vbTab & "M8x40"}, System.Text.Encoding.UTF8)
+        Dim F = Öffnen(Of Referenzliste)(Referenzliste.StartCode)
+        Try
+            ' Neither reading the list on opening nor closing the window writes the file anew.
+            Assert.Equal("KT-4711", F.KuListeTeile.Rows(0).Cells("KuTeileNr").Value)
+            F.Close()
+            Assert.StartsWith("KT-4711" & vbTab & "M8x40", File.ReadAllLines(Datei).Single())
         Finally
             F.Close()
             Reg.Schreiben("Pfad", "ProgrammDaten", Pfad)
