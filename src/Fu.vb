@@ -98,7 +98,7 @@ Partial Module Fu
     ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
     ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
     ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Zahlenfelder, Listen, Tabellen
-    ''' und Werkzeugleisten so, wie Windows es tut.
+    ''' und Werkzeugleisten so, wie Windows es tut, und eine Tabelle ohne MultiSelect hält eine Zeile gewählt.
     ''' </summary>
     Public Sub DesignerMaße(ByVal F As Form)
         If F.AutoScaleMode = AutoScaleMode.Font AndAlso Not F.AutoScaleDimensions.IsEmpty AndAlso F.AutoScaleDimensions <> New SizeF(6, 13) Then
@@ -126,6 +126,9 @@ Partial Module Fu
             AddHandler G.RowsAdded, AddressOf ZeilenHinzugefügt
             RemoveHandler G.RowHeightChanged, AddressOf ZeilenhöheGeändert
             AddHandler G.RowHeightChanged, AddressOf ZeilenhöheGeändert
+            RemoveHandler G.SelectionChanged, AddressOf NurEineZeileGewählt
+            AddHandler G.SelectionChanged, AddressOf NurEineZeileGewählt
+            NurEineZeileGewählt(G, EventArgs.Empty)
         Next
         ' Mono legt die rechts ausgerichteten Knöpfe einer Werkzeugleiste an ihren Rand, auch wenn dort
         ' der Überlaufpfeil steht: in der Layerverwaltung lag Schließen unter dem Pfeil, und ein Klick
@@ -161,6 +164,18 @@ Partial Module Fu
 
     Private Sub ZeilenhöheGeändert(ByVal sender As Object, ByVal e As DataGridViewRowEventArgs)
         ZeileHochGenug(e.Row)
+    End Sub
+
+    ' Windows hält in einer Tabelle ohne MultiSelect nur die zuletzt gewählte Zeile gewählt, Mono
+    ' auch die vorigen (zwei Zeilen markiert): Rows(i).Selected = True auf eine noch gewählte Zeile
+    ' blieb ohne SelectionChanged, und SelectedRows(0), bei Mono die zuletzt gewählte Zeile, gab die
+    ' alte Größe. Nach jeder Wahl bleibt SelectedRows(0) allein gewählt.
+    Private Sub NurEineZeileGewählt(ByVal sender As Object, ByVal e As EventArgs)
+        Dim G As DataGridView = CType(sender, DataGridView)
+        If G.MultiSelect Then Exit Sub
+        For Each R As DataGridViewRow In G.SelectedRows.Cast(Of DataGridViewRow)().Skip(1).ToList
+            R.Selected = False
+        Next
     End Sub
 
     ''' <summary>

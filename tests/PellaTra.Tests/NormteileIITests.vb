@@ -56,6 +56,21 @@ Public Class NormteileIITests
         Next
     End Sub
 
+    ' Kugellager: eine Größe, die schon einmal gewählt war, wird wieder die gewählte Zeile und gezeichnet.
+    <Fact>
+    Public Sub Wälzlager_ZurückgewählteGrößeWirdGezeichnet()
+        Dim Log = NeuesCadLog("0,0")
+        Reg.Schreiben("Lager", "Wahl", "0♪ISO15|1|1♪ISO104|1|1♪ISO335|1|1♪ISO2795J|1|1♪ISO2795V|1|1")
+        Reg.Schreiben("Lager", "FilterEin", 0)
+        Dim F = Öffnen(Of Wälzlager)(Wälzlager.StartCode)
+        F.L1.SelectedIndex = 2
+        F.L1.SelectedIndex = 1
+        Assert.Equal(1, F.L2.SelectedRows.Count)
+        Assert.StartsWith("6201 ", F.KurzBez.Text)
+        F.mnuTsOK.PerformClick()
+        Assert.Contains(CadLogZeilen(Log), Function(l) l.Contains("OBVAZA|000015 6201 "))
+    End Sub
+
     <Fact>
     Public Sub Zahnrad_StirnradWirdGezeichnet()
         Dim Log = NeuesCadLog()
