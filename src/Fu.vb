@@ -98,9 +98,12 @@ Partial Module Fu
     ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
     ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
     ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Zahlenfelder, Listen, Tabellen
-    ''' und Werkzeugleisten so, wie Windows es tut, und eine Tabelle ohne MultiSelect hält eine Zeile gewählt.
+    ''' und Werkzeugleisten so, wie Windows es tut, eine Tabelle ohne MultiSelect hält eine Zeile gewählt,
+    ''' und nach einem modalen Dialog hat das Feld wieder den Fokus, das ihn vorher hatte.
     ''' </summary>
     Public Sub DesignerMaße(ByVal F As Form)
+        RemoveHandler F.EnabledChanged, AddressOf FokusZurückgeben
+        AddHandler F.EnabledChanged, AddressOf FokusZurückgeben
         If F.AutoScaleMode = AutoScaleMode.Font AndAlso Not F.AutoScaleDimensions.IsEmpty AndAlso F.AutoScaleDimensions <> New SizeF(6, 13) Then
             F.Scale(New SizeF(6 / F.AutoScaleDimensions.Width, 13 / F.AutoScaleDimensions.Height))
             F.AutoScaleMode = AutoScaleMode.None
@@ -176,6 +179,24 @@ Partial Module Fu
         For Each R As DataGridViewRow In G.SelectedRows.Cast(Of DataGridViewRow)().Skip(1).ToList
             R.Selected = False
         Next
+    End Sub
+
+    ' Windows gibt nach einem modalen Dialog (Datei öffnen, Speichern unter, Meldung) dem Feld, das
+    ' vorher den Fokus hatte, diesen zurück. Mono sperrt die Fenster während des Dialoges und gibt den
+    ' Fokus erst mit der Aktivierung durch einen Fenstermanager zurück, die ohne ihn ausbleibt; ein Klick
+    ' in das Feld gab ihn auch nicht, da es das aktive Element seines Containers blieb (das Textfeld des
+    ' Editors nahm keine Taste an). Hat beim Freigeben kein Fenster den Fokus, bekommt das Feld ihn zurück.
+    Private ReadOnly FokusVorDerSperre As New Dictionary(Of Form, Control)
+
+    Private Sub FokusZurückgeben(ByVal sender As Object, ByVal e As EventArgs)
+        Dim F As Form = CType(sender, Form)
+        Dim C As Control = ElementListe(Of Control)(F).FirstOrDefault(Function(x) x.Focused)
+        If Not F.Enabled AndAlso C IsNot Nothing Then
+            FokusVorDerSperre(F) = C
+        ElseIf F.Enabled AndAlso FokusVorDerSperre.TryGetValue(F, C) AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(x) x.ContainsFocus) Then
+            ' Mono gibt das Fenster frei, bevor es den Dialog schließt; der Fokus folgt danach.
+            F.BeginInvoke(New MethodInvoker(Sub() C.Focus()))
+        End If
     End Sub
 
     ''' <summary>
