@@ -97,14 +97,51 @@ Partial Module Fu
     ''' Gibt dem Dialog die Maße seines Designers zurück, in denen auch die Größen aus der Registry und
     ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
     ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
-    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Zahlenfelder, Listen, Tabellen
-    ''' und Werkzeugleisten so, wie Windows es tut.
+    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Labels, Zahlenfelder, Listen,
+    ''' Tabellen, Werkzeugleisten und verankerte Elemente so, wie Windows es tut.
     ''' </summary>
     Public Sub DesignerMaße(ByVal F As Form)
+        ' Beim Zurücknehmen (Scale) legt Mono die Behälter sofort neu an (ein TabControl gibt seinen Seiten
+        ' die neue Größe, bevor deren Elemente an der Reihe sind): verankerte Elemente schrumpften erst mit
+        ' der Seite und dann noch einmal (Elemente reduzieren: Zahlenfeld über dem Text). Ein Zahlenfeld in
+        ' einem SplitContainer hat Mono beim Laden nur versetzt, nicht vergrößert (als ContainerControl nimmt
+        ' es den Faktor seines Behälters, und der hat keinen): es behält seine Größe.
+        Dim Alle As List(Of Control) = ElementListe(Of Control)(F)
+        Dim Größen As Dictionary(Of Control, Size) = Alle.Where(Function(C) TypeOf C Is UpDownBase AndAlso Behälter(C) IsNot F).ToDictionary(Function(C) C, Function(C) C.Size)
+        Alle.ForEach(Sub(C) C.SuspendLayout())
         If F.AutoScaleMode = AutoScaleMode.Font AndAlso Not F.AutoScaleDimensions.IsEmpty AndAlso F.AutoScaleDimensions <> New SizeF(6, 13) Then
             F.Scale(New SizeF(6 / F.AutoScaleDimensions.Width, 13 / F.AutoScaleDimensions.Height))
             F.AutoScaleMode = AutoScaleMode.None
         End If
+        For Each G As KeyValuePair(Of Control, Size) In Größen
+            G.Key.Size = G.Value
+        Next
+        Alle.ForEach(Sub(C) C.ResumeLayout())
+        ' Mono zeichnet den Text eines Labels nicht, das innen niedriger ist als eine Zeile seiner Schrift
+        ' (DejaVu braucht 14 Punkte, wo Windows' Schrift mit 13 auskommt): in Pos blieben die Zeilen von
+        ' Pos.-Nr. bis Material leer. Solche Labels werden so hoch wie eine Zeile.
+        For Each L As Label In Alle.OfType(Of Label)()
+            Dim Fehlt As Integer = TextRenderer.MeasureText("X", L.Font).Height - L.ClientSize.Height + L.Padding.Vertical
+            If L.Text <> "" AndAlso Fehlt > 0 Then L.Height += Fehlt
+        Next
+        ' Mono misst Labels und Knöpfe mit AutoSize in seiner breiteren Schrift (DejaVu statt MS Sans Serif),
+        ' sie reichten über den Anfang des nächsten Elements ihrer Zeile (Wälzlager: "ohne" über dem Kreis
+        ' von Z). Sie enden, wo der Designer das nächste hinsetzt.
+        For Each C As Control In Alle.Where(Function(x) x.AutoSize AndAlso x.Dock = DockStyle.None AndAlso (TypeOf x Is Label OrElse TypeOf x Is ButtonBase))
+            Dim Rechts As List(Of Control) = C.Parent.Controls.Cast(Of Control)().Where(Function(N) N.Left > C.Left AndAlso N.Top < C.Bottom AndAlso N.Bottom > C.Top).ToList()
+            If Rechts.Count > 0 Then C.MaximumSize = New Size(Rechts.Min(Function(N) N.Left) - C.Left, 0)
+        Next
+        ' Mono rechnet den Abstand eines links und rechts verankerten Elements zum rechten Rand neu, wenn
+        ' sein Behälter sichtbar wird, auch während es im zu schmalen Behälter auf die Breite 0 gedrückt
+        ' ist (Panel2 des kompakten Fensters): im erweiterten Fenster lief es dann über den Rand hinaus
+        ' (Rändeln d1, d2). Der Abstand aus dem Designer gilt weiter.
+        For Each C As Control In Alle.Where(Function(x) (x.Anchor And (AnchorStyles.Left Or AnchorStyles.Right)) = (AnchorStyles.Left Or AnchorStyles.Right) AndAlso x.Dock = DockStyle.None)
+            Dim Abstand As Object = Nothing
+            If RechterAbstand.TryGetValue(C, Abstand) Then Continue For
+            RechterAbstand.Add(C, C.Parent.DisplayRectangle.Right - C.Right)
+            RemoveHandler C.Parent.Layout, AddressOf BreiteNachAnker
+            AddHandler C.Parent.Layout, AddressOf BreiteNachAnker
+        Next
         ' Mono dockt das Textfeld eines NumericUpDown vor dessen Pfeilen an, so dass diese die rechten
         ' Ziffern verdecken (aus 20 wurde "2"); nach vorn gebracht, füllt es nur den Platz daneben.
         For Each N As NumericUpDown In ElementListe(Of NumericUpDown)(F)
@@ -136,6 +173,28 @@ Partial Module Fu
             ÜberlaufpfeilFreihalten(T, EventArgs.Empty)
         Next
     End Sub
+
+    ''' <summary>Die Abstände der links und rechts verankerten Elemente zum rechten Rand im Designer.</summary>
+    Private RechterAbstand As New Runtime.CompilerServices.ConditionalWeakTable(Of Control, Object)
+
+    Private Sub BreiteNachAnker(ByVal sender As Object, ByVal e As LayoutEventArgs)
+        Dim B As Control = CType(sender, Control)
+        For Each C As Control In B.Controls
+            Dim Abstand As Object = Nothing
+            If Not RechterAbstand.TryGetValue(C, Abstand) Then Continue For
+            Dim Breite As Integer = Math.Max(0, B.DisplayRectangle.Right - CInt(Abstand) - C.Left)
+            If C.Width <> Breite Then C.Width = Breite
+        Next
+    End Sub
+
+    ''' <summary>Das nächste ContainerControl über C (der Dialog, ein SplitContainer, ...).</summary>
+    Private Function Behälter(ByVal C As Control) As Control
+        Dim B As Control = C.Parent
+        Do Until TypeOf B Is ContainerControl
+            B = B.Parent
+        Loop
+        Return B
+    End Function
 
     Private Sub ÜberlaufpfeilFreihalten(ByVal sender As Object, ByVal e As EventArgs)
         Dim T As ToolStrip = CType(sender, ToolStrip)

@@ -1,8 +1,11 @@
 ' Every dialog of the palette at its opening size, in the 2D and the 3D variant: under Mono every control of
 ' its left panel (of the whole window if it has none) that starts inside the window can be seen and clicked,
 ' no field or button is covered by a control in front of it, a number field's digits lie beside its arrows,
-' a list opens at least as wide as its box, a table's rows are high enough for Mono to draw their text and
-' no button of a window's tool strip lies under its overflow arrow.
+' a list opens at least as wide as its box, a table's rows are high enough for Mono to draw their text,
+' a label is high enough for Mono to draw a line of its text, a label or button sized to its text ends before
+' the next control of its row and no button of a window's tool strip lies under its overflow arrow. In the whole
+' window, at the opening size and 300 px wider, a number field shows its whole number and a control anchored to
+' the right keeps its designer's distance to its container's right edge.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -31,6 +34,8 @@ Public Class StandardteileIFensterTests
                                 If Feld AndAlso Vorn.Any(Function(V) V.Bounds.IntersectsWith(C.Bounds)) Then Fehler.Add(Ort & " verdeckt")
                                 If TypeOf C Is ComboBox AndAlso CType(C, ComboBox).DropDownWidth < C.Width Then Fehler.Add(Ort & " Liste schmaler als das Feld")
                                 If TypeOf C Is DataGridView AndAlso CType(C, DataGridView).Rows.Cast(Of DataGridViewRow).Any(Function(R) R.Height > R.MinimumHeight AndAlso R.Height < C.Font.Height + 5) Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
+                                If TypeOf C Is Label AndAlso C.Text <> "" AndAlso C.ClientSize.Height - C.Padding.Vertical < TextRenderer.MeasureText("X", C.Font).Height Then Fehler.Add(Ort & " zu niedrig für eine Zeile Text")
+                                If C.AutoSize AndAlso (TypeOf C Is Label OrElse TypeOf C Is ButtonBase) AndAlso Behälter.Controls.Cast(Of Control).Any(Function(N) N.Visible AndAlso N.Left > C.Left AndAlso N.Left < C.Right AndAlso N.Top < C.Bottom AndAlso N.Bottom > C.Top) Then Fehler.Add(Ort & " reicht über das nächste Element")
                                 Vorn.Add(C)
                                 If TypeOf C Is Panel OrElse TypeOf C Is GroupBox OrElse TypeOf C Is SplitContainer OrElse TypeOf C Is UpDownBase Then Innen(C)
                             Next
@@ -39,6 +44,25 @@ Public Class StandardteileIFensterTests
                 For Each T In F.Controls.OfType(Of ToolStrip)().Where(Function(x) x.OverflowButton.Visible)
                     If T.Items.Cast(Of ToolStripItem).Any(Function(K) K.Placement = ToolStripItemPlacement.Main AndAlso K.Available AndAlso K.Bounds.IntersectsWith(T.OverflowButton.Bounds)) Then Fehler.Add(Code & " " & F.Name & "." & T.Name & " Knopf unter dem Überlaufpfeil")
                 Next
+            End Sub
+        ' The whole window; distances to the right edge against the same dialog made anew and given the
+        ' designer's measures.
+        Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
+        Alle = Function(B) B.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(If(TypeOf C Is UpDownBase, {}, Alle(C))))
+        Dim Ganz As Action(Of Form, String) =
+            Sub(F, Code)
+                Dim Vorlage = CType(Activator.CreateInstance(F.GetType()), Form)
+                Fu.DesignerMaße(Vorlage)
+                For Each C In Alle(F).Where(Function(x) x.Visible AndAlso x.Name <> "" AndAlso x.Dock = DockStyle.None AndAlso x.Left < x.Parent.ClientSize.Width)
+                    Dim V = Vorlage.Controls.Find(C.Name, True).FirstOrDefault()
+                    ' A control anchored left and right in a container too narrow for it has no width to show.
+                    If V Is Nothing OrElse ((C.Anchor And AnchorStyles.Left) <> 0 AndAlso (C.Anchor And AnchorStyles.Right) <> 0 AndAlso V.Width + C.Parent.DisplayRectangle.Width - V.Parent.DisplayRectangle.Width <= 0) Then Continue For
+                    Dim Ort = Code & " " & F.Name & "." & C.Name & " " & C.Bounds.ToString
+                    If TypeOf C Is UpDownBase AndAlso TextRenderer.MeasureText(C.Text, C.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width > C.Controls.OfType(Of TextBox).First().ClientSize.Width Then Fehler.Add(Ort & " Zahl abgeschnitten")
+                    Dim Ist = C.Parent.DisplayRectangle.Right - C.Right, Soll = V.Parent.DisplayRectangle.Right - V.Right
+                    If (C.Anchor And AnchorStyles.Right) <> 0 AndAlso Math.Abs(Ist - Soll) > 3 Then Fehler.Add(Ort & " " & Ist & " statt " & Soll & " vom rechten Rand")
+                Next
+                Vorlage.Dispose()
             End Sub
         ' Messages while a dialog loads or closes (no printer, demo, save changes?) are answered No, modal
         ' dialogs checked and closed.
@@ -65,6 +89,11 @@ Public Class StandardteileIFensterTests
                     For Each F In Application.OpenForms.Cast(Of Form)().Where(Function(x) Not TypeOf x Is Übersicht).ToList()
                         If F.Visible Then
                             Prüfen(F, Code)
+                            Ganz(F, Code)
+                            F.Width += 300
+                            Application.DoEvents()
+                            Ganz(F, Code & " breiter")
+                            F.Width -= 300
                             F.Close()
                         Else
                             F.Dispose()
