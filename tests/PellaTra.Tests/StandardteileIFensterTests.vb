@@ -1,8 +1,9 @@
 ' Every dialog of the palette at its opening size, in the 2D and the 3D variant: under Mono every control of
 ' its left panel (of the whole window if it has none) that starts inside the window can be seen and clicked,
 ' no field or button is covered by a control in front of it, a number field's digits lie beside its arrows,
-' a list opens at least as wide as its box, a table's rows are high enough for Mono to draw their text and
-' no button of a window's tool strip lies under its overflow arrow.
+' a list opens at least as wide as its box, a table's rows are high enough for Mono to draw their text,
+' no button of a window's tool strip lies under its overflow arrow, no split panel inside the window is pushed
+' to its minimum width and a splitter stands where the value of its name under the dialog's key puts it.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -15,6 +16,8 @@ Public Class StandardteileIFensterTests
         Dim Prüfen As Action(Of Form, String) =
             Sub(F, Code)
                 Dim SC1 = F.Controls.Find("SC1", False).OfType(Of SplitContainer)().FirstOrDefault()
+                Dim Schlüsselfeld = F.GetType.GetField("Key", Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance)
+                Dim Schlüssel = If(Schlüsselfeld Is Nothing, Nothing, CStr(Schlüsselfeld.GetValue(F)))
                 Dim Innen As Action(Of Control) = Nothing
                 Innen = Sub(Behälter)
                             Dim Rand = F.RectangleToClient(Behälter.RectangleToScreen(Behälter.ClientRectangle))
@@ -36,6 +39,18 @@ Public Class StandardteileIFensterTests
                             Next
                         End Sub
                 Innen(If(SC1 Is Nothing, CType(F, Control), SC1.Panel1))
+                Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
+                Alle = Function(K) K.Controls.Cast(Of Control)().SelectMany(Function(u) {u}.Concat(Alle(u)))
+                For Each SC In Alle(F).OfType(Of SplitContainer)()
+                    Dim Ort = Code & " " & F.Name & "." & SC.Name
+                    For Each P In {SC.Panel1, SC.Panel2}
+                        Dim Mindestens = If(P Is SC.Panel1, SC.Panel1MinSize, SC.Panel2MinSize)
+                        Dim Breite = If(SC.Orientation = Orientation.Vertical, P.Width, P.Height)
+                        If P.Visible AndAlso Mindestens > 0 AndAlso Breite = Mindestens AndAlso F.ClientRectangle.Contains(F.RectangleToClient(P.RectangleToScreen(P.ClientRectangle))) Then Fehler.Add(Ort & " Panel an die Mindestbreite gedrückt")
+                    Next
+                    Dim Stelle = If(SC Is SC1 OrElse Schlüssel Is Nothing, Nothing, Reg.Lesen(Schlüssel, SC.Name))
+                    If Stelle IsNot Nothing AndAlso CInt(Stelle) <> SC.SplitterDistance Then Fehler.Add(Ort & " Splitter bei " & SC.SplitterDistance & " statt " & Stelle.ToString)
+                Next
                 For Each T In F.Controls.OfType(Of ToolStrip)().Where(Function(x) x.OverflowButton.Visible)
                     If T.Items.Cast(Of ToolStripItem).Any(Function(K) K.Placement = ToolStripItemPlacement.Main AndAlso K.Available AndAlso K.Bounds.IntersectsWith(T.OverflowButton.Bounds)) Then Fehler.Add(Code & " " & F.Name & "." & T.Name & " Knopf unter dem Überlaufpfeil")
                 Next
