@@ -970,6 +970,7 @@ Namespace BricscadDb
     End Class
 
     ''' <summary>A block definition; model and paper space are blocks too. Entities are kept in order.</summary>
+    <Reflection.DefaultMember("Item")>
     Public Class AcadBlock
         Inherits AcadObject
         Implements IEnumerable

@@ -250,6 +250,9 @@ Public Class ZeichnungsverwaltungTests
                     Assert.Contains("SET " & Tabelle & " Zelle" & (r - 1) & "_" & s & "=" & Werte(s), Zeilen)
                 Next
             Next
+            ' As a drawing: the list is inserted as a block and the insert read back.
+            F.mnuTsZeichnung.PerformClick()
+            Assert.Contains(CadLogZeilen(Log), Function(z) z.Contains(" INSERT ") AndAlso z.Contains("ZENDERO_STK_"))
         Finally
             F.Close()
         End Try
