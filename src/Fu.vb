@@ -152,7 +152,7 @@ Partial Module Fu
         ' Textänderung zurück, Windows gleich danach. Stand der Text schon so da, hielt Mono die nächste
         ' getippte Änderung für seine eigene und übernahm sie nie (eine Ziffer über der Auswahl ging
         ' verloren); jede Taste im Feld nimmt ChangingText daher zurück.
-        For Each N As NumericUpDown In ElementListe(Of NumericUpDown)(F)
+        For Each N As NumericUpDown In Alle.OfType(Of NumericUpDown)()
             Dim Feld As TextBox = N.Controls.OfType(Of TextBox)().First()
             Feld.BringToFront()
             RemoveHandler Feld.KeyDown, AddressOf TasteImZahlenfeld
@@ -160,13 +160,13 @@ Partial Module Fu
         Next
         ' Windows öffnet die Liste einer ComboBox mindestens so breit wie das Feld, Mono genau so breit
         ' wie DropDownWidth (Zahnrad 25, Ansicht 1): die Einträge waren abgeschnitten.
-        For Each C As ComboBox In ElementListe(Of ComboBox)(F)
+        For Each C As ComboBox In Alle.OfType(Of ComboBox)()
             If C.DropDownWidth < C.Width Then C.DropDownWidth = C.Width
         Next
         ' Mono lässt den Text einer Tabellenzeile weg, die niedriger ist als ihre Schrift samt Rand,
         ' Windows zeigt ihn: die Rahmenlisten (Zeilen 15 Punkte hoch) blieben leer. Solche Zeilen
         ' werden so hoch wie nötig; Trennzeilen (auf ihre Mindesthöhe gesetzt) bleiben.
-        For Each G As DataGridView In ElementListe(Of DataGridView)(F)
+        For Each G As DataGridView In Alle.OfType(Of DataGridView)()
             For Each R As DataGridViewRow In G.Rows
                 ZeileHochGenug(R)
             Next
@@ -181,7 +181,7 @@ Partial Module Fu
         ' Mono legt die rechts ausgerichteten Knöpfe einer Werkzeugleiste an ihren Rand, auch wenn dort
         ' der Überlaufpfeil steht: in der Layerverwaltung lag Schließen unter dem Pfeil, und ein Klick
         ' auf den Pfeil schloss das Fenster. Die Leiste hält den Platz des Pfeils frei, solange er steht.
-        For Each T As ToolStrip In ElementListe(Of ToolStrip)(F)
+        For Each T As ToolStrip In Alle.OfType(Of ToolStrip)()
             RemoveHandler T.LayoutCompleted, AddressOf ÜberlaufpfeilFreihalten
             AddHandler T.LayoutCompleted, AddressOf ÜberlaufpfeilFreihalten
             ÜberlaufpfeilFreihalten(T, EventArgs.Empty)
@@ -257,14 +257,15 @@ Partial Module Fu
     ' Fokus erst mit der Aktivierung durch einen Fenstermanager zurück, die ohne ihn ausbleibt; ein Klick
     ' in das Feld gab ihn auch nicht, da es das aktive Element seines Containers blieb (das Textfeld des
     ' Editors nahm keine Taste an). Hat beim Freigeben kein Fenster den Fokus, bekommt das Feld ihn zurück.
-    Private ReadOnly FokusVorDerSperre As New Dictionary(Of Form, Control)
+    Private ReadOnly FokusVorDerSperre As New Runtime.CompilerServices.ConditionalWeakTable(Of Form, Control)
 
     Private Sub FokusZurückgeben(ByVal sender As Object, ByVal e As EventArgs)
         Dim F As Form = CType(sender, Form)
-        Dim C As Control = ElementListe(Of Control)(F).FirstOrDefault(Function(x) x.Focused)
-        If Not F.Enabled AndAlso C IsNot Nothing Then
-            FokusVorDerSperre(F) = C
-        ElseIf F.Enabled AndAlso FokusVorDerSperre.TryGetValue(F, C) AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(x) x.ContainsFocus) Then
+        Dim C As Control = Nothing
+        If Not F.Enabled Then
+            C = ElementListe(Of Control)(F).FirstOrDefault(Function(x) x.Focused)
+            If C IsNot Nothing Then FokusVorDerSperre.Remove(F) : FokusVorDerSperre.Add(F, C)
+        ElseIf FokusVorDerSperre.TryGetValue(F, C) AndAlso Not Application.OpenForms.Cast(Of Form)().Any(Function(x) x.ContainsFocus) Then
             ' Mono gibt das Fenster frei, bevor es den Dialog schließt; der Fokus folgt danach.
             F.BeginInvoke(New MethodInvoker(Sub() C.Focus()))
         End If
