@@ -97,10 +97,10 @@ Partial Module Fu
     ''' Gibt dem Dialog die Maße seines Designers zurück, in denen auch die Größen aus der Registry und
     ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
     ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
-    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Labels, Zahlenfelder, Listen,
-    ''' Tabellen, Werkzeugleisten und verankerte Elemente so, wie Windows es tut: die Zahlenfelder
-    ''' übernehmen jede getippte Zahl, eine Tabelle ohne MultiSelect hält eine Zeile gewählt, und nach
-    ''' einem modalen Dialog hat das Feld wieder den Fokus, das ihn vorher hatte.
+    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Labels, Kontrollkästchen,
+    ''' Zahlenfelder, Listen, Tabellen, Werkzeugleisten und verankerte Elemente so, wie Windows es tut:
+    ''' die Zahlenfelder übernehmen jede getippte Zahl, eine Tabelle ohne MultiSelect hält eine Zeile
+    ''' gewählt, und nach einem modalen Dialog hat das Feld wieder den Fokus, das ihn vorher hatte.
     ''' </summary>
     Public Sub DesignerMaße(ByVal F As Form)
         RemoveHandler F.EnabledChanged, AddressOf FokusZurückgeben
@@ -135,6 +135,28 @@ Partial Module Fu
             Dim Rechts As List(Of Control) = C.Parent.Controls.Cast(Of Control)().Where(Function(N) N.Left > C.Left AndAlso N.Top < C.Bottom AndAlso N.Bottom > C.Top).ToList()
             If Rechts.Count > 0 Then C.MaximumSize = New Size(Rechts.Min(Function(N) N.Left) - C.Left, 0)
         Next
+        ' Mono schreibt den Text eines Kontrollkästchens oder Optionsfelds immer mittig in den Raum
+        ' innerhalb seines Padding, Windows oben, wenn TextAlign es sagt (RAL-Farben: "Such Filter ein"
+        ' lag unter dem Filterfeld). Der Raum endet unter dem Text.
+        For Each B As ButtonBase In Alle.OfType(Of ButtonBase)().Where(Function(x) (TypeOf x Is CheckBox OrElse TypeOf x Is RadioButton) AndAlso x.Text <> "" AndAlso x.TextAlign <= ContentAlignment.TopRight)
+            Dim Höhe As Integer = TextRenderer.MeasureText(B.Text, B.Font, New Size(B.ClientSize.Width - B.Padding.Horizontal - Kästchen, 0), TextFormatFlags.WordBreak).Height
+            B.Padding = New Padding(B.Padding.Left, B.Padding.Top, B.Padding.Right, Math.Max(B.Padding.Bottom, B.ClientSize.Height - B.Padding.Top - Höhe))
+        Next
+        ' DejaVu Sans ist um 7 zu 6 breiter als die Schrift des Designers: ein Text, der unter Windows vor
+        ' dem Feld endet, das vor ihm liegt (bei AutoSize vor dem nächsten Element), lief darunter oder
+        ' wurde abgeschnitten (Elemente reduzieren: "Linien entfernen, die kürzer sind als:"). Er wird
+        ' kleiner geschrieben, bis er dort endet; was auch unter Windows verdeckt ist, bleibt (GewindeEcht3D).
+        For Each C As Control In Alle.Where(Function(x) x.Text <> "" AndAlso (TypeOf x Is Label OrElse TypeOf x Is CheckBox OrElse TypeOf x Is RadioButton))
+            Dim Anfang As Integer = C.Left + C.Padding.Left + If(TypeOf C Is Label, 0, Kästchen)
+            Dim Vorn As List(Of Control) = C.Parent.Controls.Cast(Of Control)().Where(Function(N) N.Left > Anfang AndAlso (C.AutoSize OrElse C.Parent.Controls.IndexOf(N) < C.Parent.Controls.IndexOf(C)) AndAlso N.Top < C.Bottom - C.Padding.Bottom AndAlso N.Bottom > C.Top + C.Padding.Top).ToList()
+            If Vorn.Count = 0 Then Continue For
+            Dim Frei As Integer = Math.Min(Vorn.Min(Function(N) N.Left), If(C.AutoSize, Integer.MaxValue, C.Right - C.Padding.Right)) - Anfang
+            Dim Breite As Func(Of Integer) = Function() TextRenderer.MeasureText(C.Text, C.Font, Size.Empty, TextFormatFlags.NoPadding).Width
+            If Breite() * 6 / 7 > Frei Then Continue For
+            Do While Breite() > Frei
+                C.Font = New Font(C.Font.FontFamily, C.Font.Size - 0.25F, C.Font.Style, C.Font.Unit)
+            Loop
+        Next
         ' Mono rechnet den Abstand eines links und rechts verankerten Elements zum rechten Rand neu, wenn
         ' sein Behälter sichtbar wird, auch während es im zu schmalen Behälter auf die Breite 0 gedrückt
         ' ist (Panel2 des kompakten Fensters): im erweiterten Fenster lief es dann über den Rand hinaus
@@ -163,6 +185,12 @@ Partial Module Fu
         For Each C As ComboBox In Alle.OfType(Of ComboBox)()
             If C.DropDownWidth < C.Width Then C.DropDownWidth = C.Width
         Next
+        ' Windows schreibt die Zeilen einer ListBox (DrawMode Normal) so hoch wie ihre Schrift, Mono so hoch
+        ' wie ItemHeight: in den Infolisten (Stapelverarbeitung, Elemente reduzieren: 11 Punkte für 13)
+        ' überlagerten sich die Zeilen. Zeilen niedriger als die Schrift werden so hoch wie sie.
+        For Each L As ListBox In Alle.OfType(Of ListBox)().Where(Function(x) x.DrawMode = DrawMode.Normal AndAlso x.ItemHeight < x.Font.Height)
+            L.ItemHeight = L.Font.Height
+        Next
         ' Mono lässt den Text einer Tabellenzeile weg, die niedriger ist als ihre Schrift samt Rand,
         ' Windows zeigt ihn: die Rahmenlisten (Zeilen 15 Punkte hoch) blieben leer. Solche Zeilen
         ' werden so hoch wie nötig; Trennzeilen (auf ihre Mindesthöhe gesetzt) bleiben.
@@ -187,6 +215,9 @@ Partial Module Fu
             ÜberlaufpfeilFreihalten(T, EventArgs.Empty)
         Next
     End Sub
+
+    ''' <summary>Das Kästchen (13 Punkte) eines Kontrollkästchens oder Optionsfelds und sein Abstand zum Text unter Mono.</summary>
+    Private Const Kästchen As Integer = 17
 
     Private Sub TasteImZahlenfeld(ByVal sender As Object, ByVal e As KeyEventArgs)
         GetType(UpDownBase).GetProperty("ChangingText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(CType(sender, Control).Parent, False)

@@ -4,7 +4,9 @@
 ' a list opens at least as wide as its box, a table's rows are high enough for Mono to draw their text,
 ' a label is high enough for Mono to draw a line of its text, a label or button sized to its text ends before
 ' the next control of its row and no button of a window's tool strip lies under its overflow arrow. In the whole
-' window, at the opening size and 300 px wider, a number field shows its whole number and a control anchored to
+' window, a list's rows are as high as its font, a check box's text aligned to its top stands there, and a text
+' that would end before the field in front of it in the designer's font (6/7 of DejaVu's width) ends there too;
+' at the opening size and 300 px wider, a number field shows its whole number and a control anchored to
 ' the right keeps its designer's distance to its container's right edge.
 Public Class StandardteileIFensterTests
 
@@ -15,6 +17,8 @@ Public Class StandardteileIFensterTests
         Sp.AktuelleSpracheEinlesen()
         NeuesCadLog()
         Dim Fehler As New List(Of String)
+        Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
+        Alle = Function(B) B.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(If(TypeOf C Is UpDownBase, {}, Alle(C))))
         Dim Prüfen As Action(Of Form, String) =
             Sub(F, Code)
                 Dim SC1 = F.Controls.Find("SC1", False).OfType(Of SplitContainer)().FirstOrDefault()
@@ -44,11 +48,20 @@ Public Class StandardteileIFensterTests
                 For Each T In F.Controls.OfType(Of ToolStrip)().Where(Function(x) x.OverflowButton.Visible)
                     If T.Items.Cast(Of ToolStripItem).Any(Function(K) K.Placement = ToolStripItemPlacement.Main AndAlso K.Available AndAlso K.Bounds.IntersectsWith(T.OverflowButton.Bounds)) Then Fehler.Add(Code & " " & F.Name & "." & T.Name & " Knopf unter dem Überlaufpfeil")
                 Next
+                ' The texts of the whole window; Mono writes a check box's text after a box of 17 px, in the middle of the
+                ' room inside its padding.
+                For Each C In Alle(F).Where(Function(x) x.Visible)
+                    Dim Ort = Code & " " & F.Name & "." & C.Name & "(" & C.GetType.Name & ") " & C.Bounds.ToString
+                    If TypeOf C Is ListBox AndAlso CType(C, ListBox).ItemHeight < C.Font.Height Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
+                    Dim Kästchen = If(TypeOf C Is Label, 0, 17), Text = C.Text <> "" AndAlso (TypeOf C Is Label OrElse TypeOf C Is CheckBox OrElse TypeOf C Is RadioButton)
+                    If Text AndAlso Kästchen > 0 AndAlso CType(C, ButtonBase).TextAlign <= Drawing.ContentAlignment.TopRight AndAlso C.ClientSize.Height - C.Padding.Vertical > TextRenderer.MeasureText(C.Text, C.Font, New Drawing.Size(C.ClientSize.Width - C.Padding.Horizontal - Kästchen, 0), TextFormatFlags.WordBreak).Height Then Fehler.Add(Ort & " Text mittig statt oben")
+                    Dim Anfang = C.Left + C.Padding.Left + Kästchen, Davor = C.Parent.Controls.Cast(Of Control).Take(C.Parent.Controls.IndexOf(C)).Where(Function(N) N.Visible AndAlso N.Left > Anfang AndAlso N.Top < C.Bottom - C.Padding.Bottom AndAlso N.Bottom > C.Top + C.Padding.Top).ToList()
+                    Dim Frei = Math.Min(Davor.Select(Function(N) N.Left).DefaultIfEmpty(0).Min(), C.Right - C.Padding.Right) - Anfang, Breite = TextRenderer.MeasureText(C.Text, C.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width
+                    If Text AndAlso Not C.AutoSize AndAlso Davor.Count > 0 AndAlso Breite > Frei AndAlso Breite * 6 / 7 <= Frei Then Fehler.Add(Ort & " Text " & Breite & " läuft unter " & Davor.First.Name & " (" & Frei & " frei)")
+                Next
             End Sub
         ' The whole window; distances to the right edge against the same dialog made anew and given the
         ' designer's measures.
-        Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
-        Alle = Function(B) B.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(If(TypeOf C Is UpDownBase, {}, Alle(C))))
         Dim Ganz As Action(Of Form, String) =
             Sub(F, Code)
                 Dim Vorlage = CType(Activator.CreateInstance(F.GetType()), Form)
