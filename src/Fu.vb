@@ -97,8 +97,9 @@ Partial Module Fu
     ''' Gibt dem Dialog die Maße seines Designers zurück, in denen auch die Größen aus der Registry und
     ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
     ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
-    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Labels, Zahlenfelder, Listen,
-    ''' Tabellen, Werkzeugleisten und verankerte Elemente so, wie Windows es tut: die Zahlenfelder
+    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Labels, Knöpfe, Options- und
+    ''' Kontrollkästchen, Zahlenfelder, Listen, Tabellen, Werkzeugleisten und verankerte Elemente so, wie
+    ''' Windows es tut: die Zahlenfelder
     ''' übernehmen jede getippte Zahl, eine Tabelle ohne MultiSelect hält eine Zeile gewählt, und nach
     ''' einem modalen Dialog hat das Feld wieder den Fokus, das ihn vorher hatte.
     ''' </summary>
@@ -127,6 +128,23 @@ Partial Module Fu
         For Each L As Label In Alle.OfType(Of Label)()
             Dim Fehlt As Integer = TextRenderer.MeasureText("X", L.Font).Height - L.ClientSize.Height + L.Padding.Vertical
             If L.Text <> "" AndAlso Fehlt > 0 Then L.Height += Fehlt
+        Next
+        ' Ebenso bei einem Knopf, der innerhalb seines Randes von 4 Punkten niedriger ist als eine Zeile: in
+        ' Ansicht blieb "Weitere Ansicht ableiten" leer, in Federn "?", in der Stückliste "Gewicht summieren".
+        For Each B As Button In Alle.OfType(Of Button)()
+            Dim Fehlt As Integer = TextRenderer.MeasureText("X", B.Font).Height + 8 - B.Height
+            If B.Text <> "" AndAlso Fehlt > 0 Then B.Height += Fehlt
+        Next
+        ' Mono nimmt für die Schrift der Dialoge DejaVu Sans, die ein Siebtel breiter ist: der Text eines
+        ' Options- oder Kontrollkästchens, dem der Designer gerade Platz gab, brach an einem Leerzeichen auf
+        ' eine zweite Zeile um, die nicht zu sehen war (Fase: aus "A =" wurde "A", Rändeln: "Schraffur und
+        ' Text" ohne "erstellen"). Solche Kästchen schreiben so breit wie die Schrift des Designers (6 Punkte
+        ' je Zeichen bei 8,25).
+        For Each C As Control In Alle.Where(Function(x) (TypeOf x Is CheckBox OrElse TypeOf x Is RadioButton) AndAlso Not x.AutoSize AndAlso x.Text.Contains(" ") AndAlso x.Height < 2 * x.Font.Height)
+            Dim Platz As Integer = C.ClientSize.Width - C.Padding.Horizontal - 16
+            Dim Text As Integer = TextRenderer.MeasureText(C.Text, C.Font).Width
+            Dim Faktor As Single = 6 * C.Font.SizeInPoints / 8.25F / (TextRenderer.MeasureText(Abc, C.Font, Size.Empty, TextFormatFlags.NoPadding).Width / Abc.Length)
+            If Text > Platz AndAlso Text * Faktor <= Platz Then C.Font = New Font(C.Font.FontFamily, C.Font.Size * Faktor, C.Font.Style, C.Font.Unit)
         Next
         ' Mono misst Labels und Knöpfe mit AutoSize in seiner breiteren Schrift (DejaVu statt MS Sans Serif),
         ' sie reichten über den Anfang des nächsten Elements ihrer Zeile (Wälzlager: "ohne" über dem Kreis
@@ -191,6 +209,9 @@ Partial Module Fu
     Private Sub TasteImZahlenfeld(ByVal sender As Object, ByVal e As KeyEventArgs)
         GetType(UpDownBase).GetProperty("ChangingText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(CType(sender, Control).Parent, False)
     End Sub
+
+    ''' <summary>Die Buchstaben, an deren mittlerer Breite Windows und Mono eine Schrift messen.</summary>
+    Private Const Abc As String = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ"
 
     ''' <summary>Die Abstände der links und rechts verankerten Elemente zum rechten Rand im Designer.</summary>
     Private RechterAbstand As New Runtime.CompilerServices.ConditionalWeakTable(Of Control, Object)

@@ -2,10 +2,12 @@
 ' its left panel (of the whole window if it has none) that starts inside the window can be seen and clicked,
 ' no field or button is covered by a control in front of it, a number field's digits lie beside its arrows,
 ' a list opens at least as wide as its box, a table's rows are high enough for Mono to draw their text,
-' a label is high enough for Mono to draw a line of its text, a label or button sized to its text ends before
+' a label is high enough for Mono to draw a line of its text, a check or radio box whose text has room beside
+' its circle or box in the designer's font shows it in one line, a label or button sized to its text ends before
 ' the next control of its row and no button of a window's tool strip lies under its overflow arrow. In the whole
-' window, at the opening size and 300 px wider, a number field shows its whole number and a control anchored to
-' the right keeps its designer's distance to its container's right edge.
+' window, at the opening size and 300 px wider, a number field shows its whole number, a button is high enough
+' for Mono to draw a line of its text inside its 4 px margin and a control anchored to the right keeps its
+' designer's distance to its container's right edge.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -15,6 +17,7 @@ Public Class StandardteileIFensterTests
         Sp.AktuelleSpracheEinlesen()
         NeuesCadLog()
         Dim Fehler As New List(Of String)
+        Dim Abc = "abcdefghijklmnopqrstuvwxyzABCDEFGHIJKLMNOPQRSTUVWXYZ"
         Dim Prüfen As Action(Of Form, String) =
             Sub(F, Code)
                 Dim SC1 = F.Controls.Find("SC1", False).OfType(Of SplitContainer)().FirstOrDefault()
@@ -35,6 +38,13 @@ Public Class StandardteileIFensterTests
                                 If TypeOf C Is ComboBox AndAlso CType(C, ComboBox).DropDownWidth < C.Width Then Fehler.Add(Ort & " Liste schmaler als das Feld")
                                 If TypeOf C Is DataGridView AndAlso CType(C, DataGridView).Rows.Cast(Of DataGridViewRow).Any(Function(R) R.Height > R.MinimumHeight AndAlso R.Height < C.Font.Height + 5) Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
                                 If TypeOf C Is Label AndAlso C.Text <> "" AndAlso C.ClientSize.Height - C.Padding.Vertical < TextRenderer.MeasureText("X", C.Font).Height Then Fehler.Add(Ort & " zu niedrig für eine Zeile Text")
+                                ' Mono wraps a check or radio box's text wider than the room beside its circle or box at a space;
+                                ' a text with room in the designer's font (6 pixels a character at 8.25 points) keeps to one line.
+                                If (TypeOf C Is CheckBox OrElse TypeOf C Is RadioButton) AndAlso Not C.AutoSize AndAlso C.Text.Contains(" ") AndAlso C.Height < 2 * C.Font.Height Then
+                                    Dim Text = TextRenderer.MeasureText(C.Text, C.Font).Width, Platz = C.ClientSize.Width - C.Padding.Horizontal - 16
+                                    Dim Zeichen = TextRenderer.MeasureText(Abc, C.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width / Abc.Length
+                                    If Text > Platz AndAlso Text * 6 * C.Font.SizeInPoints / 8.25 / Zeichen <= Platz Then Fehler.Add(Ort & " Text bricht in eine zweite Zeile um")
+                                End If
                                 If C.AutoSize AndAlso (TypeOf C Is Label OrElse TypeOf C Is ButtonBase) AndAlso Behälter.Controls.Cast(Of Control).Any(Function(N) N.Visible AndAlso N.Left > C.Left AndAlso N.Left < C.Right AndAlso N.Top < C.Bottom AndAlso N.Bottom > C.Top) Then Fehler.Add(Ort & " reicht über das nächste Element")
                                 Vorn.Add(C)
                                 If TypeOf C Is Panel OrElse TypeOf C Is GroupBox OrElse TypeOf C Is SplitContainer OrElse TypeOf C Is UpDownBase Then Innen(C)
@@ -59,6 +69,7 @@ Public Class StandardteileIFensterTests
                     If V Is Nothing OrElse ((C.Anchor And AnchorStyles.Left) <> 0 AndAlso (C.Anchor And AnchorStyles.Right) <> 0 AndAlso V.Width + C.Parent.DisplayRectangle.Width - V.Parent.DisplayRectangle.Width <= 0) Then Continue For
                     Dim Ort = Code & " " & F.Name & "." & C.Name & " " & C.Bounds.ToString
                     If TypeOf C Is UpDownBase AndAlso TextRenderer.MeasureText(C.Text, C.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width > C.Controls.OfType(Of TextBox).First().ClientSize.Width Then Fehler.Add(Ort & " Zahl abgeschnitten")
+                    If TypeOf C Is Button AndAlso C.Text <> "" AndAlso C.Height - 8 < TextRenderer.MeasureText("X", C.Font).Height Then Fehler.Add(Ort & " zu niedrig für eine Zeile Text")
                     Dim Ist = C.Parent.DisplayRectangle.Right - C.Right, Soll = V.Parent.DisplayRectangle.Right - V.Right
                     If (C.Anchor And AnchorStyles.Right) <> 0 AndAlso Math.Abs(Ist - Soll) > 3 Then Fehler.Add(Ort & " " & Ist & " statt " & Soll & " vom rechten Rand")
                 Next
