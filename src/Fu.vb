@@ -97,10 +97,10 @@ Partial Module Fu
     ''' Gibt dem Dialog die Maße seines Designers zurück, in denen auch die Größen aus der Registry und
     ''' aus dem Code gelten: Mono misst die Schrift der Dialoge (Microsoft Sans Serif 8,25) mit 7 x 14
     ''' statt 6 x 13 Punkten und vergrößert sie beim Laden um diesen Faktor, die SplitterDistance aber
-    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Labels, Kontrollkästchen,
-    ''' Zahlenfelder, Listen, Tabellen, Werkzeugleisten und verankerte Elemente so, wie Windows es tut:
-    ''' die Zahlenfelder übernehmen jede getippte Zahl, eine Tabelle ohne MultiSelect hält eine Zeile
-    ''' gewählt, und nach einem modalen Dialog hat das Feld wieder den Fokus, das ihn vorher hatte.
+    ''' nicht. Die Vergrößerung wird einmal zurückgenommen. Dazu zeigt er Labels, Knöpfe, Options- und
+    ''' Kontrollkästchen, Zahlenfelder, Listen, Tabellen, Werkzeugleisten und verankerte Elemente so, wie
+    ''' Windows es tut: die Zahlenfelder übernehmen jede getippte Zahl, eine Tabelle ohne MultiSelect hält
+    ''' eine Zeile gewählt, und nach einem modalen Dialog hat das Feld wieder den Fokus, das ihn vorher hatte.
     ''' </summary>
     Public Sub DesignerMaße(ByVal F As Form)
         RemoveHandler F.EnabledChanged, AddressOf FokusZurückgeben
@@ -128,6 +128,12 @@ Partial Module Fu
             Dim Fehlt As Integer = TextRenderer.MeasureText("X", L.Font).Height - L.ClientSize.Height + L.Padding.Vertical
             If L.Text <> "" AndAlso Fehlt > 0 Then L.Height += Fehlt
         Next
+        ' Ebenso bei einem Knopf, der innerhalb seines Randes von 4 Punkten niedriger ist als eine Zeile: in
+        ' Ansicht blieb "Weitere Ansicht ableiten" leer, in Federn "?", in der Stückliste "Gewicht summieren".
+        For Each B As Button In Alle.OfType(Of Button)()
+            Dim Fehlt As Integer = TextRenderer.MeasureText("X", B.Font).Height + 8 - B.Height
+            If B.Text <> "" AndAlso Fehlt > 0 Then B.Height += Fehlt
+        Next
         ' Mono misst Labels und Knöpfe mit AutoSize in seiner breiteren Schrift (DejaVu statt MS Sans Serif),
         ' sie reichten über den Anfang des nächsten Elements ihrer Zeile (Wälzlager: "ohne" über dem Kreis
         ' von Z). Sie enden, wo der Designer das nächste hinsetzt.
@@ -144,13 +150,15 @@ Partial Module Fu
         Next
         ' DejaVu Sans ist um 7 zu 6 breiter als die Schrift des Designers: ein Text, der unter Windows vor
         ' dem Feld endet, das vor ihm liegt (bei AutoSize vor dem nächsten Element), lief darunter oder
-        ' wurde abgeschnitten (Elemente reduzieren: "Linien entfernen, die kürzer sind als:"). Er wird
-        ' kleiner geschrieben, bis er dort endet; was auch unter Windows verdeckt ist, bleibt (GewindeEcht3D).
+        ' wurde abgeschnitten (Elemente reduzieren: "Linien entfernen, die kürzer sind als:"); einer, der in
+        ' eine Zeile seines Elements passt, brach in eine zweite um, die nicht zu sehen war (Fase: aus "A ="
+        ' wurde "A"). Er wird kleiner geschrieben, bis er dort endet; was auch unter Windows verdeckt ist,
+        ' bleibt (GewindeEcht3D).
         For Each C As Control In Alle.Where(Function(x) x.Text <> "" AndAlso (TypeOf x Is Label OrElse TypeOf x Is CheckBox OrElse TypeOf x Is RadioButton))
             Dim Anfang As Integer = C.Left + C.Padding.Left + If(TypeOf C Is Label, 0, Kästchen)
             Dim Vorn As List(Of Control) = C.Parent.Controls.Cast(Of Control)().Where(Function(N) N.Left > Anfang AndAlso (C.AutoSize OrElse C.Parent.Controls.IndexOf(N) < C.Parent.Controls.IndexOf(C)) AndAlso N.Top < C.Bottom - C.Padding.Bottom AndAlso N.Bottom > C.Top + C.Padding.Top).ToList()
-            If Vorn.Count = 0 Then Continue For
-            Dim Frei As Integer = Math.Min(Vorn.Min(Function(N) N.Left), If(C.AutoSize, Integer.MaxValue, C.Right - C.Padding.Right)) - Anfang
+            If Vorn.Count = 0 AndAlso (C.AutoSize OrElse C.Height >= 2 * C.Font.Height) Then Continue For
+            Dim Frei As Integer = Math.Min(Vorn.Select(Function(N) N.Left).DefaultIfEmpty(Integer.MaxValue).Min(), If(C.AutoSize, Integer.MaxValue, C.Right - C.Padding.Right)) - Anfang
             Dim Breite As Func(Of Integer) = Function() TextRenderer.MeasureText(C.Text, C.Font, Size.Empty, TextFormatFlags.NoPadding).Width
             If Breite() * 6 / 7 > Frei Then Continue For
             Do While Breite() > Frei
