@@ -150,18 +150,25 @@ Partial Module Fu
         Next
         ' DejaVu Sans ist um 7 zu 6 breiter als die Schrift des Designers: ein Text, der unter Windows vor
         ' dem Feld endet, das vor ihm liegt (bei AutoSize vor dem nächsten Element), lief darunter oder
-        ' wurde abgeschnitten (Elemente reduzieren: "Linien entfernen, die kürzer sind als:"); einer, der in
-        ' eine Zeile seines Elements passt, brach in eine zweite um, die nicht zu sehen war (Fase: aus "A ="
-        ' wurde "A"). Er wird kleiner geschrieben, bis er dort endet; was auch unter Windows verdeckt ist,
-        ' bleibt (GewindeEcht3D).
+        ' wurde abgeschnitten (Elemente reduzieren: "Linien entfernen, die kürzer sind als:"). Er wird
+        ' kleiner geschrieben, bis er dort endet; was auch unter Windows verdeckt ist, bleibt (GewindeEcht3D).
         For Each C As Control In Alle.Where(Function(x) x.Text <> "" AndAlso (TypeOf x Is Label OrElse TypeOf x Is CheckBox OrElse TypeOf x Is RadioButton))
             Dim Anfang As Integer = C.Left + C.Padding.Left + If(TypeOf C Is Label, 0, Kästchen)
             Dim Vorn As List(Of Control) = C.Parent.Controls.Cast(Of Control)().Where(Function(N) N.Left > Anfang AndAlso (C.AutoSize OrElse C.Parent.Controls.IndexOf(N) < C.Parent.Controls.IndexOf(C)) AndAlso N.Top < C.Bottom - C.Padding.Bottom AndAlso N.Bottom > C.Top + C.Padding.Top).ToList()
-            If Vorn.Count = 0 AndAlso (C.AutoSize OrElse C.Height >= 2 * C.Font.Height) Then Continue For
-            Dim Frei As Integer = Math.Min(Vorn.Select(Function(N) N.Left).DefaultIfEmpty(Integer.MaxValue).Min(), If(C.AutoSize, Integer.MaxValue, C.Right - C.Padding.Right)) - Anfang
+            If Vorn.Count = 0 Then Continue For
+            Dim Frei As Integer = Math.Min(Vorn.Min(Function(N) N.Left), If(C.AutoSize, Integer.MaxValue, C.Right - C.Padding.Right)) - Anfang
             Dim Breite As Func(Of Integer) = Function() TextRenderer.MeasureText(C.Text, C.Font, Size.Empty, TextFormatFlags.NoPadding).Width
             If Breite() * 6 / 7 > Frei Then Continue For
             Do While Breite() > Frei
+                C.Font = New Font(C.Font.FontFamily, C.Font.Size - 0.25F, C.Font.Style, C.Font.Unit)
+            Loop
+        Next
+        ' Ebenso brach der Text eines Options- oder Kontrollkästchens, dem der Designer gerade Platz gab, an
+        ' einem Leerzeichen in eine zweite Zeile um, die nicht zu sehen war (Fase: aus "A =" wurde "A").
+        For Each C As Control In Alle.Where(Function(x) (TypeOf x Is CheckBox OrElse TypeOf x Is RadioButton) AndAlso Not x.AutoSize AndAlso x.Height < 2 * x.Font.Height)
+            Dim Platz As Integer = C.ClientSize.Width - C.Padding.Horizontal - 16
+            If TextRenderer.MeasureText(C.Text, C.Font).Width * 6 / 7 > Platz Then Continue For
+            Do While TextRenderer.MeasureText(C.Text, C.Font).Width > Platz
                 C.Font = New Font(C.Font.FontFamily, C.Font.Size - 0.25F, C.Font.Style, C.Font.Unit)
             Loop
         Next

@@ -5,7 +5,7 @@
 ' a label is high enough for Mono to draw a line of its text, a label or button sized to its text ends before
 ' the next control of its row and no button of a window's tool strip lies under its overflow arrow. In the whole
 ' window, a list's rows are as high as its font, a check box's text aligned to its top stands there, and a text
-' that would end before the field in front of it or in one line of its own width in the designer's font (6/7 of
+' that would end before the field in front of it or in one line of its check box in the designer's font (6/7 of
 ' DejaVu's width) ends there too; at the opening size and 300 px wider, a number field shows its whole number, a
 ' button is high enough for Mono to draw a line of its text inside its 4 px margin and a control anchored to the
 ' right keeps its designer's distance to its container's right edge.
@@ -57,8 +57,8 @@ Public Class StandardteileIFensterTests
                     Dim Kästchen = If(TypeOf C Is Label, 0, 17), Text = C.Text <> "" AndAlso (TypeOf C Is Label OrElse TypeOf C Is CheckBox OrElse TypeOf C Is RadioButton)
                     If Text AndAlso Kästchen > 0 AndAlso CType(C, ButtonBase).TextAlign <= Drawing.ContentAlignment.TopRight AndAlso C.ClientSize.Height - C.Padding.Vertical > TextRenderer.MeasureText(C.Text, C.Font, New Drawing.Size(C.ClientSize.Width - C.Padding.Horizontal - Kästchen, 0), TextFormatFlags.WordBreak).Height Then Fehler.Add(Ort & " Text mittig statt oben")
                     Dim Anfang = C.Left + C.Padding.Left + Kästchen, Davor = C.Parent.Controls.Cast(Of Control).Take(C.Parent.Controls.IndexOf(C)).Where(Function(N) N.Visible AndAlso N.Left > Anfang AndAlso N.Top < C.Bottom - C.Padding.Bottom AndAlso N.Bottom > C.Top + C.Padding.Top).ToList()
-                    Dim Frei = Math.Min(Davor.Select(Function(N) N.Left).DefaultIfEmpty(Integer.MaxValue).Min(), C.Right - C.Padding.Right) - Anfang, Breite = TextRenderer.MeasureText(C.Text, C.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width
-                    If Text AndAlso Not C.AutoSize AndAlso (Davor.Count > 0 OrElse C.Height < 2 * C.Font.Height) AndAlso Breite > Frei AndAlso Breite * 6 / 7 <= Frei Then Fehler.Add(Ort & " Text " & Breite & " läuft unter " & If(Davor.Count > 0, Davor.First.Name, "den Rand") & " (" & Frei & " frei)")
+                    Dim Frei = Math.Min(Davor.Select(Function(N) N.Left).DefaultIfEmpty(0).Min(), C.Right - C.Padding.Right) - Anfang, Breite = TextRenderer.MeasureText(C.Text, C.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width
+                    If Text AndAlso Not C.AutoSize AndAlso Davor.Count > 0 AndAlso Breite > Frei AndAlso Breite * 6 / 7 <= Frei Then Fehler.Add(Ort & " Text " & Breite & " läuft unter " & Davor.First.Name & " (" & Frei & " frei)")
                 Next
             End Sub
         ' The whole window; distances to the right edge against the same dialog made anew and given the
@@ -73,6 +73,9 @@ Public Class StandardteileIFensterTests
                     If V Is Nothing OrElse ((C.Anchor And AnchorStyles.Left) <> 0 AndAlso (C.Anchor And AnchorStyles.Right) <> 0 AndAlso V.Width + C.Parent.DisplayRectangle.Width - V.Parent.DisplayRectangle.Width <= 0) Then Continue For
                     Dim Ort = Code & " " & F.Name & "." & C.Name & " " & C.Bounds.ToString
                     If TypeOf C Is UpDownBase AndAlso TextRenderer.MeasureText(C.Text, C.Font, Drawing.Size.Empty, TextFormatFlags.NoPadding).Width > C.Controls.OfType(Of TextBox).First().ClientSize.Width Then Fehler.Add(Ort & " Zahl abgeschnitten")
+                    ' Mono wraps a check or radio box's text wider than the room beside its box at a space, out of sight.
+                    Dim Platz = C.ClientSize.Width - C.Padding.Horizontal - 16, Zeile = TextRenderer.MeasureText(C.Text, C.Font).Width
+                    If (TypeOf C Is CheckBox OrElse TypeOf C Is RadioButton) AndAlso Not C.AutoSize AndAlso C.Width = V.Width AndAlso C.Height < 2 * C.Font.Height AndAlso Zeile > Platz AndAlso Zeile * 6 / 7 <= Platz Then Fehler.Add(Ort & " Text bricht in eine zweite Zeile um")
                     If TypeOf C Is Button AndAlso C.Text <> "" AndAlso C.Height - 8 < TextRenderer.MeasureText("X", C.Font).Height Then Fehler.Add(Ort & " zu niedrig für eine Zeile Text")
                     Dim Ist = C.Parent.DisplayRectangle.Right - C.Right, Soll = V.Parent.DisplayRectangle.Right - V.Right
                     If (C.Anchor And AnchorStyles.Right) <> 0 AndAlso Math.Abs(Ist - Soll) > 3 Then Fehler.Add(Ort & " " & Ist & " statt " & Soll & " vom rechten Rand")
