@@ -48,7 +48,11 @@ Partial Module Fu
         ' Die Splitter behalten ihre Lage aus dem Designer (oder vom letzten Aufruf) und werden nach der
         ' Fenstergröße wieder gesetzt; ein Splitter mit fester Panel2 rückte im schmaleren Fenster sonst
         ' an den Rand. Solange das Fenster verborgen ist, rechnet Mono dessen Lage mit der Breite 0 für
-        ' Panel2, daher gilt dort die Größe der Panel2 selbst (Bounds).
+        ' Panel2, daher gilt dort die Größe der Panel2 selbst (Bounds). Aus demselben Grund legt Mono
+        ' die Panel1 eines solchen Splitters verborgen über dessen ganze Breite: ein Splitter darin
+        ' (Stapelverarbeitung SC3, SC4) bekam seine Lage in dieser Breite, behielt beim Zeigen seine
+        ' Panel2, und der Editor wurde 75 Punkte schmal. Bis alle Lagen gesetzt sind, ist daher keine
+        ' Panel2 fest.
         Dim Splitter As List(Of SplitContainer) = ElementListe(Of SplitContainer)(F)
         Dim Abstände As New List(Of Integer)
         For Each SC As SplitContainer In Splitter
@@ -59,6 +63,10 @@ Partial Module Fu
             Else
                 Abstände.Add(SC.Height - SC.SplitterWidth - SC.Panel2.Bounds.Height)
             End If
+        Next
+        Dim FestePanel2 As List(Of SplitContainer) = Splitter.FindAll(Function(SC) SC.FixedPanel = FixedPanel.Panel2)
+        For Each SC As SplitContainer In FestePanel2
+            SC.FixedPanel = FixedPanel.None
         Next
         F.FormBorderStyle = CType(Art, FormBorderStyle)
         F.StartPosition = FormStartPosition.Manual
@@ -77,12 +85,21 @@ Partial Module Fu
         For i As Integer = 0 To Splitter.Count - 1
             Dim SC As SplitContainer = Splitter(i)
             Dim d As Integer = Abstände(i)
-            If Array.IndexOf(New SplitContainer() {SC2, SC3, SC4, SC5}, SC) >= 0 Then d = CInt(RegWert(Key, SC.Name, d))
+            If Array.IndexOf(New SplitContainer() {SC2, SC3, SC4, SC5}, SC) >= 0 Then
+                d = CInt(RegWert(Key, SC.Name, d))
+            ElseIf FestePanel2.Contains(SC) AndAlso d + SC.SplitterWidth + SC.Panel2MinSize > If(SC.Orientation = Orientation.Vertical, SC.Width, SC.Height) Then
+                ' Im kompakten Fenster liegt die Panel2 hinter dem Rand; mit ihrer Mindestbreite drückte
+                ' sie die Panel1 zusammen und stand selbst als Streifen da (Design: "Ver-bin-dlic-he").
+                SC.Panel2MinSize = 0
+            End If
             Try
                 If d > 0 AndAlso d <> SC.SplitterDistance Then SC.SplitterDistance = d
             Catch ex As Exception
                 ' Ein gespeicherter Wert außerhalb des Platzes bleibt unbeachtet.
             End Try
+        Next
+        For Each SC As SplitContainer In FestePanel2
+            SC.FixedPanel = FixedPanel.Panel2
         Next
         ' Ein Fenster außerhalb aller Bildschirme kommt auf den Hauptbildschirm zurück.
         Dim sichtbar As Boolean = False

@@ -5,7 +5,8 @@
 ' a label is high enough for Mono to draw a line of its text, a label or button sized to its text ends before
 ' the next control of its row and no button of a window's tool strip lies under its overflow arrow. In the whole
 ' window, at the opening size and 300 px wider, a number field shows its whole number and a control anchored to
-' the right keeps its designer's distance to its container's right edge.
+' the right keeps its designer's distance to its container's right edge; no split panel inside the window is
+' pushed to its minimum width and a splitter stands where the value of its name under the dialog's key puts it.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -18,6 +19,8 @@ Public Class StandardteileIFensterTests
         Dim Prüfen As Action(Of Form, String) =
             Sub(F, Code)
                 Dim SC1 = F.Controls.Find("SC1", False).OfType(Of SplitContainer)().FirstOrDefault()
+                Dim Schlüsselfeld = F.GetType.GetField("Key", Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance)
+                Dim Schlüssel = If(Schlüsselfeld Is Nothing, Nothing, CStr(Schlüsselfeld.GetValue(F)))
                 Dim Innen As Action(Of Control) = Nothing
                 Innen = Sub(Behälter)
                             Dim Rand = F.RectangleToClient(Behälter.RectangleToScreen(Behälter.ClientRectangle))
@@ -41,6 +44,18 @@ Public Class StandardteileIFensterTests
                             Next
                         End Sub
                 Innen(If(SC1 Is Nothing, CType(F, Control), SC1.Panel1))
+                Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
+                Alle = Function(K) K.Controls.Cast(Of Control)().SelectMany(Function(u) {u}.Concat(Alle(u)))
+                For Each SC In Alle(F).OfType(Of SplitContainer)()
+                    Dim Ort = Code & " " & F.Name & "." & SC.Name
+                    For Each P In {SC.Panel1, SC.Panel2}
+                        Dim Mindestens = If(P Is SC.Panel1, SC.Panel1MinSize, SC.Panel2MinSize)
+                        Dim Breite = If(SC.Orientation = Orientation.Vertical, P.Width, P.Height)
+                        If P.Visible AndAlso Mindestens > 0 AndAlso Breite = Mindestens AndAlso F.ClientRectangle.Contains(F.RectangleToClient(P.RectangleToScreen(P.ClientRectangle))) Then Fehler.Add(Ort & " Panel an die Mindestbreite gedrückt")
+                    Next
+                    Dim Stelle = If(SC Is SC1 OrElse Schlüssel Is Nothing, Nothing, Reg.Lesen(Schlüssel, SC.Name))
+                    If Stelle IsNot Nothing AndAlso CInt(Stelle) <> SC.SplitterDistance Then Fehler.Add(Ort & " Splitter bei " & SC.SplitterDistance & " statt " & Stelle.ToString)
+                Next
                 For Each T In F.Controls.OfType(Of ToolStrip)().Where(Function(x) x.OverflowButton.Visible)
                     If T.Items.Cast(Of ToolStripItem).Any(Function(K) K.Placement = ToolStripItemPlacement.Main AndAlso K.Available AndAlso K.Bounds.IntersectsWith(T.OverflowButton.Bounds)) Then Fehler.Add(Code & " " & F.Name & "." & T.Name & " Knopf unter dem Überlaufpfeil")
                 Next
