@@ -85,12 +85,17 @@ Partial Module Fu
         For i As Integer = 0 To Splitter.Count - 1
             Dim SC As SplitContainer = Splitter(i)
             Dim d As Integer = Abstände(i)
+            Dim Platz As Integer = If(SC.Orientation = Orientation.Vertical, SC.Width, SC.Height)
             If Array.IndexOf(New SplitContainer() {SC2, SC3, SC4, SC5}, SC) >= 0 Then
                 d = CInt(RegWert(Key, SC.Name, d))
-            ElseIf FestePanel2.Contains(SC) AndAlso d + SC.SplitterWidth + SC.Panel2MinSize > If(SC.Orientation = Orientation.Vertical, SC.Width, SC.Height) Then
+            ElseIf FestePanel2.Contains(SC) AndAlso d + SC.SplitterWidth + SC.Panel2MinSize > Platz Then
                 ' Im kompakten Fenster liegt die Panel2 hinter dem Rand; mit ihrer Mindestbreite drückte
                 ' sie die Panel1 zusammen und stand selbst als Streifen da (Design: "Ver-bin-dlic-he").
+                ' Einen Punkt breit bleibt sie: einem Element der Breite 0 gibt Mono beim Zeigen die Breite
+                ' seines X-Fensters von vorher zurück (Projektverwaltung: die Panel2 stand 178 breit da,
+                ' die links und rechts verankerten Elemente darin mit der Breite 0).
                 SC.Panel2MinSize = 0
+                d = Math.Min(d, Platz - SC.SplitterWidth - 1)
             End If
             Try
                 If d > 0 AndAlso d <> SC.SplitterDistance Then SC.SplitterDistance = d

@@ -16,6 +16,8 @@ Public Class StandardteileIFensterTests
         Sp.AktuelleSpracheEinlesen()
         NeuesCadLog()
         Dim Fehler As New List(Of String)
+        Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
+        Alle = Function(B) B.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(If(TypeOf C Is UpDownBase, {}, Alle(C))))
         Dim Prüfen As Action(Of Form, String) =
             Sub(F, Code)
                 Dim SC1 = F.Controls.Find("SC1", False).OfType(Of SplitContainer)().FirstOrDefault()
@@ -44,8 +46,6 @@ Public Class StandardteileIFensterTests
                             Next
                         End Sub
                 Innen(If(SC1 Is Nothing, CType(F, Control), SC1.Panel1))
-                Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
-                Alle = Function(K) K.Controls.Cast(Of Control)().SelectMany(Function(u) {u}.Concat(Alle(u)))
                 For Each SC In Alle(F).OfType(Of SplitContainer)()
                     Dim Ort = Code & " " & F.Name & "." & SC.Name
                     For Each P In {SC.Panel1, SC.Panel2}
@@ -62,8 +62,6 @@ Public Class StandardteileIFensterTests
             End Sub
         ' The whole window; distances to the right edge against the same dialog made anew and given the
         ' designer's measures.
-        Dim Alle As Func(Of Control, IEnumerable(Of Control)) = Nothing
-        Alle = Function(B) B.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(If(TypeOf C Is UpDownBase, {}, Alle(C))))
         Dim Ganz As Action(Of Form, String) =
             Sub(F, Code)
                 Dim Vorlage = CType(Activator.CreateInstance(F.GetType()), Form)
