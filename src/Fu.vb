@@ -55,7 +55,9 @@ Partial Module Fu
         ' Panel2 fest.
         Dim Splitter As List(Of SplitContainer) = ElementListe(Of SplitContainer)(F)
         Dim Abstände As New List(Of Integer)
+        Dim Panel2Breiten As New List(Of Integer)
         For Each SC As SplitContainer In Splitter
+            Panel2Breiten.Add(SC.Panel2.Bounds.Width)
             If SC.FixedPanel <> FixedPanel.Panel2 Then
                 Abstände.Add(SC.SplitterDistance)
             ElseIf SC.Orientation = Orientation.Vertical Then
@@ -88,14 +90,21 @@ Partial Module Fu
             Dim Platz As Integer = If(SC.Orientation = Orientation.Vertical, SC.Width, SC.Height)
             If Array.IndexOf(New SplitContainer() {SC2, SC3, SC4, SC5}, SC) >= 0 Then
                 d = CInt(RegWert(Key, SC.Name, d))
+            ElseIf FestePanel2.Contains(SC) AndAlso SC.Orientation = Orientation.Vertical AndAlso CBool(RegWert(Key, "TsErw", False)) Then
+                ' Im erweiterten Fenster behält die feste Panel2 wenigstens ihre Breite von vorher, soweit
+                ' die Panel1 so breit bleibt wie im kompakten Fenster: in der Projektverwaltung, deren Wmax
+                ' schmaler ist als der Designer, stand sie sonst als Streifen von 51 Punkten da.
+                d = Math.Max(Math.Min(d, Platz - SC.SplitterWidth - Panel2Breiten(i)), Math.Min(d, Platz - W + CInt(RegWert(Key, "Wmin", W)) - SC.SplitterWidth - 1))
             ElseIf FestePanel2.Contains(SC) AndAlso d + SC.SplitterWidth + SC.Panel2MinSize > Platz Then
                 ' Im kompakten Fenster liegt die Panel2 hinter dem Rand; mit ihrer Mindestbreite drückte
                 ' sie die Panel1 zusammen und stand selbst als Streifen da (Design: "Ver-bin-dlic-he").
-                ' Einen Punkt breit bleibt sie: einem Element der Breite 0 gibt Mono beim Zeigen die Breite
-                ' seines X-Fensters von vorher zurück (Projektverwaltung: die Panel2 stand 178 breit da,
-                ' die links und rechts verankerten Elemente darin mit der Breite 0).
+                ' Schmaler als ihre Mindestbreite ist sie nicht zu lesen und liegt ganz hinter dem Rand
+                ' (Design: der schmalere Rahmen unter Mono ließ 8 Punkte davon stehen). Einen Punkt breit
+                ' bleibt sie: einem Element der Breite 0 gibt Mono beim Zeigen die Breite seines X-Fensters
+                ' von vorher zurück (Projektverwaltung: die Panel2 stand 178 breit da, die links und rechts
+                ' verankerten Elemente darin mit der Breite 0).
                 SC.Panel2MinSize = 0
-                d = Math.Min(d, Platz - SC.SplitterWidth - 1)
+                d = Platz - SC.SplitterWidth - 1
             End If
             Try
                 If d > 0 AndAlso d <> SC.SplitterDistance Then SC.SplitterDistance = d
