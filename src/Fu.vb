@@ -188,20 +188,12 @@ Partial Module Fu
             Dim Vorn As List(Of Control) = C.Parent.Controls.Cast(Of Control)().Where(Function(N) N.Left > Anfang AndAlso (C.AutoSize OrElse C.Parent.Controls.IndexOf(N) < C.Parent.Controls.IndexOf(C)) AndAlso N.Top < C.Bottom - C.Padding.Bottom AndAlso N.Bottom > C.Top + C.Padding.Top).ToList()
             If Vorn.Count = 0 Then Continue For
             Dim Frei As Integer = Math.Min(Vorn.Min(Function(N) N.Left), If(C.AutoSize, Integer.MaxValue, C.Right - C.Padding.Right)) - Anfang
-            Dim Breite As Func(Of Integer) = Function() TextRenderer.MeasureText(C.Text, C.Font, Size.Empty, TextFormatFlags.NoPadding).Width
-            If Breite() * 6 / 7 > Frei Then Continue For
-            Do While Breite() > Frei
-                C.Font = New Font(C.Font.FontFamily, C.Font.Size - 0.25F, C.Font.Style, C.Font.Unit)
-            Loop
+            SchriftWieImDesigner(C, Function() TextRenderer.MeasureText(C.Text, C.Font, Size.Empty, TextFormatFlags.NoPadding).Width, Frei)
         Next
         ' Ebenso brach der Text eines Options- oder Kontrollkästchens, dem der Designer gerade Platz gab, an
         ' einem Leerzeichen in eine zweite Zeile um, die nicht zu sehen war (Fase: aus "A =" wurde "A").
         For Each C As Control In Alle.Where(Function(x) (TypeOf x Is CheckBox OrElse TypeOf x Is RadioButton) AndAlso Not x.AutoSize AndAlso x.Height < 2 * x.Font.Height)
-            Dim Platz As Integer = C.ClientSize.Width - C.Padding.Horizontal - 16
-            If TextRenderer.MeasureText(C.Text, C.Font).Width * 6 / 7 > Platz Then Continue For
-            Do While TextRenderer.MeasureText(C.Text, C.Font).Width > Platz
-                C.Font = New Font(C.Font.FontFamily, C.Font.Size - 0.25F, C.Font.Style, C.Font.Unit)
-            Loop
+            SchriftWieImDesigner(C, Function() TextRenderer.MeasureText(C.Text, C.Font).Width, C.ClientSize.Width - C.Padding.Horizontal - 16)
         Next
         ' Mono rechnet den Abstand eines links und rechts verankerten Elements zum rechten Rand neu, wenn
         ' sein Behälter sichtbar wird, auch während es im zu schmalen Behälter auf die Breite 0 gedrückt
@@ -264,6 +256,17 @@ Partial Module Fu
 
     ''' <summary>Das Kästchen (13 Punkte) eines Kontrollkästchens oder Optionsfelds und sein Abstand zum Text unter Mono.</summary>
     Private Const Kästchen As Integer = 17
+
+    ''' <summary>
+    ''' Schreibt den Text von C kleiner, bis seine Breite (in DejaVu Sans gemessen) in Frei passt, wenn er
+    ''' in der Schrift des Designers (6/7 davon) dort passt; sonst bleibt er, wie er ist.
+    ''' </summary>
+    Private Sub SchriftWieImDesigner(ByVal C As Control, ByVal Breite As Func(Of Integer), ByVal Frei As Integer)
+        If Breite() * 6 / 7 > Frei Then Exit Sub
+        Do While Breite() > Frei
+            C.Font = New Font(C.Font.FontFamily, C.Font.Size - 0.25F, C.Font.Style, C.Font.Unit)
+        Loop
+    End Sub
 
     Private Sub TasteImZahlenfeld(ByVal sender As Object, ByVal e As KeyEventArgs)
         GetType(UpDownBase).GetProperty("ChangingText", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(CType(sender, Control).Parent, False)
