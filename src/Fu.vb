@@ -74,7 +74,8 @@ Partial Module Fu
         F.StartPosition = FormStartPosition.Manual
         F.Left = CInt(RegWert(Key, "L", 0))
         F.Top = CInt(RegWert(Key, "T", 0))
-        If CBool(RegWert(Key, "TsErw", False)) Then
+        Dim Erweitert As Boolean = CBool(RegWert(Key, "TsErw", False))
+        If Erweitert Then
             W = CInt(RegWert(Key, "Wmax", F.Width))
             H = CInt(RegWert(Key, "Hmax", F.Height))
         Else
@@ -90,7 +91,7 @@ Partial Module Fu
             Dim Platz As Integer = If(SC.Orientation = Orientation.Vertical, SC.Width, SC.Height)
             If Array.IndexOf(New SplitContainer() {SC2, SC3, SC4, SC5}, SC) >= 0 Then
                 d = CInt(RegWert(Key, SC.Name, d))
-            ElseIf FestePanel2.Contains(SC) AndAlso SC.Orientation = Orientation.Vertical AndAlso CBool(RegWert(Key, "TsErw", False)) Then
+            ElseIf FestePanel2.Contains(SC) AndAlso SC.Orientation = Orientation.Vertical AndAlso Erweitert Then
                 ' Im erweiterten Fenster behält die feste Panel2 wenigstens ihre Breite von vorher, soweit
                 ' die Panel1 so breit bleibt wie im kompakten Fenster: in der Projektverwaltung, deren Wmax
                 ' schmaler ist als der Designer, stand sie sonst als Streifen von 51 Punkten da.
