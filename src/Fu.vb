@@ -226,9 +226,10 @@ Partial Module Fu
         Next
         ' Windows schreibt die Zeilen einer ListBox (DrawMode Normal) so hoch wie ihre Schrift, Mono so hoch
         ' wie ItemHeight: in den Infolisten (Stapelverarbeitung, Elemente reduzieren: 11 Punkte für 13)
-        ' überlagerten sich die Zeilen. Zeilen niedriger als die Schrift werden so hoch wie sie.
-        For Each L As ListBox In Alle.OfType(Of ListBox)().Where(Function(x) x.DrawMode = DrawMode.Normal AndAlso x.ItemHeight < x.Font.Height)
-            L.ItemHeight = L.Font.Height
+        ' überlagerten sich die Zeilen. Zeilen niedriger als eine Zeile der Schrift werden so hoch wie sie,
+        ' gemessen wie bei den Labels (mit Font.Height fehlten die Unterlängen: "gelöscht").
+        For Each L As ListBox In Alle.OfType(Of ListBox)().Where(Function(x) x.DrawMode = DrawMode.Normal AndAlso x.ItemHeight < TextRenderer.MeasureText("X", x.Font).Height)
+            L.ItemHeight = TextRenderer.MeasureText("X", L.Font).Height
         Next
         ' Mono lässt den Text einer Tabellenzeile weg, die niedriger ist als ihre Schrift samt Rand,
         ' Windows zeigt ihn: die Rahmenlisten (Zeilen 15 Punkte hoch) blieben leer. Solche Zeilen

@@ -66,7 +66,7 @@ Public Class StandardteileIFensterTests
                 ' room inside its padding.
                 For Each C In Alle(F).Where(Function(x) x.Visible)
                     Dim Ort = Code & " " & F.Name & "." & C.Name & "(" & C.GetType.Name & ") " & C.Bounds.ToString
-                    If TypeOf C Is ListBox AndAlso CType(C, ListBox).ItemHeight < C.Font.Height Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
+                    If TypeOf C Is ListBox AndAlso CType(C, ListBox).ItemHeight < TextRenderer.MeasureText("X", C.Font).Height Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
                     Dim Kästchen = If(TypeOf C Is Label, 0, 17), Text = C.Text <> "" AndAlso (TypeOf C Is Label OrElse TypeOf C Is CheckBox OrElse TypeOf C Is RadioButton)
                     If Text AndAlso Kästchen > 0 AndAlso CType(C, ButtonBase).TextAlign <= Drawing.ContentAlignment.TopRight AndAlso C.ClientSize.Height - C.Padding.Vertical > TextRenderer.MeasureText(C.Text, C.Font, New Drawing.Size(C.ClientSize.Width - C.Padding.Horizontal - Kästchen, 0), TextFormatFlags.WordBreak).Height Then Fehler.Add(Ort & " Text mittig statt oben")
                     Dim Anfang = C.Left + C.Padding.Left + Kästchen, Davor = C.Parent.Controls.Cast(Of Control).Take(C.Parent.Controls.IndexOf(C)).Where(Function(N) N.Visible AndAlso N.Left > Anfang AndAlso N.Top < C.Bottom - C.Padding.Bottom AndAlso N.Bottom > C.Top + C.Padding.Top).ToList()
