@@ -82,6 +82,10 @@ Partial Module Fu
             W = CInt(RegWert(Key, "Wmin", F.Width))
             H = CInt(RegWert(Key, "Hmin", F.Height))
         End If
+        ' Windows macht ein Fenster höchstens 12 Punkte größer als den Bildschirm, Mono nicht: die erweiterte
+        ' Stapelverarbeitung (Wmax 1500) lag auf 1280 Punkten mit Schließen hinter dem Rand.
+        W = Math.Min(W, Screen.FromControl(F).Bounds.Width + 12)
+        H = Math.Min(H, Screen.FromControl(F).Bounds.Height + 12)
         If W > 0 Then F.Width = W
         If H > 0 Then F.Height = H
         F.TopMost = CBool(RegWert(Key, "TsFix", False))

@@ -10,6 +10,7 @@
 ' button is high enough for Mono to draw a line of its text inside its 4 px margin and a control anchored to the
 ' right keeps its designer's distance to its container's right edge; no split panel inside the window is pushed
 ' to its minimum width and a splitter stands where the value of its name under the dialog's key puts it.
+' The expanded batch window is no wider than the screen and 12 px.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -133,7 +134,14 @@ Public Class StandardteileIFensterTests
                     Next
                 Next
             Next
+            ' The expanded window (Wmax 1500) stays within the screen and 12 px, as Windows keeps it.
+            Reg.Schreiben("Stapelverarbeitung", "TsErw", True)
+            Fu.StarteBefehl("", "P_SV", "")
+            Dim Erweitert = Application.OpenForms.OfType(Of Stapelverarbeitung)().First()
+            If Erweitert.Width > Screen.FromControl(Erweitert).Bounds.Width + 12 Then Fehler.Add("P_SV erweitert " & Erweitert.Bounds.ToString & " breiter als der Bildschirm")
+            Erweitert.Close()
         Finally
+            Reg.Schreiben("Stapelverarbeitung", "TsErw", False)
             Programm.ProgArtWahl = Vorher
             Uhr.Dispose()
         End Try
