@@ -10,6 +10,7 @@
 ' button is high enough for Mono to draw a line of its text inside its 4 px margin and a control anchored to the
 ' right keeps its designer's distance to its container's right edge; no split panel inside the window is pushed
 ' to its minimum width and a splitter stands where the value of its name under the dialog's key puts it.
+' The expanded batch window is no wider than the screen and 12 px.
 Public Class StandardteileIFensterTests
 
     <Fact>
@@ -66,7 +67,7 @@ Public Class StandardteileIFensterTests
                 ' room inside its padding.
                 For Each C In Alle(F).Where(Function(x) x.Visible)
                     Dim Ort = Code & " " & F.Name & "." & C.Name & "(" & C.GetType.Name & ") " & C.Bounds.ToString
-                    If TypeOf C Is ListBox AndAlso CType(C, ListBox).ItemHeight < C.Font.Height Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
+                    If TypeOf C Is ListBox AndAlso CType(C, ListBox).ItemHeight < TextRenderer.MeasureText("X", C.Font).Height Then Fehler.Add(Ort & " Zeile zu niedrig für ihren Text")
                     Dim Kästchen = If(TypeOf C Is Label, 0, 17), Text = C.Text <> "" AndAlso (TypeOf C Is Label OrElse TypeOf C Is CheckBox OrElse TypeOf C Is RadioButton)
                     If Text AndAlso Kästchen > 0 AndAlso CType(C, ButtonBase).TextAlign <= Drawing.ContentAlignment.TopRight AndAlso C.ClientSize.Height - C.Padding.Vertical > TextRenderer.MeasureText(C.Text, C.Font, New Drawing.Size(C.ClientSize.Width - C.Padding.Horizontal - Kästchen, 0), TextFormatFlags.WordBreak).Height Then Fehler.Add(Ort & " Text mittig statt oben")
                     Dim Anfang = C.Left + C.Padding.Left + Kästchen, Davor = C.Parent.Controls.Cast(Of Control).Take(C.Parent.Controls.IndexOf(C)).Where(Function(N) N.Visible AndAlso N.Left > Anfang AndAlso N.Top < C.Bottom - C.Padding.Bottom AndAlso N.Bottom > C.Top + C.Padding.Top).ToList()
@@ -133,7 +134,14 @@ Public Class StandardteileIFensterTests
                     Next
                 Next
             Next
+            ' The expanded window (Wmax 1500) stays within the screen and 12 px, as Windows keeps it.
+            Reg.Schreiben("Stapelverarbeitung", "TsErw", True)
+            Fu.StarteBefehl("", "P_SV", "")
+            Dim Erweitert = Application.OpenForms.OfType(Of Stapelverarbeitung)().First()
+            If Erweitert.Width > Screen.FromControl(Erweitert).Bounds.Width + 12 Then Fehler.Add("P_SV erweitert " & Erweitert.Bounds.ToString & " breiter als der Bildschirm")
+            Erweitert.Close()
         Finally
+            Reg.Schreiben("Stapelverarbeitung", "TsErw", False)
             Programm.ProgArtWahl = Vorher
             Uhr.Dispose()
         End Try
