@@ -84,8 +84,9 @@ Partial Module Fu
         End If
         ' Windows macht ein Fenster höchstens 12 Punkte größer als den Bildschirm, Mono nicht: die erweiterte
         ' Stapelverarbeitung (Wmax 1500) lag auf 1280 Punkten mit Schließen hinter dem Rand.
-        W = Math.Min(W, Screen.FromControl(F).Bounds.Width + 12)
-        H = Math.Min(H, Screen.FromControl(F).Bounds.Height + 12)
+        Dim Bildschirm As Rectangle = Screen.FromControl(F).Bounds
+        W = Math.Min(W, Bildschirm.Width + 12)
+        H = Math.Min(H, Bildschirm.Height + 12)
         If W > 0 Then F.Width = W
         If H > 0 Then F.Height = H
         F.TopMost = CBool(RegWert(Key, "TsFix", False))
@@ -232,8 +233,9 @@ Partial Module Fu
         ' wie ItemHeight: in den Infolisten (Stapelverarbeitung, Elemente reduzieren: 11 Punkte für 13)
         ' überlagerten sich die Zeilen. Zeilen niedriger als eine Zeile der Schrift werden so hoch wie sie,
         ' gemessen wie bei den Labels (mit Font.Height fehlten die Unterlängen: "gelöscht").
-        For Each L As ListBox In Alle.OfType(Of ListBox)().Where(Function(x) x.DrawMode = DrawMode.Normal AndAlso x.ItemHeight < TextRenderer.MeasureText("X", x.Font).Height)
-            L.ItemHeight = TextRenderer.MeasureText("X", L.Font).Height
+        For Each L As ListBox In Alle.OfType(Of ListBox)().Where(Function(x) x.DrawMode = DrawMode.Normal)
+            Dim Zeile As Integer = TextRenderer.MeasureText("X", L.Font).Height
+            If L.ItemHeight < Zeile Then L.ItemHeight = Zeile
         Next
         ' Mono lässt den Text einer Tabellenzeile weg, die niedriger ist als ihre Schrift samt Rand,
         ' Windows zeigt ihn: die Rahmenlisten (Zeilen 15 Punkte hoch) blieben leer. Solche Zeilen
