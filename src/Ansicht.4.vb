@@ -70,9 +70,9 @@ Partial Public Class Ansicht
             Next
             d = BCadObj.ActiveDocument.Layouts
             For I1 As Short = 0 To d.count - 1
-                If mL = "Layouts.item(I).name" Then PP = True
+                If d.item(I1).Name.ToString = mL Then PP = True
             Next
-            If PP Then
+            If Not PP Then
                 BCadObj.ActiveDocument.Layouts.Add(mL)
             End If
             e = BCadObj.ActiveDocument.Viewports
@@ -138,7 +138,7 @@ Partial Public Class Ansicht
                 Case Else
                     ScriptBase &= " ""_O"" ""_C"""
                     Be4 = Be1 + Tf1 + Th1
-                    Be1 = Be1 + Tf1 + Th1
+                    Tf4 = Be1 + Tf1 + Th1
             End Select
             ' Any value other than E or A adds no projection option.
             Select Case CStr(Reg.Lesen(Key, "AnsichtA"))
@@ -203,6 +203,9 @@ Partial Public Class Ansicht
             ' If the command did not switch to a layout, no views were made and nothing is moved.
             If CAD.ParameterGet("CTAB").ToString.ToUpper = "MODEL" Then
                 MsgBox(Sp.An(63) & vbCrLf & Sp.An(64), vbInformation + vbMsgBoxSetForeground + vbSystemModal, Me.Text)
+                AFenster.Checked = (Reg.Lesen(Key, "AF"))
+                OptionenAusführenEinstellen()
+                aktuall = True
                 Exit Sub
             End If
             ' The minimum is reset to find the lower left corner of all new viewports.
@@ -227,8 +230,10 @@ Partial Public Class Ansicht
             For I1 As Short = 0 To a.count - 1
                 If a.item(I1).Layer = "Drafting Viewports" Or a.item(I1).Layer = vpLG Then
                     a.item(I1).Move(AX1, ZP1)
-                    a.item(I1).RemoveHiddenLines = False
-                    a.item(I1).ShadePlot = 2
+                    If a.item(I1).ObjectName.ToString = "AcDbViewport" Then
+                        a.item(I1).RemoveHiddenLines = False
+                        a.item(I1).ShadePlot = 2
+                    End If
                 End If
             Next
             CAD.ZoomGrenzen()
@@ -237,7 +242,10 @@ Partial Public Class Ansicht
             OptionenAusführenEinstellen()
             aktuall = True
         Catch ex As Exception
-
+            MsgBox(ex.Message, vbCritical + vbMsgBoxSetForeground + vbSystemModal, Me.Text)
+            AFenster.Checked = (Reg.Lesen(Key, "AF"))
+            OptionenAusführenEinstellen()
+            aktuall = True
         End Try
     End Sub
 
