@@ -307,8 +307,10 @@ Partial Public Class Ansicht
 
                                     CAD.AddLine(Punkte, 1, 2, 0, 0)
                                 End If
-                                Weg = Weg & "(List " & point2(0).ToString.Replace(",", ".") & " " &
-                                    point2(1).ToString.Replace(",", ".") & " " & "0)"
+                                If schritt = 0 Then
+                                    Weg = Weg & "(List " & point2(0).ToString.Replace(",", ".") & " " &
+                                        point2(1).ToString.Replace(",", ".") & " " & "0)"
+                                End If
                                 schritt = schritt + 1
                             Loop
                         Catch ex As Exception
