@@ -99,6 +99,7 @@ Partial Public Class Ansicht
                     End Select
                 Next
             Catch ex As Exception
+                MsgBox(ex.Message, vbCritical + vbMsgBoxSetForeground + vbSystemModal, Me.Text)
             End Try
             Exit Do
         Loop
@@ -188,6 +189,10 @@ Partial Public Class Ansicht
         CAD.ZurückAnfang()
         OptionenAusführenEinstellen()
         If AnsichtsViewVorhanden() = False Then
+            AFenster.Checked = CBool(Reg.Lesen(Key, "AF"))
+            OptionenAusführenEinstellen()
+            aktuall = True
+            CAD.ZurückEnde()
             Exit Sub
         End If
         Fu.FensterEinAus(Me, False)
@@ -218,6 +223,10 @@ Partial Public Class Ansicht
         CAD.ZurückAnfang()
         OptionenAusführenEinstellen()
         If AnsichtsViewVorhanden() = False Then
+            AFenster.Checked = CBool(Reg.Lesen(Key, "AF"))
+            OptionenAusführenEinstellen()
+            aktuall = True
+            CAD.ZurückEnde()
             Exit Sub
         End If
         Fu.FensterEinAus(Me, False)
