@@ -427,7 +427,7 @@ Partial Public Class Wälzlager
             O(60, 2) = O(0, 2)
 
             O(62, 0) = O(60, 0) + Rundung
-            O(62, 1) = O(61, 1) + c2 / 2
+            O(62, 1) = O(0, 1) + c2 / 2
             O(62, 2) = O(0, 2)
             ' 0.41421356 is tan(22.5°), as the comment states.
             O(62, 3) = -0.41421356       ' -22,5 Grad
@@ -544,7 +544,7 @@ Partial Public Class Wälzlager
             O(87, 0) = O(65, 0)
             O(87, 1) = -O(65, 1)
             O(87, 2) = O(65, 2)
-            O(87, 3) = -O(66, 3)
+            O(87, 3) = -O(65, 3)
 
             O(88, 0) = O(66, 0)
             O(88, 1) = -O(66, 1)
@@ -566,6 +566,7 @@ Partial Public Class Wälzlager
             O(92, 0) = O(70, 0)
             O(92, 1) = -O(70, 1)
             O(92, 2) = O(70, 2)
+            O(92, 3) = -O(70, 3)
 
             O(93, 0) = O(71, 0)
             O(93, 1) = -O(71, 1)
