@@ -405,6 +405,7 @@ Friend Class Bearbeitungstext
                         e.Graphics.DrawEllipse(LineStift, p1.X - 5, p1.Y - 5, 10, 10)
                 End Select
         End Select
+        LineStift.Dispose()
     End Sub
     Private Sub Bild_HintergrundFarbe()
         ' Values other than 0 and 1 leave the current colours unchanged.
@@ -437,8 +438,8 @@ Friend Class Bearbeitungstext
         If aktuall Then DateiSchreiben()
     End Sub
     ''' <summary>
-    ''' A missing file gives an empty list. A line with more than three "|" fields throws on the
-    ''' fourth column, and the outer Catch then stops reading, leaving the remaining lines out.
+    ''' A missing file gives an empty list. Fields beyond the grid's columns are ignored, and the
+    ''' line itself is still read.
     ''' </summary>
     Private Sub DateiLesen()
         Dim Datei As String = Reg.Lesen("Pfad", "ProgrammDaten") & TextDateiNamen, i As Short, s As Short, z As Short
@@ -461,11 +462,11 @@ Friend Class Bearbeitungstext
                     If x(i).ToString.StartsWith("*") Then
                         TextListe.Rows(z).DefaultCellStyle.BackColor = Color.Gray
                         TextListe.Rows(z).DefaultCellStyle.ForeColor = Color.White
-                        For s = 0 To y.Length - 1
+                        For s = 0 To Math.Min(y.Length, TextListe.Columns.Count) - 1
                             TextListe.Item(s, z).Value = y(s)
                         Next
                     Else
-                        For s = 0 To y.Length - 1
+                        For s = 0 To Math.Min(y.Length, TextListe.Columns.Count) - 1
                             TextListe.Item(s, z).Value = y(s)
                         Next
                     End If
@@ -477,7 +478,7 @@ Friend Class Bearbeitungstext
             Dim Zeile As Short = Reg.Lesen(Key, "LP")
             Try
                 TextListe.Rows(Zeile).Selected = True
-                TextListe.SelectedRows(Zeile).Selected = True
+                TextListe.SelectedRows(0).Selected = True
                 TextListe.FirstDisplayedScrollingRowIndex = Zeile
                 TextListe.Refresh()
             Catch ex As Exception
@@ -728,8 +729,8 @@ Friend Class Bearbeitungstext
         Close()
     End Sub
     ''' <summary>
-    ''' Places the chosen annotation in the drawing while the dialog is hidden. The Catch only shows
-    ''' the window again; the CAD restore steps at the end run only on success.
+    ''' Places the chosen annotation in the drawing while the dialog is hidden. On an error the Catch
+    ''' runs the CAD restore steps, shows the window again and reports the message.
     ''' </summary>
     Private Sub Ok()
 
@@ -945,7 +946,14 @@ Friend Class Bearbeitungstext
 
             Call Fu.FensterEinAus(Me, True)
         Catch ex As Exception
+            Try
+                CAD.AltParameterSetzen()
+                CAD.BksSetzen()
+                CAD.ZurückEnde()
+            Catch
+            End Try
             Call Fu.FensterEinAus(Me, True)
+            MsgBox(ex.Message, vbMsgBoxSetForeground + vbExclamation, Me.Text)
         End Try
 
     End Sub
