@@ -353,8 +353,8 @@ Public Class Bem
         ' The distances are multiplied by the drawing scale and written with a decimal point,
         ' because Lisp does not read a comma as part of a number. For example, 10 at scale 2
         ' becomes "20.000".
-        maxa = String.Format("{0:N3}", CDbl(Reg.Lesen("Einstellungen", "AbVollBem")) * skl).Replace(",", ".")
-        maxb = String.Format("{0:N3}", CDbl(Reg.Lesen("Einstellungen", "AbBemBem")) * skl).Replace(",", ".")
+        maxa = String.Format("{0:F3}", CDbl(Reg.Lesen("Einstellungen", "AbVollBem")) * skl).Replace(",", ".")
+        maxb = String.Format("{0:F3}", CDbl(Reg.Lesen("Einstellungen", "AbBemBem")) * skl).Replace(",", ".")
         CAD.ZurückAnfang()
         ' Each rotated or aligned dimension gets a signed distance l of its dimension line from p0
         ' along its own direction w. The list is sorted by l. The first row is moved to AB1 and
@@ -397,7 +397,7 @@ Public Class Bem
             "(setq P1 (polar p0 w 100))" +
             "(setq P2 (polar p10 (- w (/ pi 2)) 100))" +
             "(setq p3 (inters p0 p1 p10 p2 nil))" +
-            "(if (= w (angle p0 p3))(setq l (distance p0 p3))" +
+            "(if (>= (+ (* (- (car p3) (car p0)) (cos w)) (* (- (cadr p3) (cadr p0)) (sin w))) 0)(setq l (distance p0 p3))" +
             "(setq l (- (distance p0 p3))" +
             "))" +
             "(setq Liste (append Liste (list (list l en w))))" +
@@ -413,7 +413,7 @@ Public Class Bem
             "(setq def (entget (nth 1 (nth i liste))))" +
             "(setq w (nth 2 (nth i liste)))" +
             "(setq l (nth 0 (nth i liste)))" +
-            "(if (and (< lv (+ l 1)) (> lv (- l 1)))" +
+            "(if (and (> i 0) (< lv (+ l 1)) (> lv (- l 1)))" +
             "(setq lv lv)" +
             "(progn" +
             "(If (= i 0) (setq ab ab1) (setq ab (+ ab ab2)))" +
