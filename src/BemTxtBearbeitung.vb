@@ -140,7 +140,7 @@ Public Class BemTxtBearbeitung
         If Nr = 19 Then Wahl19.Checked = True Else Wahl19.Checked = False
         If Nr = 20 Then Wahl20.Checked = True Else Wahl20.Checked = False
         ' The OK button tooltip follows the selection only while tooltips are on.
-        If CBool(Reg.Lesen("Einstellungen", "mTT")) Then mnuTsOK.ToolTipText = Sp.BT(Nr + 1)
+        If CBool(Reg.Lesen("Einstellungen", "mTT")) Then mnuTsOK.ToolTipText = Sp.BT(If(Nr < 13, Nr + 1, If(Nr = 13, 1, Nr)))
         Select Case Nr
             Case 1, 2, 3
                 prüfen.Visible = True
@@ -552,8 +552,8 @@ Public Class BemTxtBearbeitung
 
 
                 Case 17
-                    Auswahlsatz = CAD.AuswahlsatzWählen("DIMENSION,ARC_DIMENSION", "")
                     CAD.StatusAnzeige(Sp.BT(0) & " - " & Sp.BT(17), False)
+                    Auswahlsatz = CAD.AuswahlsatzWählen("DIMENSION,ARC_DIMENSION", "")
 
                     If IsNothing(Auswahlsatz) Then Exit Select
                     For dim1 = 0 To CInt(Auswahlsatz.count - 1)
@@ -582,8 +582,8 @@ Public Class BemTxtBearbeitung
                     Next
 
                 Case 18
-                    Auswahlsatz = CAD.AuswahlsatzWählen("DIMENSION,ARC_DIMENSION", "")
                     CAD.StatusAnzeige(Sp.BT(0) & " - " & Sp.BT(18), False)
+                    Auswahlsatz = CAD.AuswahlsatzWählen("DIMENSION,ARC_DIMENSION", "")
 
                     If IsNothing(Auswahlsatz) Then Exit Select
                     For dim1 = 0 To CInt(Auswahlsatz.count - 1)
