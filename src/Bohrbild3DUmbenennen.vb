@@ -66,7 +66,7 @@ Public Class Bohrbild3Dumbenennen
             If Eingabe.Text.Length <> s.Length Then
                 ' Assigning Text re-enters this handler.
                 Eingabe.Text = s
-                Eingabe.SelectionStart = CaretPos - 1
+                Eingabe.SelectionStart = Math.Max(0, CaretPos - 1)
                 Eingabe.SelectionLength = 0
             End If
         End If
