@@ -46,6 +46,7 @@ Partial Public Class Bohrlochliste
                 CAD.MoveObjekt(IbObj, InsPosIst, 0, 1)
             End If
         Catch Fel As Exception
+            MsgBox(Fel.Message)
         End Try
         ' These run after the Try whether or not it failed, so the window is enabled again and the
         ' coordinate system reset in every case past CAD.Start.
@@ -353,9 +354,9 @@ Partial Public Class Bohrlochliste
             Select Case Tab.SelectedIndex
                 Case 0    'Seitenanzahl berechnen
                     If DruckGesSeiten = 0 Then
-                        ' Pages are counted by stepping down 49 lines at a time from RowCount - 1.
-                        ' For example, 100 rows give 99, 50, 1, -48, which is 3 pages.
-                        Dl3 = L.RowCount - 1
+                        ' Pages are counted by stepping down 49 lines at a time from RowCount.
+                        ' For example, 100 rows give 100, 51, 2, -47, which is 3 pages.
+                        Dl3 = L.RowCount
                         Do While Dl3 > 0
                             Dl3 = Dl3 - DruckMaxZeZee
                             DruckGesSeiten += 1
@@ -416,7 +417,7 @@ Partial Public Class Bohrlochliste
                     End If
                 Case 1
                     If DruckGesSeiten = 0 Then
-                        Dl3 = L.RowCount - 1    'Seitenbruch bei ...,   'brucht wenn geprint wird , Auswahl hat kein GesSieiten
+                        Dl3 = CNC.Text.Split(vbLf).Length    'Seitenbruch bei ...,   'brucht wenn geprint wird , Auswahl hat kein GesSieiten
                         Do While Dl3 > 0
                             Dl3 = Dl3 - DruckMaxZeZee   'haubpparb letzte zeile = ges
                             DruckGesSeiten += 1
@@ -436,9 +437,9 @@ Partial Public Class Bohrlochliste
 
                             Case 2
                                 ' The first tab-separated part is padded to 50 with dots. If the
-                                ' line would reach 126 characters, the second part is cut to 126 -
-                                ' 50 - 4 = 72 characters and closed with "...)".
-                                If DruckZeichenProZeiIn <= (DataW(0).ToString.PadRight(50, " ") & DataW(1).ToString).ToString.Length Then 'Mehr als vorhandene Zeichen in der Zelle
+                                ' line would reach 126 characters and the second part is longer than
+                                ' 126 - 50 - 4 = 72, it is cut to 72 characters and closed with "...)".
+                                If DruckZeichenProZeiIn <= (DataW(0).ToString.PadRight(50, " ") & DataW(1).ToString).ToString.Length AndAlso DataW(1).ToString.Length > DruckZeichenProZeiIn - 50 - 4 Then 'Mehr als vorhandene Zeichen in der Zelle
                                     DlTxt2 &= DataW(0).ToString.PadRight(50, ".") & DataW(1).ToString.Substring(0, DruckZeichenProZeiIn - 50 - 4) & "...)" 'zu lang dann kürzen 
                                 Else
                                     DlTxt2 &= DataW(0).ToString.PadRight(50, ".") & DataW(1).ToString
@@ -477,6 +478,9 @@ Partial Public Class Bohrlochliste
                 e.HasMorePages = True
             End If
         End If
+        SchreibFormat.Dispose()
+        SchriftArt.Dispose()
+        SchriftFarbe.Dispose()
         DruckAKseiten += 1              'nächste Seite drucken
     End Sub
 
@@ -633,13 +637,13 @@ Partial Public Class Bohrlochliste
         Dim Xwert, Ywert, Zwert As String
         Dim Nks As String = Me.NK.Value.ToString  'nachkommastellen
         Dim Op As String = CncOpEn.Text
-        ' Format N uses the current culture with group separators and Nks decimals. For example,
+        ' Format F uses the current culture without group separators and Nks decimals. For example,
         ' 12.5 with 3 decimals gives 12.500, which is trimmed below to 12.5.
-        Xwert = String.Format("{0:N" & Nks & "}", Startpunkt(0))
-        Ywert = String.Format("{0:N" & Nks & "}", Startpunkt(1))
-        Zwert = String.Format("{0:N" & Nks & "}", Startpunkt(2))
+        Xwert = String.Format("{0:F" & Nks & "}", Startpunkt(0))
+        Ywert = String.Format("{0:F" & Nks & "}", Startpunkt(1))
+        Zwert = String.Format("{0:F" & Nks & "}", Startpunkt(2))
 
-        If LO.Nodes(1).Nodes("Nnull").Checked Then  'letzte Nullen Wegwerfen
+        If LO.Nodes(1).Nodes("Nnull").Checked AndAlso Me.NK.Value > 0 Then  'letzte Nullen Wegwerfen
             Xwert = Xwert.TrimEnd("0").TrimEnd(",").TrimEnd(".")
             Ywert = Ywert.TrimEnd("0").TrimEnd(",").TrimEnd(".")
             Zwert = Zwert.TrimEnd("0").TrimEnd(",").TrimEnd(".")
