@@ -28,6 +28,7 @@ Partial Public Class Bohrlochliste
                 CNC_BefehlAK = CncB1.Text
             Case Else
                 MsgBox(item.Art)
+                Exit Sub
         End Select
 
         ' CNC_Werkzeug(0) holds the last tool key, the slot's tool text plus the diameter (for
@@ -41,11 +42,11 @@ Partial Public Class Bohrlochliste
         CNC_N += 10
         CNC_Rtf = CNC_Rtf & "\cf1 N" & CNC_N.ToString.PadLeft(3, "0")
 
-        X = String.Format("{0:N" & NKString & "}", item.X)
-        y = String.Format("{0:N" & NKString & "}", item.y)
-        Z = String.Format("{0:N" & NKString & "}", item.z)
+        X = String.Format("{0:F" & NKString & "}", item.X)
+        y = String.Format("{0:F" & NKString & "}", item.y)
+        Z = String.Format("{0:F" & NKString & "}", item.z)
 
-        If LO.Nodes.Item(1).Nodes.Item("Nnull").Checked = True Then
+        If LO.Nodes.Item(1).Nodes.Item("Nnull").Checked = True AndAlso NK.Value > 0 Then
             ' Drops trailing zeros and then the decimal separator, either comma or dot depending
             ' on culture: "12,500" becomes "12,5" and "10,000" becomes "10".
             X = X.TrimEnd("0").TrimEnd(",").TrimEnd(".")
@@ -99,11 +100,11 @@ Partial Public Class Bohrlochliste
 
                 Zeile = CncB3.Text
 
-                X = String.Format("{0:N" & NKString & "}", Startpunkt(0))
-                y = String.Format("{0:N" & NKString & "}", Startpunkt(1))
-                Z = String.Format("{0:N" & NKString & "}", Startpunkt(2))
+                X = String.Format("{0:F" & NKString & "}", Startpunkt(0))
+                y = String.Format("{0:F" & NKString & "}", Startpunkt(1))
+                Z = String.Format("{0:F" & NKString & "}", Startpunkt(2))
 
-                If LO.Nodes(1).Nodes("Nnull").Checked = True Then
+                If LO.Nodes(1).Nodes("Nnull").Checked = True AndAlso NK.Value > 0 Then
                     X = X.TrimEnd("0").TrimEnd(",").TrimEnd(".")
                     y = y.TrimEnd("0").TrimEnd(",").TrimEnd(".")
                     Z = Z.TrimEnd("0").TrimEnd(",").TrimEnd(".")
@@ -174,6 +175,7 @@ Partial Public Class Bohrlochliste
     Private Sub StartpunktSetzen()
         Dim Block As Object
         Block = BlockSuchen("ZENDERO_CncStartPunkt")
+        If Block Is Nothing Then Exit Sub
 
         Startpunkt(0) = Block.InsertionPoint(0)
         Startpunkt(1) = Block.InsertionPoint(1)
