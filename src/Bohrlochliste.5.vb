@@ -79,7 +79,7 @@ Partial Public Class Bohrlochliste
                                    "Text kann nicht mehr angezeigt werden", vbInformation + vbSystemModal + vbMsgBoxSetForeground, Me.Text)
                     End Select
                     ' The tag lets the cleanup at the top find this text next time.
-                    CAD.OBVAZA_CNC_BohrlochDatenSchreiben(TextPosition, "PosNr")
+                    If Ebene <= 11 Then CAD.OBVAZA_CNC_BohrlochDatenSchreiben(TextPosition, "PosNr")
 
                 Next Zeile
             End If
