@@ -147,7 +147,7 @@ Friend Class Bohrungen
         Dim i As Short
         ' The leading "|" makes the first entry an empty string. Selecting it means "no
         ' tolerance", and TolText turns it into "".
-        Dim ToleranzWerte As String = "|H6|H7|H8|H9|H10|H11|H12|H13|H14|F6|F7|F8|F9|F10|±0,01|±0,05|±0,1|±0,2|±0,5|+0,01|+0,05|+0,1|+0,2|+0,5|-0,01|+0,05|-0,1|-0,2|-0,5"
+        Dim ToleranzWerte As String = "|H6|H7|H8|H9|H10|H11|H12|H13|H14|F6|F7|F8|F9|F10|±0,01|±0,05|±0,1|±0,2|±0,5|+0,01|+0,05|+0,1|+0,2|+0,5|-0,01|-0,05|-0,1|-0,2|-0,5"
         Dim TW As Array = ToleranzWerte.Split(CType("|", Char))
         For i = 0 To CType(TW.Length - 1, Short)
             T1.Items.Add(TW(i).ToString)
@@ -804,8 +804,10 @@ Friend Class Bohrungen
                     ' Solids are not built in paper space. The saved parameters and UCS are
                     ' restored and the form is shown again before leaving.
                     If CAD.ImPapierbereich() Then
+                        CAD.StatusAnzeige("", False)
                         CAD.AltParameterSetzen()
                         CAD.BksSetzen()
+                        CAD.ZurückEnde()
                         Fu.FensterEinAus(Me, True)
                         Exit Sub
                     End If
@@ -1020,8 +1022,10 @@ Friend Class Bohrungen
                 Case 8
                     SkWi = 0
                     If CAD.ImPapierbereich() Then
+                        CAD.StatusAnzeige("", False)
                         CAD.AltParameterSetzen()
                         CAD.BksSetzen()
+                        CAD.ZurückEnde()
                         Fu.FensterEinAus(Me, True)
                         Exit Sub
                     End If
@@ -1087,7 +1091,7 @@ Friend Class Bohrungen
                 Case 9 : PL = Wahl9.ToolTipText
                 Case 10 : PL = Wahl10.ToolTipText
             End Select
-            ' Any failure during insertion is swallowed. The cleanup below therefore always runs
+            ' Any failure during insertion is caught and reported. The cleanup below therefore always runs
             ' and the form always comes back.
             Try
                 Select Case CType(Reg.Lesen("Einstellungen", "aB"), Integer)
@@ -1118,6 +1122,7 @@ Friend Class Bohrungen
                         End If
                 End Select
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
             CAD.StatusAnzeige("", False)
             CAD.AltParameterSetzen()
