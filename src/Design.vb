@@ -382,7 +382,7 @@ Public Class Design
 
 
             Sel = CAD.AuswahlsatzFenster("")                                ' Ao
-            Fu.FensterEinAus(Me, False)                                         ' Das Fenster vor- bzw. zurückstellen
+            Fu.FensterEinAus(Me, True)                                          ' Das Fenster vor- bzw. zurückstellen
 
             For pos = 0 To Sel.count - 1
                 Dim Farbe As String                                     ' Farbe
