@@ -475,6 +475,7 @@ Public Class DwgDatenEditor
             Dim NaechsteZeile As Integer = L1.SelectedRows(0).Index
             ' Clears the row of the open catalogue, then moves on like mnuL2Weiter.
             L1.Rows(LetztegewählteMenüZeile).Cells("Wert").Value = ""
+            AnzeigeDatenSichern(True)
             NaechsteZeile += 1
             L1.Rows(NaechsteZeile).Selected = True
         Catch ex As Exception
@@ -763,7 +764,7 @@ Public Class DwgDatenEditor
             Text = Reg.Lesen(Me.Key, Key)
             ' Restores the node last clicked in this catalogue, which L2_NodeMouseClick stores per
             ' catalogue under "L2_Pos_<name>". Find searches all levels.
-            Dim Treffer As TreeNode() = L2.Nodes.Find(Text, True)
+            Dim Treffer As TreeNode() = If(String.IsNullOrEmpty(Text), New TreeNode() {}, L2.Nodes.Find(Text, True))
             If Treffer.Length > 0 Then
                 L2.SelectedNode = Treffer(0)
                 Reg.Vorgabe(Me.Key, Key, "0000")
@@ -788,6 +789,7 @@ Public Class DwgDatenEditor
 
     Private Sub L2_DatenKopierenVon()
         Dim Text As String
+        If L2.SelectedNode Is Nothing Then Exit Sub
         Text = L2.SelectedNode.Text
         Try
             ' InStr is 1-based, so subtracting 1 gives the value length; "7.85" followed by U+00A0
@@ -854,6 +856,7 @@ Public Class DwgDatenEditor
         Dim Ps(0, 2) As Double
         Dim Pt(1, 3) As Double
         Dim MaS As Double
+        Dim Stufe As Int16 = 0
         Try
             If CAD.Start(True, True) Then
                 Fu.FensterEinAus(Me, False)
@@ -865,7 +868,9 @@ Public Class DwgDatenEditor
                 ' The coordinate system and parameters saved here are restored below in reverse
                 ' order.
                 CAD.BksSichernWsetzen()
+                Stufe = 1
                 CAD.AltParameterSichern()
+                Stufe = 2
                 Layer.Setzen(6)
                 ' ok holds the last entity before the text is added and ikreis the circle, so
                 ' together they bracket the new text and circle passed to InsertMR.
@@ -884,10 +889,17 @@ Public Class DwgDatenEditor
                 Me.Visible = True
                 CAD.AltParameterSetzen()
                 CAD.BksSetzen()
+                Stufe = 0
                 Fu.FensterEinAus(Me, True)
             End If
         Catch ex As Exception
+            Try
+                If Stufe = 2 Then CAD.AltParameterSetzen()
+                If Stufe >= 1 Then CAD.BksSetzen()
+            Catch
+            End Try
             Me.Visible = True
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -1088,9 +1100,14 @@ Public Class DwgDatenEditor
                 Pfad = ""
             End If
 
-            ' The record is found by the active drawing's name, in upper case without ".DWG". This
-            ' also applies when the path comes from the project.
-            Dateiname = Definitionen.BCadObj.ActiveDocument.Name.ToUpper.Replace(".DWG", "")
+            ' The record is found by the drawing's name, in upper case without ".DWG": the active
+            ' drawing's, or with no drawing open in CAD the one selected in the project list, as
+            ' L1_DatenInListeEinlesen shows them.
+            If sw_projekt And Not sw_cad Then
+                Dateiname = ProjektVerwaltung.L1.SelectedRows(0).Cells("L1_DateiNamen").Value.ToString.ToUpper.Replace(".DWG", "")
+            Else
+                Dateiname = Definitionen.BCadObj.ActiveDocument.Name.ToUpper.Replace(".DWG", "")
+            End If
 
             If System.IO.File.Exists(Pfad & Definitionen.DatenBankNamen) Then
                 ' DBF_Datei(True) is paired with DBF_Datei(False) after the write and again in the
@@ -1477,10 +1494,10 @@ Public Class DwgDatenEditor
         Dim Dichte As Double
         Try
             Dim Tx As String = L2.SelectedNode.Text
-            ' Density is the catalogue text before the first U+00A0. The dot is swapped for a
-            ' comma before the implicit conversion in the current culture, so a comma decimal
-            ' separator is assumed. No node or no U+00A0 gives density 0 and a weight of 0.
-            Dichte = Tx.Substring(0, InStr(Tx, ChrW(160)) - 1).Replace(".", ",")
+            ' Density is the catalogue text before the first U+00A0. A comma is swapped for a
+            ' dot and the value is parsed culture-independently, so both separators work. No
+            ' node or no U+00A0 gives density 0 and a weight of 0.
+            Dichte = Double.Parse(Tx.Substring(0, InStr(Tx, ChrW(160)) - 1).Replace(",", "."), System.Globalization.CultureInfo.InvariantCulture)
         Catch ex As Exception
             Dichte = 0.0
         End Try
