@@ -288,6 +288,7 @@ Public Class Editor
                 Call Reg.Schreiben(Key, "BildEinNamen", .SafeFileName)                                      '*
                 Call Reg.Schreiben(Key, "BildEinIndex", .FilterIndex)                                            '*
                 Clipboard.Clear()
+                bilddatei.Dispose()
                 rtbDoc.Modified = True
             End If
         End With
@@ -315,6 +316,8 @@ Public Class Editor
         format = DataFormats.GetFormat(DataFormats.Bitmap)
         If rtbDoc.CanPaste(format) Then rtbDoc.Paste(format)
         Clipboard.Clear()
+        bilddatei.Dispose()
+        IO.File.Delete(pfad)
         rtbDoc.Modified = True
     End Sub
 
@@ -890,6 +893,7 @@ Public Class Editor
                                 Clipboard.SetDataObject(bilddatei)
                                 format = DataFormats.GetFormat(DataFormats.Bitmap)
                                 If rtbDoc.CanPaste(format) Then rtbDoc.Paste(format)
+                                bilddatei.Dispose()
                             End If
                             rtbDoc.SelectAll()
                             ' Cutting the whole header, image included, empties the box and puts
@@ -1020,6 +1024,7 @@ Public Class Editor
                 rtbDoc.Visible = True
 
             Catch ex As Exception
+                rtbDoc.Visible = True
                 MsgBox("Fehler beim einlesen der Datei!" & vbCrLf & vbCrLf & ex.Message, (64 + 64 + 4096 + 65536), Sp.Ues(0) & Definitionen.Programm.Überschrift)
             End Try
 
