@@ -893,7 +893,7 @@ Friend Class Einstiche
                         Else
                             CAD.AddDimLinear(Punkt, 2, 3, CSng(OffsetZAB), "V", "%%c<>" & BemTol("H11", ""))
                         End If
-                        If Wahl12 = 3 Then CAD.AddDimLinear(Punkt, 15, 3, CSng(-OffsetZAB - (Eingabe2 / 2)), "H", "(<> n)")
+                        If Wahl12 = 2 Then CAD.AddDimLinear(Punkt, 15, 3, CSng(-OffsetZAB - (Eingabe2 / 2)), "H", "(<> n)")
                     End If
                     If mH.CheckState = System.Windows.Forms.CheckState.Checked Then
                         Layer.NummerSeiteSetzen(7, "ZE", False)
@@ -935,7 +935,7 @@ Friend Class Einstiche
                     Punkt(9, 0) = Punkt(0, 0) - OffsetM
                     Punkt(9, 1) = Punkt(0, 1)
                     Punkt(9, 2) = 0
-                    Punkt(10, 0) = Punkt(2, 0) + OffsetM
+                    Punkt(10, 0) = Punkt(3, 0) + OffsetM
                     Punkt(10, 1) = Punkt(0, 1)
                     Punkt(10, 2) = 0
                     Punkt(11, 0) = Punkt(1, 0) - Eingabe3
@@ -985,7 +985,7 @@ Friend Class Einstiche
                             CAD.AddDimLinear(Punkt, 3, 7, CSng(OffsetZAB), "V", "%%c<>" & BemTol("", "h11"))
                             CAD.AddDimLinear(Punkt, 4, 8, CSng(OffsetZAB + OffsetPAB), "V", "%%c<>" & BemTol("", "f7"))
                         End If
-                        If Wahl12 = 3 Then CAD.AddDimLinear(Punkt, 15, 8, CSng(-OffsetZAB - Eingabe1), "H", "(<> n)")
+                        If Wahl12 = 2 Then CAD.AddDimLinear(Punkt, 15, 8, CSng(-OffsetZAB - Eingabe1), "H", "(<> n)")
                     End If
                     If mH.CheckState = System.Windows.Forms.CheckState.Checked Then
                         Layer.NummerSeiteSetzen(7, "ZE", False)
@@ -1000,8 +1000,10 @@ Friend Class Einstiche
                     ' The extruded solid is only built in model space. In paper space the saved
                     ' state is restored and the form is shown again without drawing.
                     If CAD.ImPapierbereich() Then
+                        CAD.StatusAnzeige("", False)
                         CAD.AltParameterSetzen()
                         CAD.BksSetzen()
+                        CAD.ZurückEnde()
                         Fu.FensterEinAus(Me, True)
                         Exit Sub
                     End If
@@ -1059,8 +1061,8 @@ Friend Class Einstiche
                             CAD.AddDimLinear(Punkt, 4, 7, CSng(OffsetZAB + OffsetPAB + Radius0), "H", "%%c<>" & BemTol("", "f7"))
                             CAD.AddDimLinear(Punkt, 5, 6, CSng(OffsetZAB + Radius0), "H", "%%c<>" & BemTol("", "h11"))
                         Else
-                            CAD.AddDimLinear(Punkt, 4, 7, CSng(OffsetZAB + OffsetPAB + Radius1), "H", "%%c<>" & BemTol("H11", ""))
-                            CAD.AddDimLinear(Punkt, 5, 6, CSng(OffsetZAB + Radius1), "H", "%%c<>" & BemTol("H7", ""))
+                            CAD.AddDimLinear(Punkt, 4, 7, CSng(OffsetZAB + OffsetPAB + Radius0), "H", "%%c<>" & BemTol("H11", ""))
+                            CAD.AddDimLinear(Punkt, 5, 6, CSng(OffsetZAB + Radius0), "H", "%%c<>" & BemTol("H7", ""))
                         End If
                     End If
                     If mM.CheckState = System.Windows.Forms.CheckState.Checked Then
