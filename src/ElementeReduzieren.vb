@@ -13,7 +13,7 @@ Public Class ElementeReduzieren
 
     ''' <summary>
     ''' One line from the selection. gelöscht marks a deleted entity. geändert marks a line whose
-    ''' end points were moved by a merge, so its Länge and Winkel no longer match the entity. SP,
+    ''' end points were moved by a merge; its Länge is taken again from the entity then. SP,
     ''' EP, Winkel and Länge hold values rounded by GenauigkeitBerechnen.
     ''' </summary>
     Structure ASL
@@ -172,6 +172,7 @@ Public Class ElementeReduzieren
         If aktuall Then
             Reg.Schreiben(Key, "Tab", Tab.SelectedIndex)
             TabAK()
+            AnzeigeAk()
         End If
     End Sub
 
@@ -282,12 +283,12 @@ Public Class ElementeReduzieren
     End Sub
 
     ''' <summary>
-    ''' The OK button is enabled when at least one 2D option is checked. This runs regardless of the
-    ''' selected tab, so with all 2D options cleared the 3D and block tabs cannot run either.
+    ''' The OK button is enabled when at least one 2D option is checked. On the 3D and block tabs it
+    ''' is always enabled.
     ''' </summary>
     Private Sub AnzeigeAk()
         Dim Aktiv As Boolean
-        If DoppelteLinienEntfernen.CheckState = CheckState.Unchecked And LinienEntfernenKleiner.CheckState = CheckState.Unchecked _
+        If Tab.SelectedIndex = 0 And DoppelteLinienEntfernen.CheckState = CheckState.Unchecked And LinienEntfernenKleiner.CheckState = CheckState.Unchecked _
             And DoppelteBögenEntfernen.CheckState = CheckState.Unchecked And DoppelteKreiseEntfernen.CheckState = CheckState.Unchecked Then
             Aktiv = False
         Else : Aktiv = True
@@ -581,8 +582,8 @@ Public Class ElementeReduzieren
                                         Select Case True
                                             ' The first two cases take no action, so such pairs
                                             ' are left unchanged.
-                                            Case Uml > 0 And Abwin > Linien(i).Länge + Uml + Linien(j).Länge
-                                            Case Endpa > 0 And Anfpa > Linien(i).Länge + Endpa + Linien(j).Länge
+                                            Case Uml > 0 And Abwin >= Linien(i).Länge + Uml + Linien(j).Länge
+                                            Case Abwin > 0 And Uml >= Linien(i).Länge + Abwin + Linien(j).Länge
                                             Case Anfpa = 0 And Endpa = 0
                                                 Linien(j).Objekt.delete() : Linien(j).gelöscht = True : Lp += 1
                                             ' j lies inside i. Example: i from 0 to 10 and j from
@@ -649,6 +650,7 @@ Public Class ElementeReduzieren
                                             Case Else
                                                 CAD.Prompt("Eine nicht bearbeitete Linie ist vorhanden", 2)
                                         End Select
+                                        If Linien(i).geändert Then p1 = Linien(i).Objekt.StartPoint : p2 = Linien(i).Objekt.endPoint : Linien(i).Länge = GenauigkeitBerechnen(Linien(i).Objekt.Length)
                                     End If
                                 End If
                             End If
@@ -673,8 +675,7 @@ Public Class ElementeReduzieren
 
     ''' <summary>
     ''' Deletes lines shorter than LinienEntfernenKleinerWert. Lines deleted or changed by the
-    ''' duplicate step are skipped, because a merged line's Länge still holds its length from before
-    ''' the merge. It always returns 0, so these deletions do not count toward KlErz, and the log
+    ''' duplicate step are skipped. It always returns 0, so these deletions do not count toward KlErz, and the log
     ''' always reports a single pass.
     ''' </summary>
     Private Function LinienEntfernenKleinerBearbeiten(ByVal AL As Object, ByVal Lz As Integer) As Integer
