@@ -265,7 +265,7 @@ Partial Friend Class Federn
         If aktuall = True Then
             Eingabe_Messen(Me, D_Dm)
             Reg.Schreiben(Key, "D_Dm", D_Dm.Value)
-            ZugEingabePrüfen()
+            DruckEingabePrüfen()
         End If
     End Sub
 
@@ -273,7 +273,7 @@ Partial Friend Class Federn
         If aktuall = True Then
             Eingabe_Messen(Me, D_Lg)
             Reg.Schreiben(Key, "D_Lg", D_Lg.Value)
-            ZugEingabePrüfen()
+            DruckEingabePrüfen()
         End If
     End Sub
     Private Sub Z_d_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Z_d.SelectedValueChanged
