@@ -442,6 +442,8 @@ Partial Friend Class Federn
                         If CAD.ImPapierbereich() Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.StatusAnzeige("", False)
+                            CAD.ZurückEnde()
                             Fu.FensterEinAus(Me, True)
                             Return
                         End If
@@ -530,7 +532,7 @@ Partial Friend Class Federn
                         Pfad = CAD.AddTorus(Ma, 5, Dm2, Dd2)
                         Koerper = CAD.Union3D(Koerper, Pfad)
                         ' => Rand bilden und in Höhe verschieben
-                        LispCode = "(defun PM_Federn()(command ""_slice"" (entlast) """" ""XY"" (list 0 0 -" & Lg.ToString & ") (list 0 0 0))(princ))"
+                        LispCode = "(defun PM_Federn()(command ""_slice"" (entlast) """" ""XY"" (list 0 0 -" & Lg.ToString(System.Globalization.CultureInfo.InvariantCulture) & ") (list 0 0 0))(princ))"
                         CAD.LispCodeStart(LispCode, "(PM_Federn)", 0, False)
 
                         ' => Teiletext
@@ -562,6 +564,8 @@ Partial Friend Class Federn
                         If CAD.ImPapierbereich() Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.StatusAnzeige("", False)
+                            CAD.ZurückEnde()
                             Fu.FensterEinAus(Me, True)
                             Return
                         End If
