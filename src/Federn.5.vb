@@ -66,7 +66,7 @@ Partial Class Federn
 
         KP(6, 0) = PI2(0) : KP(6, 1) = PI2(1) : KP(6, 2) = PI2(2)
 
-        KPM(3, 0) = KP(6, 0) : KPM(3, 1) = KP(6, 1) - (LG / AnWi) : KPM(6, 2) = KP(5, 2)
+        KPM(3, 0) = KP(6, 0) : KPM(3, 1) = KP(6, 1) - (LG / AnWi) : KPM(3, 2) = KP(6, 2)
 
         PI2 = CAD.Polar(KP, 2, CAD.Angle(KP, 1, 2) + (Math.PI / 2), Rad)
         KP(7, 0) = PI2(0) : KP(7, 1) = PI2(1) : KP(7, 2) = PI2(2) : KP(7, 3) = 1            ' Winkel 90° Markierung
