@@ -164,6 +164,7 @@ Partial Public Class Freistich
         If Nr <> Aktiv Then
             aktuall = False
             Call ListeEinlesen()
+            Call AnzeigeAK()
             aktuall = True
         End If
     End Sub
@@ -689,7 +690,7 @@ Partial Public Class Freistich
                             ' Pa(2) is always the upper and Pa(3) the lower end of the vertical
                             ' edge. Likewise Pa(4) is the left and Pa(5) the right end of the
                             ' horizontal edge, whichever way the line was drawn.
-                            Case Grad0 - Bogen To Grad0 + Bogen
+                            Case Grad0 - Bogen To Grad0 + Bogen, Grad360 - Bogen To Grad360 + Bogen
                                 Pa(4, 0) = .StartPoint(0)
                                 Pa(4, 1) = .StartPoint(1)
                                 Pa(5, 0) = .EndPoint(0)
@@ -716,7 +717,7 @@ Partial Public Class Freistich
 
                     With ak2a
                         Select Case CDbl(.Angle)
-                            Case Grad0 - Bogen To Grad0 + Bogen
+                            Case Grad0 - Bogen To Grad0 + Bogen, Grad360 - Bogen To Grad360 + Bogen
                                 Pa(4, 0) = .StartPoint(0)
                                 Pa(4, 1) = .StartPoint(1)
                                 Pa(5, 0) = .EndPoint(0)
