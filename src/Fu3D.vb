@@ -31,10 +31,10 @@ Friend Class Fu3D
         Layer.Freeze = False
         Layer.Lock = False
         ' The layer is switched on, thawed and unlocked before it becomes current. Afterwards it
-        ' is hidden again so geometry drawn on it does not show.
+        ' is switched off again so geometry drawn on it does not show; the current layer can't be
+        ' frozen.
         CAD.ParameterSet("CLAYER", "BIM_SUBTRACT")
         Layer.LayerOn = False
-        Layer.Freeze = True
         Layer.color = BricscadDb.AcColor.acRed
         Layer.Description = "OBVAZA Eldabex 3D"
     End Sub
@@ -102,6 +102,10 @@ Friend Class Fu3D
         If B9 <> "" Then Xdaten = Xdaten & B9 & d & TU(W9) & d
         If B10 <> "" Then Xdaten = Xdaten & B10 & d & TU(W10) & d
         If B11 <> "" Then Xdaten = Xdaten & B11 & d & TU(W11) & d
+        If B12 <> "" Then Xdaten = Xdaten & B12 & d & TU(W12) & d
+        If B13 <> "" Then Xdaten = Xdaten & B13 & d & TU(W13) & d
+        If B14 <> "" Then Xdaten = Xdaten & B14 & d & TU(W14) & d
+        If B15 <> "" Then Xdaten = Xdaten & B15 & d & TU(W15) & d
         ' Trim strips separators at both ends. An empty Art drops the leading field, and empty
         ' Nummer fields with no pair after them vanish. Either change shifts the indexes that
         ' erstellenEnde reads.
@@ -221,9 +225,9 @@ Friend Class Fu3D
                             Layer.NullSetzen()
                             s = "(defun PM_3D_Einfuegen()(Command ""_UCS"" ""_W""  ""_UCS"" ""_ZA"" " & UcsKennListe & " " & NUcsKoordListe & ") (Command" _
                         & """_BMINSERT"" """ & p & KName & """" _
-                        & """_R""" & Fu.BogenmassInGrad(Winkel).ToString & """" _
+                        & """_R""" & Fu.BogenmassInGrad(Winkel).ToString.Replace(",", ".") & """" _
                         & p & KName & """" _
-                        & """_R""" & Winkel & "" _
+                        & """_R""" & Winkel.ToString.Replace(",", ".") & "" _
                         & "(List 0 0 0))(princ))"
                             CAD.LispCodeStart(s, "(PM_3D_Einfuegen)", 2, True)
                             CAD.BefehlAbbruch()
