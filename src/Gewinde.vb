@@ -1192,8 +1192,10 @@ Friend Class Gewinde
                     ' restoring calls as the normal end, so the form is shown again.
                     If CAD.ImPapierbereich = True Then
                         '3D nicht im Papierbereich
+                        CAD.StatusAnzeige("", False)
                         CAD.AltParameterSetzen()
                         CAD.BksSetzen()
+                        CAD.ZurückEnde()
                         Fu.FensterEinAus(Me, True)
                         Exit Sub
                     End If
@@ -1593,8 +1595,10 @@ Friend Class Gewinde
                     SenkWi = 0
                     If CAD.ImPapierbereich = True Then
                         '3D nicht im Papierbereich
+                        CAD.StatusAnzeige("", False)
                         CAD.AltParameterSetzen()
                         CAD.BksSetzen()
+                        CAD.ZurückEnde()
                         Fu.FensterEinAus(Me, True)
                         Exit Sub
                     End If
@@ -1618,14 +1622,13 @@ Friend Class Gewinde
                                     P1(0, 0) = D2w / 2 - Z1
                                     P1(0, 1) = P1(0, 1) - Pw / 2
                                     OBVAZA1 = CAD.Polar(P1, 0, Aw90Z, Z1)
+                                    Ker(j, 0) = OBVAZA1(0)
                                     If j = 1 Then
                                         Ker(j, 1) = 0
                                         P1(0, 1) = P1(0, 1) - OBVAZA1(1)
                                     Else
                                         Ker(j, 1) = OBVAZA1(1)
                                     End If
-                                    Ker(j, 0) = OBVAZA1(0)
-                                    Ker(j, 1) = OBVAZA1(1)
                                     OBVAZA1 = CAD.Polar(P1, 0, Aw270p, Z1)
                                     Ker(j + 1, 0) = OBVAZA1(0)
                                     Ker(j + 1, 1) = OBVAZA1(1)
@@ -1766,8 +1769,8 @@ Friend Class Gewinde
                     Bez = Wahl9.ToolTipText
             End Select
 
-            ' Any exception raised while inserting is dropped, and the closing calls below still
-            ' run.
+            ' Any exception raised while inserting is shown to the user, and the closing calls
+            ' below still run.
             Try
                 Select Case CInt(Reg.Lesen("Einstellungen", "aB"))
                     Case Is = 0 ' nicht in Aufnahmeblöcke einfügen, aber auch
@@ -1796,6 +1799,7 @@ Friend Class Gewinde
                         End If
                 End Select
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
             End Try
             CAD.StatusAnzeige("", False)
             CAD.AltParameterSetzen()
