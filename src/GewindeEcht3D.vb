@@ -809,13 +809,13 @@ Public Class GewindeEcht3D
                 Case GA0.Checked
                 Case GA1.Checked
                     Sw = Polkreisradius * 2 * 2.5 * 0.5
-                    Hr = Math.Tan(0.6134 * Polkreisradius * 2 / Sw)
+                    Hr = Math.Atan(0.6134 * Polkreisradius * 2 / Sw)
                     Has2 = CAD.AddExtruded(CAD.AddRegion(Pkt, 22, 22), Sw, Hr)
                     Has1 = CAD.Subtraction3D(Has1, Has2)
                     Pkt(27, 2) = Pkt(27, 2) + Sw
                 Case GA2.Checked
                     Sw = Polkreisradius * 2 * 2.5 * 1.3
-                    Hr = Math.Tan(0.6134 * Polkreisradius * 2 / Sw)
+                    Hr = Math.Atan(0.6134 * Polkreisradius * 2 / Sw)
                     Has2 = CAD.AddExtruded(CAD.AddRegion(Pkt, 22, 22), Sw, Hr)
                     Has1 = CAD.Subtraction3D(Has1, Has2)
                     Pkt(27, 2) = Pkt(27, 2) + Sw
@@ -853,11 +853,11 @@ Public Class GewindeEcht3D
             Layer.NummerSeiteSetzen(7, "3E", True)
             CAD.AddCircle(Pkt, 28)
             CAD.AddCircle(Pkt, 22)
-            If Fin Then CAD.AddCircle(Pkt, 23)
+            If GA0w Then CAD.AddCircle(Pkt, 23)
             If Fau Then
                 CAD.AddCircle(Pkt, 27)
             Else
-                If GA0w Then CAD.AddCircle(Pkt, 24)
+                If Fin Then CAD.AddCircle(Pkt, 24)
             End If
         End If
         '*********************
