@@ -2147,7 +2147,7 @@ Partial Public Class Gewindestift
                                 ObjID = CAD.AddLine(Bild, 8, 9, 0, 0)
                                 CAD.OBVAZA_TeileNrSchreiben(ObjID, BE1, BE2, 0, 0, 0)
 
-                                CAD.AddLine(Bild, 10, 11, 0, 0)
+                                ObjID = CAD.AddLine(Bild, 10, 11, 0, 0)
                                 CAD.OBVAZA_TeileNrSchreiben(ObjID, BE1, BE2, 0, 0, 0)
 
 
@@ -2271,6 +2271,8 @@ Partial Public Class Gewindestift
                                 If CAD.ImPapierbereich Then
                                     CAD.AltParameterSetzen()
                                     CAD.BksSetzen()
+                                    CAD.StatusAnzeige("", False)
+                                    CAD.ZurückEnde()
                                     Fu.FensterEinAus(Me, True)
                                     Exit Sub
                                 End If
@@ -2551,7 +2553,7 @@ Partial Public Class Gewindestift
                                         TM1 = CAD.AddExtruded(CAD.AddRegion(Bild, 0, 0), Z2 * 1.5, 0)         'L3
 
                                         If "ISO4766_4" = AkWahl.Daten(AkWahl.AKDatenSatz).Normnamen & "_" & AkWahl.Daten(AkWahl.AKDatenSatz).AnsichsNr Then
-                                            TM2 = CAD.AddExtruded(CAD.AddRegion(Bild, 1, 1), Z2 * 1.5, -(DiL - Math.Tan(Z2 / ((D - D2) / 2))))
+                                            TM2 = CAD.AddExtruded(CAD.AddRegion(Bild, 1, 1), Z2 * 1.5, -(DiL - Math.Atan(Z2 / ((D - D2) / 2))))
                                         Else
                                             TM2 = CAD.AddExtruded(CAD.AddRegion(Bild, 1, 1), Z2 * 1.5, -Fu.GradInBogenmass(45))         'L4
                                         End If
