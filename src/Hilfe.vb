@@ -38,8 +38,8 @@ Friend Class Hilfe
         aktuall = True
     End Sub
     Private Sub Hilfe_FormClosing(eventSender As Object, eventArgs As FormClosingEventArgs) Handles MyBase.FormClosing
-        Reg.Schreiben(Key, "L", Left)
-        Reg.Schreiben(Key, "T", Top)
+        Reg.Schreiben(Key, "L", If(WindowState = FormWindowState.Normal, Left, RestoreBounds.Left))
+        Reg.Schreiben(Key, "T", If(WindowState = FormWindowState.Normal, Top, RestoreBounds.Top))
         If aktuall Then
             ' Size is saved only in the normal state, so a minimized or maximized size never
             ' overwrites the restored size.
