@@ -30,6 +30,7 @@ Public Class Informationen
         Next
         info = WebBrowser.DocumentText.ToUpper
         ih = InStr(info, "<INFO")
+        If ih = 0 Then Exit Sub
         ip = InStr(info.Substring(ih), ">")
         ' If the page starts with <INFO 400 300>, ih=1, ip=13 and the text kept is "400 300",
         ' width then height.
