@@ -314,6 +314,8 @@ Public Class Kantensymbol
             ' The corner circle has a fixed 20-pixel diameter and does not scale with the preview.
             e.Graphics.DrawEllipse(myPen, UsP1.X - 10, UsP1.Y - 10, 20, 20)
         End If
+        myPen.Dispose()
+        SchriFt.Dispose()
 
         'ToolTipp
         Dim TTtext As String = ""
@@ -329,6 +331,7 @@ Public Class Kantensymbol
                 Case 0 : TTtext &= ka0.Text
                 Case 1 : TTtext &= ka1.Text
                 Case 2 : TTtext &= ka2.Text
+                Case 3 : TTtext &= ka3.Text
             End Select
 
             TT.SetToolTip(Bild, TTtext)
