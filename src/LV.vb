@@ -329,6 +329,7 @@ Friend Class LV
                 mnuLtyp.DropDownItems.Add(D.Item(i).Name.ToUpper)
             Next
         Else
+            mnuLtyp.DropDownItems.Clear()
             mnuLtyp.DropDownItems.Add("CONTINUOUS")
         End If
     End Sub
