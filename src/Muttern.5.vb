@@ -1647,6 +1647,7 @@ Partial Class Muttern
                 '***************************************************************************************
                 ' Abbrechen wenn sich der Text im Papierraum befindet
                 If CAD.ImPapierbereich() Then
+                    CAD.ZurückEnde()
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
                     Fu.FensterEinAus(Me, True)
@@ -1734,6 +1735,7 @@ Partial Class Muttern
                 '***************************************************************************************
                 ' Abbrechen wenn sich der Text im Papierraum befindet
                 If CAD.ImPapierbereich() Then
+                    CAD.ZurückEnde()
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
                     Fu.FensterEinAus(Me, True)
@@ -1852,6 +1854,7 @@ Partial Class Muttern
                 '***************************************************************************************
                 ' Abbrechen wenn sich der Text im Papierraum befindet
                 If CAD.ImPapierbereich() Then
+                    CAD.ZurückEnde()
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
                     Fu.FensterEinAus(Me, True)
