@@ -258,7 +258,7 @@ Friend Class Neu
 
         Try
             ' CAD calls are made only when ObjektSuchen returns 2. Any error during the whole step
-            ' is dropped without a message.
+            ' is shown in a message.
             If ObjektSuchen() = 2 Then
                 Dim AntWort As MsgBoxResult = MsgBox(Sp.ND(37), MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxSetForeground, Text)
                 If AntWort = MsgBoxResult.Yes Then
@@ -310,7 +310,7 @@ Friend Class Neu
                 MsgBox("CAD ist nicht aktive", MsgBoxStyle.Information, Text)
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground, Text)
         End Try
     End Sub
     Private Sub mnuKopieren_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuKopieren.Click
@@ -375,6 +375,7 @@ Friend Class Neu
                     If System.IO.File.Exists(BCAD_Pfad & DateinamenNachEdit & ".DWT") = True Then
                         '   Datei existiert bereits
                         MsgBox(Sp.ND(45), MsgBoxStyle.Information + MsgBoxStyle.MsgBoxSetForeground, Text)
+                        FL.Rows(FL.SelectedCells(0).RowIndex).Cells(0).Value = DateinamenVorEdit
                     Else
                         ' A successful rename raises FileSystemWatcher1.Renamed, which rebuilds
                         ' the list from disk.
@@ -963,7 +964,7 @@ Friend Class Neu
             ' then layout. Example: model Meter (2) with layout Millimeter (0) gives "20" and
             ' factor 1000, so the list entry 1:100 becomes the name "M  1:100" with the factor
             ' "1000:100".
-            Select Case IndexModel.ToString & IndexLayout.ToString
+            Select Case (IndexModel Mod 3).ToString & IndexLayout.ToString
                 Case "00"
                     MassstabModel = 1
                 Case "01"
