@@ -8,7 +8,7 @@ Partial Class Nuten
         InitializeComponent()
     End Sub
     'Die Form überschreibt den Löschvorgang der Basisklasse und führt Bereinigungen durch.
-    <System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Sub Dispose(ByVal Disposing As Boolean)
+    <System.Diagnostics.DebuggerNonUserCode()> Protected Overrides Sub Dispose(ByVal Disposing As Boolean)
         If Disposing Then
             If Not components Is Nothing Then
                 components.Dispose()
