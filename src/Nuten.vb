@@ -362,6 +362,7 @@ Friend Class Nuten
         If aktuall Then
             Dim Nr As Short = L3.SelectedIndex
             ListeEinlesen(Nr)
+            LängeMinMax()
             Reg.Schreiben(Key, "L3Pos", Nr)
         End If
     End Sub
