@@ -104,34 +104,38 @@ Public Class OnlineBibliothek
                 OnlineStatus.Text = Sp.OB(19)
                 Anhalten(0.1)
                 SE = Strato.VerzeichnisLesen(UrlDatenPfad)
-                ' Entries 0 and 1 of every server listing are never shown or copied; the same skip
-                ' is used for the subfolder listing and in KopierenDaten.
-                For i = 2 To SE.Count - 1
-                    sName = SE.Item(i).Name
-                    N = L.Nodes.Add(sName & "_0", sName)
-                    ' Folder tags end in "/" so KopierenDaten can append a file name directly to
-                    ' build the remote path.
-                    N.Tag = (UrlDatenPfad & sName & "/")
-                    SE1 = Strato.VerzeichnisLesen(UrlDatenPfad & sName)
-                    If SE1 IsNot Nothing Then
-                        For j = 2 To SE1.Count - 1
-                            sDateiName = SE1.Item(j).Name
-                            ' Only WMF previews become child nodes, but KopierenDaten downloads
-                            ' every file in the folder.
-                            If sDateiName.ToUpper.EndsWith(".WMF") Then
-                                ' Only these exact spellings are stripped. For example,
-                                ' "ObvazaPbl_Flansch.wmf" shows as "Flansch", while a ".Wmf"
-                                ' extension passes the EndsWith test and stays in the text.
-                                sDatei = sDateiName.Replace("ObvazaPbl_", "").Replace("ASKPBL_", "").Replace(".wmf", "").Replace(".WMF", "")
-                                N2 = N.Nodes.Add(sName & "_" & sDateiName, sDatei)
-                                N2.Tag = (UrlDatenPfad & sName & "/" & sDateiName.ToString)
-                            End If
-                        Next
-                    End If
-                Next
-                SC1.Visible = True
-                mnuTS.Visible = True
-                OnlineStatus.Visible = False
+                If SE Is Nothing Then
+                    OnlineStatus.Text = Sp.OB(20) & vbNewLine & Sp.OB(21) ' Online Bibliothek kann nicht geöffnet werden. Keine Serververbindung!
+                Else
+                    ' Entries 0 and 1 of every server listing are never shown or copied; the same skip
+                    ' is used for the subfolder listing and in KopierenDaten.
+                    For i = 2 To SE.Count - 1
+                        sName = SE.Item(i).Name
+                        N = L.Nodes.Add(sName & "_0", sName)
+                        ' Folder tags end in "/" so KopierenDaten can append a file name directly to
+                        ' build the remote path.
+                        N.Tag = (UrlDatenPfad & sName & "/")
+                        SE1 = Strato.VerzeichnisLesen(UrlDatenPfad & sName)
+                        If SE1 IsNot Nothing Then
+                            For j = 2 To SE1.Count - 1
+                                sDateiName = SE1.Item(j).Name
+                                ' Only WMF previews become child nodes, but KopierenDaten downloads
+                                ' every file in the folder.
+                                If sDateiName.ToUpper.EndsWith(".WMF") Then
+                                    ' Only these exact spellings are stripped. For example,
+                                    ' "ObvazaPbl_Flansch.wmf" shows as "Flansch", while a ".Wmf"
+                                    ' extension passes the EndsWith test and stays in the text.
+                                    sDatei = sDateiName.Replace("ObvazaPbl_", "").Replace("ASKPBL_", "").Replace(".wmf", "").Replace(".WMF", "")
+                                    N2 = N.Nodes.Add(sName & "_" & sDateiName, sDatei)
+                                    N2.Tag = (UrlDatenPfad & sName & "/" & sDateiName.ToString)
+                                End If
+                            Next
+                        End If
+                    Next
+                    SC1.Visible = True
+                    mnuTS.Visible = True
+                    OnlineStatus.Visible = False
+                End If
             Else
                 OnlineStatus.Text = Sp.OB(20) & vbNewLine & Sp.OB(21) ' Online Bibliothek kann nicht geöffnet werden. Keine Serververbindung!
             End If
@@ -404,7 +408,7 @@ Public Class OnlineBibliothek
                                     ' "wmf". A name without a dot compares as a whole.
                                     If "WMF" = DateiName.ToUpper.Substring(InStrRev(DateiName, ".")).ToUpper Then
                                         ' akutelles WMF anzeigen
-                                        InfoBild.Image = System.Drawing.Image.FromFile(DateiName)
+                                        InfoBild.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(DateiName)))
                                         InfoBild.Refresh()
                                     End If
                                 End If ' Ende Downloat ok
