@@ -424,7 +424,8 @@ Partial Public Class Polylinie
                     P(1, 2) = AP(2)
                     CAD.MoveObjekt(Refferenzpunkt, P, 0, 1)
                 End If
-            Catch
+            Catch ex As Exception
+                MsgBox(ex.Message, vbExclamation Or vbMsgBoxSetForeground Or vbSystemModal, Me.Text)
             End Try
             CAD.StatusAnzeige("", False)
             CAD.BksSetzen()
@@ -589,6 +590,7 @@ Partial Public Class Polylinie
                         ' and Closed flag have been read.
                         Polyline.delete()
                         PolyKopieren = CAD.AddLwPolyline(P1D, 0, n, Closed)
+                        PolyKopieren.Layer = Layer
                         If Not ZWert = 0 Then
                             ' P1D is reused as a move vector: from the first vertex to the same
                             ' point raised by ZWert. For example, a first vertex at (5, 2, 0) with
