@@ -85,7 +85,7 @@ Partial Public Class Polylinie
                         End If
                         ' Perpendicular offset of point p from the chord to p+1, e.g. 2 * sin(0.1)
                         ' ≈ 0.2.
-                        w = x * Math.Sin(y)         ' Ableitung mit Ablagemass
+                        w = x * Math.Abs(Math.Sin(y))         ' Ableitung mit Ablagemass
                         Select Case w
                             Case Is < mAw
                                 xy(p, 3) = -1
