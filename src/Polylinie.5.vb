@@ -92,7 +92,7 @@ Partial Public Class Polylinie
                                 Else
                                     ' gespiegelter Kreis
                                     Objekti.highlight(True)
-                                    MsgBox(Sp.Pol(28) + vbCrLf + vbCrLf + Sp.Pol(29), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.Question, Me.Text)
+                                    MsgBox(Sp.Pol(28) + vbCrLf + vbCrLf + Sp.Pol(29), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Me.Text)
                                     OkArc = True
 
                                     ' The arc is skipped, and OkArc stops all chaining and drawing
