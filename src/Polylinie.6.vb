@@ -237,7 +237,7 @@ Partial Public Class Polylinie
                                             Case "G00", "G01" ' Fahrt und Linien '
                                                 '... nichts
                                             Case "G02", "G03" ' Bögen
-                                                x = x & SpWe("I", CType(.I, Double), 10) & SpWe("J", CType(.JK, Double), 10) & SpWe("R", CType(.R, Double), 10)
+                                                x = x & SpWe("I", CType(.JK, Double), 10) & SpWe("J", CType(.I, Double), 10) & SpWe("R", CType(.R, Double), 10)
                                             Case Else
                                         End Select
                                         x = x & vbCrLf
@@ -282,15 +282,14 @@ Partial Public Class Polylinie
         Dim Stellen As Short = 3
         Dim MessageString As String
         If W5_GKE.Checked Or W5_NKN.Checked Then
-            ' The N format follows the current culture, including its decimal and group
-            ' separators.
-            MessageString = Bezeichnung & String.Format("{0:N" & Stellen.ToString & "}", Wert)
+            ' The F format follows the current culture's decimal mark, without group separators.
+            MessageString = Bezeichnung & String.Format("{0:F" & Stellen.ToString & "}", Wert)
             ' Trailing zeros are cut, then a bare separator: 12.500 becomes 12.5 and 10.000
             ' becomes 10.
             If W5_NKN.Checked Then MessageString = MessageString.TrimEnd("0").TrimEnd(",").TrimEnd(".")
             MessageString = " " & MessageString
         Else
-            MessageString = Bezeichnung & String.Format("{0:N" & Stellen.ToString & "}", Wert)
+            MessageString = Bezeichnung & String.Format("{0:F" & Stellen.ToString & "}", Wert)
             ' Plain mode right-aligns each word in a fixed column; a longer text is not cut.
             MessageString = MessageString.PadLeft(SpaltenBreite, " ")
         End If
