@@ -461,7 +461,7 @@ Partial Public Class Pos
         If aktuall = True Then
             ' Stores the selected list entry, so a change is stored only when the selection
             ' changes.
-            Reg.Schreiben(Key, "E_15", E_15.SelectedItem.ToString)
+            Reg.Schreiben(Key, "E_15", Convert.ToString(E_15.SelectedItem))
             AnzeigeAK()
             DwgAK()
         End If
