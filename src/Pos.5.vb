@@ -78,6 +78,7 @@ Partial Public Class Pos
                     End Try
                     LeaderObjAK = Nothing
 
+                    TI = Nothing
                     EingabeLöschen()
 
                     CAD.BksSichernWsetzen()
@@ -145,9 +146,8 @@ Partial Public Class Pos
                                 If Leader.EntityName = "AcDbMLeader" Then Exit For
                                 Fu.Anhalten(0.1)
                             Next
-                            ' Either a leader or a non-empty position number is enough to
-                            ' continue.
-                            If Leader.EntityName = "AcDbMLeader" Or TI.Positionsnummer <> "" Then
+                            ' A leader is needed to continue.
+                            If Leader.EntityName = "AcDbMLeader" Then
 
                                 ' Values 0 to 8 select a balloon frame block, and any other value
                                 ' leaves the block unchanged.
@@ -266,9 +266,9 @@ Partial Public Class Pos
                                         End Try
 
                                         ' The extra column names from index 9 on are read from the
-                                        ' header row (indices LB to LB + LB - 1). Each recognised
-                                        ' name moves S on by one, so T2(S + 9) reads the next cell
-                                        ' for the next recognised name.
+                                        ' header row (indices LB to LB + LB - 1). Each column
+                                        ' moves S on by one, so T2(S + 9) reads the cell of the
+                                        ' current column.
                                         For I = LB + 9 To LB + LB - 1
 
                                             Select Case T2(I).ToString
@@ -286,6 +286,8 @@ Partial Public Class Pos
                                                     ' 5 and sets its unit to kg/dm³.
                                                     TI.Gewicht = Fu.StringInDouble(T2(S + 9))
                                                     TI.GewichtsEinheit = "kg/dm³"
+                                                    S += 1
+                                                Case Else
                                                     S += 1
                                             End Select
                                         Next I
@@ -363,9 +365,14 @@ Partial Public Class Pos
                         Else
                             ' Clearing wiederholen makes the next pass the last one, so one more
                             ' pick is still prompted.
+                            CAD.ParameterSet("DYNMODE", S)
+                            CAD.AltParameterSetzen()
+                            CAD.BksSetzen()
                             wiederholen = False
                         End If
                     Else
+                        CAD.AltParameterSetzen()
+                        CAD.BksSetzen()
                         wiederholen = False
                     End If
                 End While
@@ -379,9 +386,10 @@ Partial Public Class Pos
             End If
         Catch ex As Exception
             ' On any error, system variables, status and prompt are reset and the form is shown
-            ' again. Input fields are only unlocked when repeat mode was still on.
+            ' again. Input fields are unlocked again.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
             CAD.Prompt("", 2)
-            If wiederholen Then EingabeSperren(False)
+            EingabeSperren(False)
             CAD.AltParameterSetzen()
             CAD.StatusAnzeige("", False)
             CAD.ZurückEnde()
