@@ -29,6 +29,7 @@ Partial Public Class Pos
         'Endpunkte
         Dim NeuePunkt(1) As Double
         Dim Gruppe(1) As AcadEntity
+        Dim BksGewechselt As Boolean = False
 
         Try
             AuswahlSatz = Nothing
@@ -60,6 +61,7 @@ Partial Public Class Pos
                     CAD.StatusAnzeige(Sp.PosER(0), False)
                 End If
                 CAD.BksSichernWsetzen()
+                BksGewechselt = True
 
                 ' Switches the UCS to the current view so the 2D label lies in the view plane. The
                 ' UCS saved just before is set back by BksSetzen after the label is placed.
@@ -71,6 +73,7 @@ Partial Public Class Pos
                 ' the selection at that point can find it.
                 CAD.ParameterSet("OSMODE", 512)
                 LeaderObjAK = Nothing
+                NeuesLeaderObj = Nothing
                 CAD.ParameterSet("SNAPMODE", 0)
 #Region "Auswahl Punkte"
 
@@ -269,11 +272,12 @@ Partial Public Class Pos
 
                 CAD.AltParameterSetzen()
                 CAD.BksSetzen()
+                BksGewechselt = False
                 CAD.StatusAnzeige("", False)
                 ' The new label becomes the target of DwgAK and stays highlighted until the next
                 ' pass clears it.
                 LeaderObjAK = NeuesLeaderObj
-                LeaderObjAK.Highlight(True)
+                If LeaderObjAK IsNot Nothing Then LeaderObjAK.Highlight(True)
 
             End While
             EingabeSperren(False)
@@ -287,6 +291,7 @@ Partial Public Class Pos
             ' exit.
             If wiederholen Then EingabeSperren(False)
             CAD.AltParameterSetzen()
+            If BksGewechselt Then CAD.BksSetzen()
             CAD.StatusAnzeige("", False)
             CAD.ZurückEnde()
             Fu.FensterEinAus(Me, True)
