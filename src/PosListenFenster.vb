@@ -16,9 +16,6 @@ Public Class PosListenFenster
 
 
         Dim Sel As Object = CAD.AuswahlsatzAlles("MTEXT,MULTILEADER")
-        If Sel.Count <= 0 Then
-            Exit Sub
-        End If
         ' Numbers are stored between bars so the search matches whole numbers only: "|3|12|"
         ' contains "|12|" but not "|1|".
         Dim PosNrList As String = "|"
