@@ -67,10 +67,10 @@ Public Class PosÄndernAnzeigen
         End If
         If PosDatenSteuerung.Zeile(10).NamenAlias = "" Then ET_10.Text = Sp.PosListe(10) Else ET_10.Text = PosDatenSteuerung.Zeile(10).NamenAlias
         If PosDatenSteuerung.Zeile(11).NamenAlias = "" Then ToolTip.SetToolTip(E_11, Sp.PosListe(11)) Else ToolTip.SetToolTip(E_11, PosDatenSteuerung.Zeile(11).NamenAlias)
-        If PosDatenSteuerung.Zeile(12).NamenAlias = "" Then ET_12.Text = Sp.PosListe(2) Else ET_12.Text = PosDatenSteuerung.Zeile(12).NamenAlias
-        If PosDatenSteuerung.Zeile(13).NamenAlias = "" Then ToolTip.SetToolTip(E_13, Sp.PosListe(12)) Else ToolTip.SetToolTip(E_13, PosDatenSteuerung.Zeile(13).NamenAlias)
-        If PosDatenSteuerung.Zeile(14).NamenAlias = "" Then ET_14.Text = Sp.PosListe(2) Else ET_14.Text = PosDatenSteuerung.Zeile(14).NamenAlias
-        If PosDatenSteuerung.Zeile(15).NamenAlias = "" Then ToolTip.SetToolTip(E_15, Sp.PosListe(14)) Else ToolTip.SetToolTip(E_15, PosDatenSteuerung.Zeile(15).NamenAlias)
+        If PosDatenSteuerung.Zeile(12).NamenAlias = "" Then ET_12.Text = Sp.PosListe(12) Else ET_12.Text = PosDatenSteuerung.Zeile(12).NamenAlias
+        If PosDatenSteuerung.Zeile(13).NamenAlias = "" Then ToolTip.SetToolTip(E_13, Sp.PosListe(13)) Else ToolTip.SetToolTip(E_13, PosDatenSteuerung.Zeile(13).NamenAlias)
+        If PosDatenSteuerung.Zeile(14).NamenAlias = "" Then ET_14.Text = Sp.PosListe(14) Else ET_14.Text = PosDatenSteuerung.Zeile(14).NamenAlias
+        If PosDatenSteuerung.Zeile(15).NamenAlias = "" Then ToolTip.SetToolTip(E_15, Sp.PosListe(15)) Else ToolTip.SetToolTip(E_15, PosDatenSteuerung.Zeile(15).NamenAlias)
         If PosDatenSteuerung.Zeile(16).NamenAlias = "" Then ET_16.Text = Sp.PosListe(16) Else ET_16.Text = PosDatenSteuerung.Zeile(16).NamenAlias
         If PosDatenSteuerung.Zeile(17).NamenAlias = "" Then ET_17.Text = Sp.PosListe(17) Else ET_17.Text = PosDatenSteuerung.Zeile(17).NamenAlias
         If PosDatenSteuerung.Zeile(18).NamenAlias = "" Then ToolTip.SetToolTip(E_18, Sp.PosListe(18)) Else ToolTip.SetToolTip(E_18, PosDatenSteuerung.Zeile(18).NamenAlias)
