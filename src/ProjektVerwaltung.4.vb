@@ -70,6 +70,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub L0_Ts_Löschen_Click(sender As Object, e As EventArgs) Handles L0_Ts_Löschen.Click
         Dim FN As String
         Dim TX As String
+        Dim AV As Boolean = aktuall
         If L0.Nodes.Count > 0 Then
             Try
                 If L0.SelectedNode.Level = 0 Then
@@ -93,7 +94,7 @@ Partial Public Class ProjektVerwaltung
                             Reg.Schreiben(Key, "PVak", L0.SelectedNode.PrevVisibleNode.Name.TrimStart("\"c))
                         Catch ex As Exception
                             Try
-                                Reg.Schreiben(Key, "PVak", L0.SelectedNode.NextVisibleNode.Name.TrimStart("\"c))
+                                Reg.Schreiben(Key, "PVak", L0.SelectedNode.NextNode.Name.TrimStart("\"c))
                             Catch ex2 As Exception
                                 Reg.Schreiben(Key, "PVak", "")
                             End Try
@@ -113,6 +114,7 @@ Partial Public Class ProjektVerwaltung
 
                 End If
             Catch ex As Exception
+                aktuall = AV
                 MsgBox(Sp.ZPv(39) & vbNewLine & vbNewLine & ex.Message, MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.Information, Sp.ZPv(0))
             End Try
         End If
@@ -327,6 +329,7 @@ Partial Public Class ProjektVerwaltung
     End Sub
     Private Sub L1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles L1.CellDoubleClick
         ' Only status 0 opens the drawing. Statuses 1 to 4 just show their message.
+        If L1.SelectedRows.Count = 0 Then Exit Sub
         Select Case CInt(L1.Rows(L1.SelectedRows(0).Index).Cells("L1_S").Tag)
             Case 0
                 L1_ZeichnungÖffnen()
