@@ -71,7 +71,8 @@ Partial Public Class ProjektVerwaltung
                 CAD.StatusAnzeige(Sp.ZPv(0), False)
                 CAD.BksSichernWsetzen()
                 Dim P() As Double
-                ' This inner Try swallows errors, so the window is re-enabled, aktuall is reset
+                Dim bDatei As Boolean = False
+                ' This inner Try reports errors, so the window is re-enabled, aktuall is reset
                 ' and the UCS is restored below even when picking or writing the block fails.
                 Try
                     P = CAD.GetPoint(Nothing, "Einfügepunkt eingeben")
@@ -83,6 +84,7 @@ Partial Public Class ProjektVerwaltung
                             ' Paired with DBF_Datei(False) after the row and data file are
                             ' written.
                             DBF_Datei(True)
+                            bDatei = True
                             CAD.AddWBlock(asAuswahl, sPfad & sName, "", P)
                             Anhalten()
                             FensterEinAus(Me, True)
@@ -100,12 +102,15 @@ Partial Public Class ProjektVerwaltung
                             DB_DateiVonAnzeigeErstellen()
                             '#10
                             DBF_Datei(False)
+                            bDatei = False
                             Anhalten()
                             L1_ListenZeileSichrbarSetzen()
                             CAD.Prompt("Block erstellt!", 2)
                         End If
                     End If
                 Catch ex As Exception
+                    If bDatei Then DBF_Datei(False)
+                    MsgBox(Sp.ZPv(46), vbSystemModal + vbInformation + MsgBoxStyle.MsgBoxSetForeground, Sp.ZPv(0))
                 End Try
                 FensterEinAus(Me, True)
                 aktuall = True
@@ -136,7 +141,7 @@ Partial Public Class ProjektVerwaltung
                 sPfad = L0_GewähltesProjektVerzeichnis()
                 ' The path goes into a LISP string literal, so backslashes become forward slashes.
                 ' The doubled quotes are single quotes inside the LISP code.
-                L = "(defun C:PM_BAUGRUPPEANLEGEN(/ AS EP)(setq as(ssget))(if(= aslenght 0)(alert""Keine Objekte gewählt"")(progn(setq ep(getpoint""Einfügepunkt wählen""))(if(= ep nil)(alert""Kein Einfügepunkt gewählt"")(command""_BMFORM""as""""""_E"" ep """ & sPfad.Replace("\", "/") & sName & """))))(princ))"
+                L = "(defun C:PM_BAUGRUPPEANLEGEN(/ AS EP)(setq as(ssget))(if(= as nil)(alert""Keine Objekte gewählt"")(progn(setq ep(getpoint""Einfügepunkt wählen""))(if(= ep nil)(alert""Kein Einfügepunkt gewählt"")(command""_BMFORM""as""""""_E"" ep """ & sPfad.Replace("\", "/") & sName & """))))(princ))"
                 ' A row is added only when the LISP run reports success.
                 If CAD.LispCodeStart(L, "PM_BAUGRUPPEANLEGEN", 2, True) Then
                     '#6
@@ -194,7 +199,7 @@ Partial Public Class ProjektVerwaltung
         ' starting with "*" are anonymous blocks and are rejected. The selected elements are
         ' copied with the part's insertion point as base, at full precision (rtos 2 16).
         Dim L$ = "(defun PM_PV_KonstruktionsHinzu1()" &
-            "(Command" & Chr(34) & "_UCS" & Chr(34) & "_W" & Chr(34) & ")" &
+            "(Command" & Chr(34) & "_UCS" & Chr(34) & " " & Chr(34) & "_W" & Chr(34) & ")" &
             "(setq en(car(entsel" & Chr(34) & "Wähle Bauteil: " & Chr(34) & ")))" &
             "(setq def(entget en))" &
             "(If(=(cdr(assoc 0 def))" & Chr(34) & "INSERT" & Chr(34) & ")" &
@@ -211,7 +216,7 @@ Partial Public Class ProjektVerwaltung
             "(command " & Chr(34) & "_copybase" & Chr(34) &
             "(strcat(rtos(nth 0(cdr(assoc 10 def)))2 16)" & Chr(34) & "," & Chr(34) &
             "(rtos(nth 1(cdr(assoc 10 def)))2 16)" & Chr(34) & "," & Chr(34) &
-            "(rtos(nth 2(cdr(assoc 10 def)))2 16))as" & Chr(34) &
+            "(rtos(nth 2(cdr(assoc 10 def)))2 16))as" & Chr(34) & Chr(34) &
             ")" &
             "(command " & Chr(34) & "_bmopen" & Chr(34) & "en)" &
             "))" &
