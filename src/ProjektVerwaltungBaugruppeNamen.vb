@@ -65,6 +65,10 @@ Public Class ProjektVerwaltungBaugruppeNamen
         ' The name is read from the stored value that every edit keeps current, not from the text
         ' box.
         bn = CStr(Reg.Lesen(Key, "BGN"))
+        If String.IsNullOrWhiteSpace(bn) Then
+            MsgBox(Hinweis.Text, vbInformation + vbSystemModal + vbMsgBoxSetForeground, Me.Text)
+            Exit Sub
+        End If
         BVZ = ProjektVerwaltung.L0_GewähltesProjektVerzeichnis()
 
         ' BVZ is joined without a separator, so it must already end with one.
