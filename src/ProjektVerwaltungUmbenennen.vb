@@ -80,9 +80,20 @@ Public Class ProjektVerwaltungUmbenennen
                VerzeichnisPfad = VerzeichnisPfad & ProjektVerwaltung.L1.SelectedRows(0).Cells("L1_DateiNamen").Value.ToString
 
                ' The drawing and its .wmf preview are renamed as a pair, and a missing file is
-               ' skipped. If the .wmf rename fails, the .dwg stays renamed.
-               If File.Exists(VerzeichnisPfad & ".dwg") = True Then My.Computer.FileSystem.RenameFile(VerzeichnisPfad & ".dwg", NewName & ".dwg")
-               If File.Exists(VerzeichnisPfad & ".wmf") = True Then My.Computer.FileSystem.RenameFile(VerzeichnisPfad & ".wmf", NewName & ".wmf")
+               ' skipped. If the .wmf rename fails, the .dwg is renamed back.
+               Dim DwgUmbenannt As Boolean = False
+               If File.Exists(VerzeichnisPfad & ".dwg") = True Then
+                  My.Computer.FileSystem.RenameFile(VerzeichnisPfad & ".dwg", NewName & ".dwg")
+                  DwgUmbenannt = True
+               End If
+               If File.Exists(VerzeichnisPfad & ".wmf") = True Then
+                  Try
+                     My.Computer.FileSystem.RenameFile(VerzeichnisPfad & ".wmf", NewName & ".wmf")
+                  Catch
+                     If DwgUmbenannt Then My.Computer.FileSystem.RenameFile(Path.Combine(Path.GetDirectoryName(VerzeichnisPfad), NewName & ".dwg"), Path.GetFileName(VerzeichnisPfad) & ".dwg")
+                     Throw
+                  End Try
+               End If
 
                ' The grid cell must hold the new name before the database is rebuilt from the
                ' display.
