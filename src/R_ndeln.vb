@@ -360,8 +360,9 @@ Public Class Rändeln
         End Select
 
         ' Value changes below must not re-enter d1_ValueChanged or d2_ValueChanged, which would
-        ' rewrite berechAk and recurse. This method always leaves aktuall True on exit, whatever
-        ' it was on entry, so calling it during Load turns aktuall on early.
+        ' rewrite berechAk and recurse. On exit aktuall is restored to the value it had on entry,
+        ' so calling it during Load leaves aktuall off.
+        Dim aktuallVorher As Boolean = aktuall
         aktuall = False
         ' The spin boxes allow down to -9, but negative inputs are raised to 0 before the
         ' calculation.
@@ -383,7 +384,7 @@ Public Class Rändeln
         End Select
         Reg.Schreiben(Key, "d1", d1.Value)
         Reg.Schreiben(Key, "d2", d2.Value)
-        aktuall = True
+        aktuall = aktuallVorher
     End Sub
 
     Private Sub OK()
