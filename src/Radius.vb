@@ -183,7 +183,7 @@ Public Class Radius
 
     Private Sub RadiusNull_CheckedChanged(sender As Object, e As EventArgs) Handles RadiusNull.CheckedChanged
         If aktuall Then
-            Reg.Vorgabe(Key, "RN", RadiusNull.Checked.ToString)
+            Reg.Schreiben(Key, "RN", RadiusNull.Checked.ToString)
             AnzeigeAK()
         End If
     End Sub
