@@ -709,6 +709,7 @@ Friend Class Rahmen
         schrzeile = 0
         Logo.obj = Nothing
         logozeile = 0
+        SchrAtt.obj = Nothing
 
         If ObjektSuchen() = 2 Then
             mnuTsLayListe.DropDownItems.Clear()
@@ -748,6 +749,11 @@ Friend Class Rahmen
                             For zeile = 1 To L0.RowCount - 1
                                 If item.EffectiveName = L0.Rows(zeile).Cells("L0_DNA").Value Then
                                     ap.obj = item
+                                    rahmenmin = Nothing
+                                    rahmenmax = Nothing
+                                    item.GetBoundingBox(rahmenmin, rahmenmax)
+                                    ap.X = rahmenmax(0) - rahmenmin(0)
+                                    ap.Y = rahmenmax(1) - rahmenmin(1)
                                     If ap.obj.HasAttributes Then
                                         ' Attribute is a field. Whichever of frame or SCHRATT
                                         ' block comes later in the set overwrites it. It is read
@@ -844,18 +850,23 @@ Friend Class Rahmen
                     L1.FirstDisplayedScrollingRowIndex = 0                                      ' und sichtbar machen
                     L1.Enabled = False
                     L2.Rows(0).Selected = True                                          ' aktuelle Zeile in DgL
-                    L2.FirstDisplayedScrollingRowIndex = logozeile                              ' und sichtbar machen
+                    L2.FirstDisplayedScrollingRowIndex = 0                                      ' und sichtbar machen
                     L2.Enabled = False
                 ElseIf L0.SelectedRows(0).Cells("L0_DNA").Value.ToString.Length > 8 Then
                     L1.Rows(0).Selected = True                                          ' aktuelle Zeile in DgL
                     L1.FirstDisplayedScrollingRowIndex = 0                                      ' und sichtbar machen
                     L1.Enabled = False
                     L2.Rows(0).Selected = True                                          ' aktuelle Zeile in DgL
-                    L2.FirstDisplayedScrollingRowIndex = logozeile                              ' und sichtbar machen
+                    L2.FirstDisplayedScrollingRowIndex = 0                                      ' und sichtbar machen
                     L2.Enabled = False
 
                     spalte = {0, 0, 0}
                     item = Insert(L0.SelectedRows(0).Cells("L0_DPF").Value.ToString, spalte, F)                                     ' DwgDatei einfügen
+                    If item Is Nothing Then
+                        aktuall = AK
+                        Exit Sub
+                    End If
+                    ap.obj = item
                     SetAttributesAndAcadSummaryInfo(item, Attribute)
 
                     ap.ep = item.InsertionPoint
@@ -867,8 +878,8 @@ Friend Class Rahmen
                     ' and LIMMAX "420,297".
                     ap.X = rahmenmax(0) - rahmenmin(0)                                              ' Breite
                     ap.Y = rahmenmax(1) - rahmenmin(1)                                              ' Höhe
-                    ParameterSet("LIMMIN", rahmenmin(0).ToString & "," & rahmenmin(1).ToString)
-                    ParameterSet("LIMMAX", rahmenmax(0).ToString & "," & rahmenmax(1).ToString)
+                    ParameterSet("LIMMIN", rahmenmin(0).ToString.Replace(",", ".") & "," & rahmenmin(1).ToString.Replace(",", "."))
+                    ParameterSet("LIMMAX", rahmenmax(0).ToString.Replace(",", ".") & "," & rahmenmax(1).ToString.Replace(",", "."))
                     BCadObj.ActiveDocument.SetVariable("GRIDMODE", 6)
                 Else
 
@@ -877,6 +888,11 @@ Friend Class Rahmen
                     ' DwgDatei einfügen
                     spalte = {0, 0, 0}
                     item = Insert(L0.SelectedRows(0).Cells("L0_DPF").Value.ToString, spalte, F)
+                    If item Is Nothing Then
+                        aktuall = AK
+                        Exit Sub
+                    End If
+                    ap.obj = item
                     ap.ep = item.InsertionPoint
                     rahmenmin = Nothing
                     rahmenmax = Nothing
@@ -885,8 +901,8 @@ Friend Class Rahmen
                     ap.Y = rahmenmax(1) - rahmenmin(1)
                     SetAttributesAndAcadSummaryInfo(item, Attribute)
 
-                    ParameterSet("LIMMIN", rahmenmin(0).ToString & "," & rahmenmin(1).ToString)
-                    ParameterSet("LIMMAX", rahmenmax(0).ToString & "," & rahmenmax(1).ToString)
+                    ParameterSet("LIMMIN", rahmenmin(0).ToString.Replace(",", ".") & "," & rahmenmin(1).ToString.Replace(",", "."))
+                    ParameterSet("LIMMAX", rahmenmax(0).ToString.Replace(",", ".") & "," & rahmenmax(1).ToString.Replace(",", "."))
                     BCadObj.ActiveDocument.SetVariable("GRIDMODE", 6)
 
                 End If
@@ -902,9 +918,9 @@ Friend Class Rahmen
                 End Try
 
                 If L1.SelectedRows(0).Index > 0 Then                                                            ' Schriftkopffeld
-                    ' The choice depends on whether a frame was found in the drawing during the
-                    ' scan (ap.obj), not on the frame inserted above. The offset counts back from
-                    ' ap.X: with F = 1 and a width of 420 the title block goes to (415, 5).
+                    ' The choice depends on ap.obj, which holds the frame inserted above when one
+                    ' was chosen. The offset counts back from ap.X: with F = 1 and a width of 420
+                    ' the title block goes to (415, 5).
                     If ap.obj Is Nothing Then
                         spalte = {187 * F, 0, 0}
                     Else
