@@ -277,7 +277,7 @@ Public Class Referenzliste
             ' shown, the edited cell becomes "???", and the list is not written.
             Test = CStr(KuListeTeile.Rows(e.RowIndex).Cells("KuTeileNr").Value)
             For I As Int16 = 0 To KuListeTeile.Rows.Count - 1
-                If Not (e.RowIndex = I) Then
+                If Not (e.RowIndex = I) AndAlso Not KuListeTeile.Rows(I).IsNewRow Then
                     If KuListeTeile.Rows(I).Cells("KuTeileNr").Value = Test Then
                         KuListeTeile.Rows(I).Selected = True
                         KuListeTeile.FirstDisplayedScrollingRowIndex = I
@@ -525,7 +525,7 @@ Public Class Referenzliste
             Case 1
                 Start = 0
                 For i As Integer = Start To Ende
-                    KundeNr = KuListeTeile.Rows(i).Cells("KuTeileNr").Value.ToString.ToUpper
+                    KundeNr = Convert.ToString(KuListeTeile.Rows(i).Cells("KuTeileNr").Value).ToUpper
                     If KundeNr = Suchtext Then
                         KuListeTeile.Rows(i).Selected = True
                         KuListeTeile.FirstDisplayedScrollingRowIndex = i
@@ -545,7 +545,7 @@ Public Class Referenzliste
                 Start = MarkierteZeilen(0).Index + 1
                 If Start > Ende Then Start = 0
                 For i As Integer = Start To Ende
-                    KundeNr = KuListeTeile.Rows(i).Cells("KuTeileNr").Value.ToString.ToUpper
+                    KundeNr = Convert.ToString(KuListeTeile.Rows(i).Cells("KuTeileNr").Value).ToUpper
                     ' InStr returns the 1-based position, so any value above 0 counts as found.
                     If InStr(KundeNr, Suchtext) Then
                         KuListeTeile.Rows(i).Selected = True
@@ -647,6 +647,8 @@ Public Class Referenzliste
             End If
 
         Catch ex As Exception
+            FensterEinAus(Me, True)
+            MsgAnzeige(ex.Message, "I", "OK")
         End Try
     End Sub
     Private Sub ListeTeileNormMarkieren()
