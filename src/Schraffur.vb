@@ -251,7 +251,8 @@ Public Class Schraffur
     Private Sub Erstellen()
         Dim AufZeichnung As Boolean = True
         Dim LayerFrei As Boolean = True
-        Dim Nr, i, AnzahlPunkte, Zaehler, n, y, z As Short
+        Dim Nr, i, y, z As Short
+        Dim AnzahlPunkte, Zaehler, n As Integer
         Dim PunktFW(0, 3) As Double
         Dim Strecke As Double
         Dim PunktF(2, 3) As Double
@@ -399,7 +400,7 @@ Public Class Schraffur
                 ' exceeds the count for the total length. Example: segments of 10 and 7 with
                 ' Faktor 1.5 give Fix(17/1.5)+2+3 = 16 slots. Only 6+4 jitter points plus start
                 ' and end, 12 in all, are used.
-                AnzahlPunkte = Fix(Gesamt / Faktor) + 2 + Punkte.Count
+                AnzahlPunkte = If(Faktor > 0, Fix(Gesamt / Faktor), 0) + 2 + Punkte.Count
                 ReDim PunktFW(AnzahlPunkte, 3)
                 Zaehler = 0
                 PunktFW(Zaehler, 0) = Punkte(0)(0)
@@ -412,7 +413,7 @@ Public Class Schraffur
                     ' From here on Gesamt holds only the current segment length.
                     Gesamt = CAD.Distance(PunktF, 0, 1)
 
-                    AnzahlPunkte = Fix(Gesamt / Faktor)
+                    AnzahlPunkte = If(Faktor > 0, Fix(Gesamt / Faktor), 0)
 
                     Strecke = 0
 
