@@ -316,17 +316,18 @@ Partial Friend Class Senkungen
 
         ' Without a usable d3 the length must at least equal t1. With d3 the allowance is half the
         ' difference of d3 and d1. For example, d3 = 20 and d1 = 10 give t2 = 5, so t1 = 16
-        ' against Lg = 10 fails (16 > 15) and Lg is raised to 15.
+        ' against Lg = 10 fails (16 > 15) and Lg is raised to 11.
         If dmmin = 0 Then
             If t1.Value > Lg.Value Then
                 Lg.Value = t1.Value
                 Reg.Schreiben(Key, NameOf(lg), Lg.Value)
             End If
         Else
+            If NurEingabePrüfen Then d1 = L2.SelectedRows(0).Cells("d1").Value
             t2 = (dmmin - d1) / 2
 
             If t1.Value > Lg.Value + t2 Then
-                Lg.Value = Lg.Value + t2
+                Lg.Value = t1.Value - t2
                 Reg.Schreiben(Key, NameOf(lg), Lg.Value)
             End If
         End If
@@ -519,6 +520,7 @@ Partial Friend Class Senkungen
                     ' order in "Wahl" decides which norm a group opens.
                     If AkWahl.Daten(i16).Normnamen.StartsWith(T2(0)) Then
                         AkWahl.PosDatenSatz = i16
+                        Dim vorherAktuall As Boolean = aktuall
                         aktuall = False
                         ListeEinlesen(AkWahl.Daten(AkWahl.PosDatenSatz).Normnamen)
                         ' After a series change, the first view "_1" of the norm is selected.
@@ -531,7 +533,7 @@ Partial Friend Class Senkungen
                                 L.Refresh()
                             End With
                         End If
-                        aktuall = True
+                        aktuall = vorherAktuall
                         Exit For
                     End If
                 Next
