@@ -372,8 +372,10 @@ Partial Friend Class Senkungen
                 ' No solid is built in paper space. Settings are restored and the form is shown
                 ' again before leaving, with nothing drawn.
                 If CAD.ImPapierbereich Then
+                    CAD.StatusAnzeige("", False)
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.ZurückEnde()
                     Fu.FensterEinAus(Me, True)
                     Exit Sub
                 End If
@@ -421,10 +423,11 @@ Partial Friend Class Senkungen
                             Pt1(5, 0) = Pt1(4, 0) : Pt1(5, 1) = Pt1(0, 1) - A : Pt1(5, 2) = Pt1(0, 2)
                             Pt1(6, 0) = Pt1(0, 0) : Pt1(6, 1) = Pt1(5, 1) : Pt1(6, 2) = Pt1(0, 2)
                             ' This branch reuses point 7 as the closing corner of the region,
-                            ' which overwrites the centre-line end set above. The centre line
-                            ' drawn at the end reads point 7.
+                            ' so the centre-line end set above is put back afterwards. The centre
+                            ' line drawn at the end reads point 7.
                             Pt1(7, 0) = Pt1(0, 0) : Pt1(7, 1) = Pt1(0, 1) : Pt1(7, 2) = Pt1(0, 2)
                             ny = CAD.AddRegion(Pt1, 0, 7)
+                            Pt1(7, 0) = Pt1(0, 0) : Pt1(7, 1) = Pt1(0, 1) + Ml : Pt1(7, 2) = Pt1(0, 2)
                         Else
                             Pt1(2, 0) = Pt1(1, 0) : Pt1(2, 1) = Pt1(1, 1) - Senktiefe : Pt1(2, 2) = Pt1(0, 2)
                             Pt1(3, 0) = Pt1(0, 0) + xD : Pt1(3, 1) = Pt1(2, 1) : Pt1(3, 2) = Pt1(0, 2)
@@ -479,6 +482,7 @@ Partial Friend Class Senkungen
                             Pt1(12, 0) = Pt1(11, 0) : Pt1(12, 1) = Pt1(2, 1) : Pt1(12, 2) = Pt1(0, 2)
                             If Senkdurchmesser2 <> 0 Then
                                 Pt1(14, 0) = Pt1(0, 0) - xD : Pt1(14, 1) = Pt1(4, 1) : Pt1(14, 2) = Pt1(0, 2)
+                                Pt1(13, 0) = Pt1(0, 0) - xB : Pt1(13, 1) = Pt1(3, 1) : Pt1(13, 2) = Pt1(0, 2)
                                 CAD.AddDimLinear(Pt1, 14, 4, AbVoll + Senktiefe + xe, "H", "%%c<>")
                                 CAD.AddDimLinear(Pt1, 13, 3, AbVoll + AbBem + Senktiefe, "H", "%%c<>")
                                 CAD.AddDimLinear(Pt1, 11, 1, AbVoll + AbBem + AbBem, "H", "%%c<>")
