@@ -432,7 +432,7 @@ Public Class Sicherungen
         L.Refresh()
         With AkWahl.Daten(AkWahl.PosDatenSatz)
             Dim nod() As TreeNode = L.Nodes.Find(.Normnamen & "_" & .AnsichsNr, True)
-            If L.Nodes.Count Then
+            If nod.Length > 0 Then
                 If .AnsichsNr <> "0" Then
                     nod(0).Expand()
                 End If
@@ -1259,6 +1259,8 @@ Public Class Sicherungen
                 If CAD.ImPapierbereich Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.StatusAnzeige("", False)
+                    CAD.ZurückEnde()
                     Fu.FensterEinAus(Me, True)
                     Exit Sub
                 End If
@@ -1373,6 +1375,8 @@ Public Class Sicherungen
                 If CAD.ImPapierbereich Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.StatusAnzeige("", False)
+                    CAD.ZurückEnde()
                     Fu.FensterEinAus(Me, True)
                     Exit Sub
                 End If
@@ -1478,6 +1482,8 @@ Public Class Sicherungen
                 If CAD.ImPapierbereich Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.StatusAnzeige("", False)
+                    CAD.ZurückEnde()
                     Fu.FensterEinAus(Me, True)
                     Exit Sub
                 End If
@@ -1569,6 +1575,8 @@ Public Class Sicherungen
                 If CAD.ImPapierbereich Then
                     CAD.AltParameterSetzen()
                     CAD.BksSetzen()
+                    CAD.StatusAnzeige("", False)
+                    CAD.ZurückEnde()
                     Fu.FensterEinAus(Me, True)
                     Exit Sub
                 End If
