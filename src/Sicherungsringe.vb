@@ -1012,6 +1012,7 @@ Partial Public Class Sicherungsringe
                                 If CAD.ImPapierbereich() Then
                                     CAD.AltParameterSetzen()
                                     CAD.BksSetzen()
+                                    CAD.ZurückEnde()
                                     Fu.FensterEinAus(Me, True)
                                     Exit Sub
                                 End If
@@ -1271,6 +1272,7 @@ Partial Public Class Sicherungsringe
                                 If CAD.ImPapierbereich() Then
                                     CAD.AltParameterSetzen()
                                     CAD.BksSetzen()
+                                    CAD.ZurückEnde()
                                     Fu.FensterEinAus(Me, True)
                                     Exit Sub
                                 End If
@@ -1483,6 +1485,7 @@ Partial Public Class Sicherungsringe
                                 If CAD.ImPapierbereich() Then
                                     CAD.AltParameterSetzen()
                                     CAD.BksSetzen()
+                                    CAD.ZurückEnde()
                                     Fu.FensterEinAus(Me, True)
                                     Exit Sub
                                 End If
