@@ -258,6 +258,7 @@ Public Class Stapelverarbeitung
         mnuVerzeichnisNamen.Text = Reg.Lesen(Key, "Vorgabe").ToString
     End Sub
     Private Sub mnuVerzeichnisStart_Click(sender As Object, e As EventArgs) Handles mnuVerzeichnisStart.Click
+        ProgrammStop = Falsch
         Auführen()
     End Sub
     Private Sub mnuVerzeichnisDateiÖffnen_Click(sender As Object, e As EventArgs) Handles mnuVerzeichnisDateiÖffnen.Click
@@ -278,6 +279,8 @@ Public Class Stapelverarbeitung
                 ' Trailing backslashes are trimmed and one is added back. Both "D:\Zeich" and
                 ' "D:\Zeich\" are stored as "D:\Zeich\".
                 Reg.Schreiben(Key, "Vorgabe", ofd.SelectedPath.TrimEnd(New Char() {"\"c}) + "\")
+                VerzeichnisFWdwg.Path = Reg.Lesen(Key, "Vorgabe").ToString
+                VerzeichnisFWdxf.Path = Reg.Lesen(Key, "Vorgabe").ToString
                 VerzeichnisListeAK()
             End If
         Catch ex As Exception
@@ -419,7 +422,7 @@ Public Class Stapelverarbeitung
             For i As Sht = 0 To Dateinamen.Length - 1
                 DNNeu = DNNeu.Replace(Dateinamen(i), "_")
             Next i
-            Dim DVNeu As String = DVAlt.Replace(DNAlt, DNNeu)
+            Dim DVNeu As String = Path.Combine(Path.GetDirectoryName(DVAlt), Path.GetFileName(DVAlt).Replace(DNAlt, DNNeu))
             ' If the target name already exists, the cell is set back to the old name and nothing
             ' on disk changes.
             If File.Exists(DVNeu) Then
@@ -557,6 +560,8 @@ Public Class Stapelverarbeitung
             Else
                 Textanzeigen("Befehl: !!!CAD oder Zeichnung nicht geöffnet!!!", 2)
             End If
+        Else
+            Textanzeigen("Befehl: !!!CAD oder Zeichnung nicht geöffnet!!!", 2)
         End If
     End Sub
     Private Sub mnuEDmarkZeile_Click(sender As Object, e As EventArgs) Handles mnuEDmarkZeile.Click
@@ -745,14 +750,15 @@ Public Class Stapelverarbeitung
                     End If
                     Datei = VerzeichnisListe.SelectedRows(0).Cells("VerSP2").Value
                     Textanzeigen("Datei:  " & Datei, INFO! + 1)
+                    Dim Geöffnet As Boolean = Falsch
                     Try
-                        CAD.DocOpen(Datei)
+                        CAD.DocOpen(Datei) : Geöffnet = Wahr
                         BefehleAuführen(Code)
 
                         PB1.Value += 1
                         Application.DoEvents()
 
-                        CAD.DocClose(Nothing)
+                        CAD.DocClose(Nothing) : Geöffnet = Falsch
 
                         ' This deselect is what moves the loop on to the next drawing. Any change
                         ' to how rows are picked has to keep that in step with the loop.
@@ -766,6 +772,12 @@ Public Class Stapelverarbeitung
                         '*** Ist Hindergrund immer vorhanden?
                     Catch Ex As Exception
                         Textanzeigen("Fehler in Zeichnung" & Datei, INFO!)
+                        Try
+                            ' Only the drawing of this run is closed, never one the user had open.
+                            If Geöffnet Then CAD.DocClose(Nothing)
+                        Catch
+                        End Try
+                        VerzeichnisListe.SelectedRows(0).Selected = Falsch
                     End Try
                 Next
                 Textanzeigen(Sp.SV(38), INFO!)
@@ -789,13 +801,13 @@ Public Class Stapelverarbeitung
             End If
             s = t(i).ToString.Trim
             s = s.Replace(Chr(9), " "c)
-            s = t(i).ToString.Trim
+            s = s.Trim
             ' Empty lines and lines starting with ";" count as comments and are never sent.
             If s.StartsWith(";") Or s = "" Or s = ";" Then Continue For
             Textanzeigen("Befehl: " & t(i).ToString.Trim, INFO! + 2)
             ' Each semicolon becomes a carriage return and a blank is added at the end. For
             ' example, "_-layer _s 0;" is sent as "_-layer _s 0" followed by vbCr and a blank.
-            CAD.CommandSend(t(i).ToString.Trim.Replace(";", vbCr) & " ", Falsch, Falsch)
+            CAD.CommandSend(s.Replace(";", vbCr) & " ", Falsch, Falsch)
         Next i
     End Sub
     Private Sub FormVordergrund(sender As Object, e As System.EventArgs) Handles SC1.Panel1.MouseMove, VerzeichnisListe.MouseMove, DateiListe.MouseMove, mnuTsAus.MouseMove, mnuTS.MouseMove, mnuED.MouseMove, Editor.MouseMove, BefehlsListe.MouseMove, InfoListe.MouseMove, InfoPanel1.MouseMove
