@@ -13,8 +13,8 @@ Partial Public Class Stk
 
         Dim Pn As Definitionen.PosNrSatz
         Dim Volumeneinheit As Double
+        Pn = CAD.OBVAZA_PosNrLesen(Datensatz)
         If Pn.Fehler = False Then
-            Pn = CAD.OBVAZA_PosNrLesen(Datensatz)
 
             ' Rows.Add returns the new row's index. It is kept as Int16, so the grid cannot hold
             ' more than 32767 rows here.
@@ -130,7 +130,7 @@ Partial Public Class Stk
                     .Länge = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Länge").Value))
                     .Breite = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Breite").Value))
                     .Höhe = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Höhe").Value))
-                    .Gewicht = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Gewicht").Value))
+                    If .GewichtsEinheit <> "kg/dm³" Then .Gewicht = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Gewicht").Value))
                     .PreisStück = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("PreisStück").Value))
                     .PreisLGF = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("PreisLGF").Value))
                     .Bemerkung = Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Bemerkung").Value)
@@ -140,7 +140,7 @@ Partial Public Class Stk
                     .DichteEinheit = Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("DichteEinheit").Value)
                     .Material = Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Material").Value)
                     .Objekthöhe = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Objekthöhe").Value))
-                    .Gewicht = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Gewicht").Value))
+                    If .GewichtsEinheit <> "kg/dm³" Then .Gewicht = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Gewicht").Value))
                     ' The drawing is changed only when the re-read reported no error.
                     If Not TI.Fehler Then
 
@@ -420,14 +420,15 @@ Partial Public Class Stk
 
 
         Dim I1 As Int16
-        ' Columns are addressed by position here, not by name, so the grid's first 23 columns must
-        ' be the ones configured above.
+        ' Columns are addressed by position here, not by name: setting rows 0 to 16 are the grid's
+        ' first 17 columns, and rows 17 to 22 the columns from Volumen on, ten places further.
         For I1 = 0 To 22
+            Dim Spalte As Int16 = If(I1 < 17, I1, I1 + 10)
 
-            If PosDatenSteuerung.Zeile(0).Rechtsbündig Then
-                StkListe.Columns(I1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            If PosDatenSteuerung.Zeile(I1).Rechtsbündig Then
+                StkListe.Columns(Spalte).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             Else
-                StkListe.Columns(I1).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
+                StkListe.Columns(Spalte).DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft
             End If
         Next
     End Sub
