@@ -69,7 +69,7 @@ Partial Public Class Stk
         For k = 0 To StkListe.Rows.Count - 1
             For i = 0 To LookupNummer.Length - 1
                 ' Every cell, the last one too, is followed by a tab.
-                If LookupNummer(i) <> -1 Then s += StkListe.Item(LookupNummer(i), k).Value.ToString + vbTab
+                If LookupNummer(i) <> -1 Then s += Convert.ToString(StkListe.Item(LookupNummer(i), k).Value) + vbTab
             Next
             ' No line break after the last row; an empty grid writes an empty file.
             If StkListe.Rows.Count - 1 <> k Then s += vbCrLf
@@ -134,7 +134,7 @@ Partial Public Class Stk
         Dim BlocksPoint(,) As Double
         Dim BlocksLayoutWinkel As Double
         Dim Spalten, s As Short
-        Dim i As Short
+        Dim i As Integer
         Dim TextstrinF, TextstrinF_1, zl As Single, zH, zV As Single
         Dim spBr As Single
         Dim Zeilen As Short
@@ -316,7 +316,7 @@ Partial Public Class Stk
                     Else
                         V(TextstrinF_1, 0) += EinzugV  'Textposition für Praeposition
                         V(TextstrinF_1, 1) += EinzugV
-                        CAD.AddText(V, TextstrinF_1, StkListe.Item(objSpalte(Spalten, 0), i).Value.ToString, TextstrinF, "L")
+                        CAD.AddText(V, TextstrinF_1, Convert.ToString(StkListe.Item(objSpalte(Spalten, 0), i).Value), TextstrinF, "L")
                     End If
                     TextstrinF_1 += 1
                 End If
