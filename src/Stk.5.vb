@@ -63,14 +63,15 @@ Partial Public Class Stk
                 .Visible = True
 
 
-                .GetSaveAsFilename(InitialFileName:=T,
+                Dim Datei As Object = .GetSaveAsFilename(InitialFileName:=T,
                                FileFilter:="Excel Dateien (*.xlsx), *.xlsx")
 
 
                 Try
-                    ' The file is saved under the stored list path plus the drawing number. If
+                    ' The file is saved under the name chosen in the dialog, which starts at the
+                    ' stored list path plus the drawing number. If the dialog is cancelled or
                     ' saving fails, the workbook stays open and unsaved.
-                    excelworkbook.SaveAs(T)
+                    If Not TypeOf Datei Is Boolean Then excelworkbook.SaveAs(Datei)
                 Catch excep As Exception
                 End Try
 
@@ -153,7 +154,7 @@ Partial Public Class Stk
                 For j = 0 To StkListe.ColumnCount - 1
                     If StkListe.Columns(j).Visible = True Then
                         For row As Int16 = 0 To StkListe.RowCount - 1
-                            [Liste] = StkListe(j, row).Value.ToString
+                            [Liste] = If(StkListe(j, row).Value Is Nothing, "", StkListe(j, row).Value.ToString)
                             Tabelle.SetCellValue(row, i, [Liste].ToString)
                         Next
                         i = i + 1
