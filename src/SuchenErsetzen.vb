@@ -67,21 +67,24 @@ Public Class SuchenErsetzen
             FehlerText.Text = "Kein Text zum ersetzen vorhanden"
             Exit Sub
         End If
+        Dim Abstand As Integer = 2
         If SuchPosition = 0 Then
             SuchPosition = 1
         Else
             If Art = "E" Then
-                If Editor.rtbDoc.SelectedText = Such.Text Then
+                If String.Compare(Editor.rtbDoc.SelectedText, Such.Text, True) = 0 Then
                     ' The replacement is pasted over the selection via the clipboard, so the
                     ' clipboard holds Ersetz.Text afterwards.
                     Clipboard.SetText(Ersetz.Text)
                     Editor.rtbDoc.Paste()
+                    Abstand = 1
                 End If
             End If
             ' SelectionStart is zero-based and InStr one-based, so adding 2 resumes one character
             ' after the current match; with a match at SelectionStart 4 the search restarts at
-            ' InStr position 6.
-            SuchPosition = Editor.rtbDoc.SelectionStart + 2 'Suchen nach dem Auftreten des Textes ab der Folgeposition
+            ' InStr position 6. After a replacement the caret sits behind the pasted text, so 1 is
+            ' added instead.
+            SuchPosition = Editor.rtbDoc.SelectionStart + Abstand 'Suchen nach dem Auftreten des Textes ab der Folgeposition
         End If
         ' InStr returns 0 when nothing is found, which also makes the next click start again from
         ' the beginning.
