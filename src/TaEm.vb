@@ -558,7 +558,7 @@ Public Class TaEm
                                 Dim Zeilen As Short = (.Datei(.aktiv).Bereich(ITEi).Yu - .Datei(.aktiv).Bereich(ITEi).Yo + 1) / .Datei(.aktiv).Bereich(ITEi).Z
                                 ' The rectangle is inset 4 pixels on each side, hence the -8 on
                                 ' width and height.
-                                e.Graphics.DrawRectangle(RPenBefehle, .Rx1 + ((.Datei(.aktiv).Bereich(ITEi).Xl + MS - 1) * .SpaltenAbstand) + 4, .Ry1 + ((.Datei(.aktiv).Bereich(ITEi).Yo + MZ - 1) * .ZeilenAbstand) + 4, Spalten * .SpaltenAbstand - 8, Zeilen * .ZeilenAbstand - 8)
+                                e.Graphics.DrawRectangle(RPenBefehle, .Rx1 + ((.Datei(.aktiv).Bereich(ITEi).Xl + MS * Spalten - 1) * .SpaltenAbstand) + 4, .Ry1 + ((.Datei(.aktiv).Bereich(ITEi).Yo + MZ * Zeilen - 1) * .ZeilenAbstand) + 4, Spalten * .SpaltenAbstand - 8, Zeilen * .ZeilenAbstand - 8)
                             End If
                             MS = MS + 1
                         Next
@@ -566,6 +566,9 @@ Public Class TaEm
                 Next
 
             End With
+            RPenMark.Dispose()
+            RPenBefehle.Dispose()
+            RPenRaster.Dispose()
         End If
     End Sub
 #End Region
@@ -658,6 +661,7 @@ Public Class TaEm
             End Try
 
             Try
+                BildFreigeben()
                 My.Computer.FileSystem.DeleteFile(Menü.Datei(Menü.aktiv).BildPfad, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin)
             Catch ex As Exception
 
@@ -874,13 +878,13 @@ Public Class TaEm
                         Osnap = CAD.ParameterGet("OSMODE")
                         Select Case Befehl(1)
                             Case 32
-                                If BitInBytevorhanden(Osnap, 2048) Then CAD.ParameterSet("OSMODE", Osnap - 2048)
-                                If BitInBytevorhanden(Osnap, 4096) Then CAD.ParameterSet("OSMODE", Osnap - 4096)
+                                If BitInBytevorhanden(Osnap, 2048) Then Osnap -= 2048
+                                If BitInBytevorhanden(Osnap, 4096) Then Osnap -= 4096
                             Case 2048
-                                If BitInBytevorhanden(Osnap, 32) Then CAD.ParameterSet("OSMODE", Osnap - 32)
+                                If BitInBytevorhanden(Osnap, 32) Then Osnap -= 32
                                 If BitInBytevorhanden(Osnap, 2048) Then CAD.ParameterSet("OSMODE", Osnap - 2048)
                             Case 4096
-                                If BitInBytevorhanden(Osnap, 32) Then CAD.ParameterSet("OSMODE", Osnap - 32)
+                                If BitInBytevorhanden(Osnap, 32) Then Osnap -= 32
                                 If BitInBytevorhanden(Osnap, 4096) Then CAD.ParameterSet("OSMODE", Osnap - 4096)
                         End Select
 
@@ -1207,7 +1211,7 @@ Public Class TaEm
                                         Menü.Datei(i).Hinweis = ""
                                         Menü.Datei(i).Bereich(ii).Befehle(iii - 1).Hinweis = Sp.Te(30) & " Leerzeile"
                                     Case Else
-                                        If Zeile(0).ToString.EndsWith(";") Then
+                                        If Not Zeile(0).ToString.Trim(vbLf).EndsWith(";") Then
                                             Menü.Datei(i).Hinweis = Sp.Te(30) & vbCrLf & "    " & "Strichpunkt hinter den Befehl fehlt" & vbCrLf & "    " & Sp.Te(32) & "  " & Menü.Datei(i).Bereich(ii).Namen & vbCrLf & "    " & Sp.Te(33) & "   " & iii.ToString
                                             Menü.Datei(i).Bereich(ii).Befehle(iii - 1).Hinweis = Menü.Datei(i).Hinweis
                                         Else
@@ -1326,7 +1330,7 @@ Public Class TaEm
 
         Dim i As Short
         Dim Checkstring As String = Reg.Lesen(Key, "MENUNamen")
-        For i = 0 To (Menü.Anzahl - 1)
+        For i = 0 To (Menü.Datei.Length - 1)
             ' If no file has the stored name, aktiv keeps its previous value.
             If Menü.Datei(i).Namen = Checkstring Then
                 Menü.aktiv = i
@@ -1336,6 +1340,7 @@ Public Class TaEm
 
         Try
             If Menü.aktiv >= 0 Then
+                BildFreigeben()
                 If IO.File.Exists(Menü.Datei(Menü.aktiv).BildPfad) Then
                     ' Image.FromFile keeps the file open while the image is in use.
                     B.Image = Drawing.Image.FromFile(Menü.Datei(Menü.aktiv).BildPfad)
@@ -1348,6 +1353,11 @@ Public Class TaEm
         Catch ex As Exception
         End Try
         aktuall = TmpAktuall
+    End Sub
+    Private Sub BildFreigeben()
+        Dim AltBild As Drawing.Image = B.Image
+        B.Image = Nothing
+        If AltBild IsNot Nothing Then AltBild.Dispose()
     End Sub
     Private Sub Stautsanzeige(msg As String, Textfarbe As Color)
         ' The status label is a single line. It is only updated when the text changes, so repeated
