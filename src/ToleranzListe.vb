@@ -298,7 +298,7 @@ Public Class ToleranzListe
    '
    Private Sub L1_SelectionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles L1.SelectionChanged
       '
-      If aktuall Then Call Reg.Schreiben(Key, "L1pos", L1.SelectedRows(0).Index)
+      If aktuall AndAlso L1.SelectedRows.Count > 0 Then Call Reg.Schreiben(Key, "L1pos", L1.SelectedRows(0).Index)
       '
    End Sub
 
