@@ -467,9 +467,9 @@ Partial Friend Class Toleranzen
     Private Sub L2_SelectionChanged(sender As Object,
                                     e As EventArgs) Handles L2.SelectionChanged
 
-        If aktuall Then
+        If aktuall AndAlso L2.SelectedRows.Count > 0 Then
 
-            ' Assumes at least one selected row. The row index is stored, so it only points at the
+            ' Writes nothing while no row is selected. The row index is stored, so it only points at the
             ' same entry if the table is rebuilt in the same order.
             Reg.Schreiben(Key, "L2pos", L2.SelectedRows.Item(0).Index)
 
