@@ -36,6 +36,7 @@ Partial Class Toleranzen
                         Else
                             If T = "" Then
                                 AuswahlSatz.Item(i).TextOverride = ""
+                                AuswahlSatz.Item(i).Update()
                             Else
                                 ' InStr and InStrRev are 1-based, so Anfang - 1 is the length of
                                 ' the text before "\A". Substring(Ende) starts just after the last
@@ -157,7 +158,7 @@ Partial Class Toleranzen
                                 zeichen = strbez.Substring(ii, 1)
                                 Select Case zeichen
                                     Case "\"
-                                        ii = 1
+                                        ii += 1
 
                                     Case "+"
                                         ' With nurIso checked, plus/minus values are left out and
@@ -193,6 +194,8 @@ Partial Class Toleranzen
                                 Tol2 = ""
                                 Tol2a = ""
                             End If
+                            Tol2 = ""
+                            Tol2a = ""
                         End If
                     End If
                 End If
