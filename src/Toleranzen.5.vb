@@ -116,6 +116,7 @@ Partial Friend Class Toleranzen
         Dim TU As String
         Dim EZA As Integer
         Dim EZE As Integer
+        Dim Gesichert As Boolean = False
 
         ' Only indices 0 to 10 are used as corner and insertion points.
         ReDim NTab(12, 3)
@@ -130,6 +131,7 @@ Partial Friend Class Toleranzen
 
                 BksSichernWsetzen()
                 AltParameterSichern()
+                Gesichert = True
                 Setzen(6)
 
                 ZW = Reg.Lesen(Key, "SHW")
@@ -313,7 +315,12 @@ Partial Friend Class Toleranzen
 
             ' When drawing fails the form is shown again, because the FensterEinAus call at the
             ' end is not reached.
+            If Gesichert Then
+                AltParameterSetzen()
+                BksSetzen()
+            End If
             Me.Visible = True
+            MsgBox(ex.Message)
 
         End Try
 
