@@ -371,8 +371,8 @@ Partial Public Class Wälzlager
             ' to differ in x.
             Dim Satke As Double = (KugelDurchmesser ^ 2 - KreisDurchmesser ^ 2 - Am ^ 2 + Au ^ 2 - Bm ^ 2 + Bu ^ 2) / (2 * Au - 2 * Am)
             ' Double division by zero and Sqrt of a negative value return Infinity or NaN without
-            ' throwing, so centres with equal x or equal y, or circles that do not meet, still end
-            ' with Fehler False.
+            ' throwing, so centres with equal x or equal y, or circles that do not meet, are
+            ' caught by the check on the results and end with Fehler True.
             Dim X1 As Double = (Bm - Bu) / (Au - Am)
 
             Dim T1 As Double = 1 + 1 / (X1 ^ 2)
@@ -385,10 +385,14 @@ Partial Public Class Wälzlager
             ' lie on both circles.
             SchnittPunkt2Kreis.Y1 = 1 / X1 * SchnittPunkt2Kreis.X1 - Satke / X1
             SchnittPunkt2Kreis.Y2 = 1 / X1 * SchnittPunkt2Kreis.X2 - Satke / X1
-            SchnittPunkt2Kreis.Fehler = False
+            SchnittPunkt2Kreis.Fehler = Not (Endlich(SchnittPunkt2Kreis.X1) AndAlso Endlich(SchnittPunkt2Kreis.X2) AndAlso Endlich(SchnittPunkt2Kreis.Y1) AndAlso Endlich(SchnittPunkt2Kreis.Y2))
         Catch exp As Exception
             SchnittPunkt2Kreis.Fehler = True
         End Try
+    End Function
+
+    Private Shared Function Endlich(ByVal w As Double) As Boolean
+        Return Not (Double.IsNaN(w) OrElse Double.IsInfinity(w))
     End Function
 
 End Class
