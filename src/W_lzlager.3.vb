@@ -32,8 +32,10 @@ Partial Public Class Wälzlager
                 Select Case AkWahl.Daten(AkWahl.PosDatenSatz).Normnamen & "_" & AkWahl.Daten(AkWahl.PosDatenSatz).AnsichsNr
                     Case "ISO15_5"
                         If CAD.ImPapierbereich Then
+                            CAD.StatusAnzeige("", False)
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.ZurückEnde()
                             Fu.FensterEinAus(Me, True)
                             Exit Sub
                         End If
