@@ -631,10 +631,10 @@ Partial Public Class Wälzlager
 					Layer.NummerSeiteSetzen(1, "ME", False)
 				End If
 
-				CAD.AddCircle(Zeichnung, 1)
+				od = CAD.AddCircle(Zeichnung, 1)
 				CAD.OBVAZA_TeileNrSchreiben(od, TeileNr, Bezeichnung, 0, 0, 0)
 
-				CAD.AddCircle(Zeichnung, 2)
+				od = CAD.AddCircle(Zeichnung, 2)
 				CAD.OBVAZA_TeileNrSchreiben(od, TeileNr, Bezeichnung, 0, 0, 0)
 
 				od = CAD.AddLwPolyline(Zeichnung, 3, 10, True)
