@@ -214,10 +214,10 @@ Partial Public Class Zahnrad
 
         With AkWahl.Daten(AkWahl.PosDatenSatz)
             ' Node keys have the form Normnamen_AnsichsNr, the same keys BrowserAnzeige builds, so
-            ' the last chosen view is selected again.
-            Dim Nod() = L.Nodes.Find(.Normnamen & "_" & .AnsichsNr, True)
+            ' the last chosen view is selected again. With a view of "0" the group key is used.
+            Dim Nod() = L.Nodes.Find(If(.AnsichsNr = "0", .Normnamen, .Normnamen & "_" & .AnsichsNr), True)
 
-            If L.Nodes.Count Then
+            If Nod.Length Then
                 ' A view of "0" means only the group was chosen, so the group is not expanded.
                 If .AnsichsNr <> "0" Then Nod(0).Expand()
                 L.SelectedNode = Nod(0)
@@ -294,7 +294,7 @@ Partial Public Class Zahnrad
         RK.Nodes.Add(Nom & "_1", Sp.ZA(26), 21, 21)
         RK.Nodes.Add(Nom & "_2", Sp.ZA(27), 22, 22)
         RK.Nodes.Add(Nom & "_3", Sp.ZA(28), 23, 23)
-        RK.Nodes.Add(Nom & "_4", Sp.ZA(28), 24, 24)
+        RK.Nodes.Add(Nom & "_4", Sp.ZA(29), 24, 24)
         RK.Nodes.Add(Nom & "_5", Sp.ZA(30), 20, 20)
         If Definitionen.Programm.ProgArtWahl = 0 Then
             RK.Nodes.Item(RK.Nodes.Count - 1).ForeColor = Color.Gray
@@ -334,7 +334,7 @@ Partial Public Class Zahnrad
             Case 1
                 ml = "0,1|0,12|0,16|0,2|0,25|0,3|0,4|0,5|0,6|0,7|0,8|0,9|1|1,25|1,5|2|2,5|3|4|5|6|8|10|12|16|20|25|32|40|50|60"
             Case 2
-                ml = "0,55|0,7|0,9|0,11|0,14|0,18|0,22|0,28|0,35|0,45|0,55|0,65|0,75|0,85|0,95|1,125|1,375|1,75|2,25|2,75|3,5|4,5|5,5|7|9|11|14|18|22|28|36|45|55|70"
+                ml = "0,11|0,14|0,18|0,22|0,28|0,35|0,45|0,55|0,65|0,75|0,85|0,95|1,125|1,375|1,75|2,25|2,75|3,5|4,5|5,5|7|9|11|14|18|22|28|36|45|55|70"
         End Select
 
         Dim d As Array = ml.Split("|")
