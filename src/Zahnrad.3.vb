@@ -154,7 +154,7 @@ Partial Public Class Zahnrad
                                  & "  c=" & c.ToString _
                                 & "  ND=" & ND1.ToString _
                                 & "  NL=" & NL1.ToString _
-                                & "  ND=" & ND1.ToString _
+                                & "  ND=" & ND2.ToString _
                                 & "  NL=" & NL2.ToString
                             Exit Select
 
@@ -428,9 +428,6 @@ Partial Public Class Zahnrad
                             End If
 
                             Index = CAD.AddLwPolyline(Hyp, 0, 3, True)
-                            CAD.OBVAZA_TeileNrSchreiben(Index, Norm, hinweis, 0, 0, 0)
-
-                            Index = CAD.AddCircle(Hyp, 0)
                             CAD.OBVAZA_TeileNrSchreiben(Index, Norm, hinweis, 0, 0, 0)
 
                             If hinweisObjekt = "ZAN780_2" Or hinweisObjekt = "ZANN780_2" Then
