@@ -392,7 +392,7 @@ Partial Public Class Zahnrad
             Case "ZAN780"
                 ' Bo must stay a margin of m/3 below ND1, and for ZANN780 below the smaller of ND1
                 ' and ND2.
-                If Bo >= ND1 Then
+                If Bo > ND1 - Schleifen_Eingriffsweite Then
                     Bo = ND1 - Schleifen_Eingriffsweite
                     ZA_Bo_E.Value = Bo
                     Reg.Schreiben(Key, "BO", Bo.ToString)
@@ -400,7 +400,7 @@ Partial Public Class Zahnrad
                 End If
 
             Case "ZANN780"
-                If Bo >= ND1 Or Bo >= ND2 Then
+                If Bo > System.Math.Min(ND1, ND2) - Schleifen_Eingriffsweite Then
                     Bo = System.Math.Min(ND1, ND2) - Schleifen_Eingriffsweite
                     ZA_Bo_E.Value = Bo
                     Reg.Schreiben(Key, "BO", Bo.ToString)
