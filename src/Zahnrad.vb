@@ -141,7 +141,7 @@ Partial Public Class Zahnrad
 
             TT.SetToolTip(ZI_AD_T, Sp.ZA(13))
 
-            TT.SetToolTip(ZI_B_E, Sp.ZA(8))
+            TT.SetToolTip(ZI_B_T, Sp.ZA(8))
             TT.SetToolTip(ZI_B_E, Sp.ZA(14))
 
             TT.SetToolTip(vZ, Sp.ZA(15))
