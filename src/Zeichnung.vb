@@ -71,7 +71,7 @@ Partial Friend Class Übersicht
         mnuS_Zentrierbohrung.Visible = Reg.Lesen(Key, "A_S_8")
 
         If mnuS_OFZ.Visible Or mnuS_TEXT.Visible Or mnuS_FLT.Visible Or mnuS_SCHweisszeichen.Visible Or _
-            mnuS_Freistich.Visible Or mnuS_Rändeln.Visible Or mnuS_Zentrierbohrung.Visible Then
+            mnuS_Kantensymbol.Visible Or mnuS_Freistich.Visible Or mnuS_Rändeln.Visible Or mnuS_Zentrierbohrung.Visible Then
             L.Nodes.Item(0).Nodes.Item("A_S_").Checked = True
             Reg.Schreiben(Key, "A_S_", True)
         Else
