@@ -225,6 +225,7 @@ Public Class Zentrierbohrung
             ' ListeEinlesen then does not pass through L2_SelectionChanged.
             aktuall = False
             ListeEinlesen()
+            AnzeigeAK()
             aktuall = True
         End If
     End Sub
