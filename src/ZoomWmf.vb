@@ -67,10 +67,11 @@ Friend Class ZoomWmf
 
     Private Sub ZoomWMF_FormClosing(ByVal eventSender As Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
 
-        Reg.Schreiben(Key, "L", Left)
-        Reg.Schreiben(Key, "T", Top)
-        Reg.Schreiben(Key, "W", Width)
-        Reg.Schreiben(Key, "H", Height)
+        Dim R As Rectangle = If(WindowState = FormWindowState.Minimized, RestoreBounds, Bounds)
+        Reg.Schreiben(Key, "L", R.Left)
+        Reg.Schreiben(Key, "T", R.Top)
+        Reg.Schreiben(Key, "W", R.Width)
+        Reg.Schreiben(Key, "H", R.Height)
 
     End Sub
 
