@@ -80,6 +80,8 @@ Partial Public Class Pos
                 PunktSatz = CAD.GetPoint(Nothing, Sp.Eingabe(2))   '"Punkt für Postionsnummerneinfügung auswählen: "
                 If PunktSatz Is Nothing Then
                     Schleife = False
+                    CAD.AltParameterSetzen()
+                    CAD.BksSetzen()
                     Exit While
                 End If
                 FangGruppe = BCadObj.ActiveDocument.Utility.TranslateCoordinates(PunktSatz, AcCoordinateSystem.acWorld, AcCoordinateSystem.acDisplayDCS, -1)
