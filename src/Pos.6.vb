@@ -288,10 +288,10 @@ Partial Public Class Pos
             E_1.Focus()
 
         Catch ex As Exception
+            ' The error is shown; the remaining steps match the normal exit.
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, Text)
             CAD.Prompt("", 2)
-            ' Input is unlocked here only for repeat runs; the remaining steps match the normal
-            ' exit.
-            If wiederholen Then EingabeSperren(False)
+            EingabeSperren(False)
             CAD.AltParameterSetzen()
             If BksGewechselt Then CAD.BksSetzen()
             CAD.StatusAnzeige("", False)
