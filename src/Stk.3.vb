@@ -167,7 +167,7 @@ Partial Public Class Stk
 
         Dim entities = CAD.Bereich
         Dim entity As Object
-        Dim I_L As Int16
+        Dim I_L As Integer
         Dim LiAtt As Definitionen.LiAtt
         Dim A_i As Int16
 
