@@ -211,7 +211,7 @@ Partial Public Class ProjektVerwaltung
             "(progn" &
             "(princ" & Chr(34) & "Wähle Hilfkonstruktionselement:  " & Chr(34) & ")" &
             "(setq as(ssget))" &
-            "(If(=(sslength as) 0)(Alert " & Chr(34) & "Keine Hilfkonstruktionselement gewählt" & Chr(34) & ")" &
+            "(If(= as nil)(Alert " & Chr(34) & "Keine Hilfkonstruktionselement gewählt" & Chr(34) & ")" &
             "(progn" &
             "(command " & Chr(34) & "_copybase" & Chr(34) &
             "(strcat(rtos(nth 0(cdr(assoc 10 def)))2 16)" & Chr(34) & "," & Chr(34) &
