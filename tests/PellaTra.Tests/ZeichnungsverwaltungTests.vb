@@ -185,6 +185,24 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Positionsnummer_WiederholenEndetMitEsc_FangUndBksZurück()
+        Reg.Schreiben(Pos.Key, "PosAuto", True)
+        Dim Log = NeuesCadLog("10,20", "", "40,50")
+        Verbinden()
+        Dim F = Öffnen(Of Pos)(Pos.StartCode)
+        Try
+            MitMeldungen(Sub() F.mnuTsPosEinfWiederholen.PerformClick())
+            Dim Zeilen = CadLogZeilen(Log)
+            Assert.Single(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" MULTILEADER "))
+            ' Esc at the next point ends repeating; object snap and UCS are set back as after a label.
+            Assert.NotEqual("VAR OSMODE=512", Zeilen.Last(Function(z) z.StartsWith("VAR OSMODE=")))
+            Assert.Equal("CMD (command ""_UCS"" ""_R"" ""ZENDERO_BKS"") ", Zeilen.Last(Function(z) z.StartsWith("CMD ")))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function Sortieren(Log As String, Auswahl As Integer, Optional Anfang As Integer = 0) As String()
         Reg.Schreiben(PosSort.Key, "PosAuswahl", Auswahl)
         Reg.Schreiben(PosSort.Key, "SortWahl", 1)
