@@ -186,6 +186,21 @@ Public Class ZeichnungsverwaltungTests
     End Sub
 
     <Fact>
+    Public Sub Positionsnummer_EscBeimAnsatzpunkt_OhneFehler()
+        Reg.Schreiben(Pos.Key, "PosAuto", True)
+        Dim Log = NeuesCadLog("10,20")
+        Verbinden()
+        Dim F = Öffnen(Of Pos)(Pos.StartCode)
+        Try
+            Assert.Empty(MitMeldungen(Sub() F.mnuTsPosEinf.PerformClick()))
+            Assert.DoesNotContain(CadLogZeilen(Log), Function(z) z.Contains(" MULTILEADER "))
+            Assert.True(F.Visible)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Positionsnummer_WiederholenEndetMitEsc_FangUndBksZurück()
         Reg.Schreiben(Pos.Key, "PosAuto", True)
         Dim Log = NeuesCadLog("10,20", "", "40,50")
