@@ -83,6 +83,25 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub NeueZeichnung_MaßstabslisteOhneEinheitImNamen()
+        Reg.Schreiben("Pfad", "ProgrammDaten", Ordner())
+        Reg.Schreiben(Neu.Key, "MassStabEin", True)
+        Reg.Schreiben(Neu.Key, "IndexModel", 0)
+        Reg.Schreiben(Neu.Key, "IndexLayout", 0)
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        Dim F = Öffnen(Of Neu)(Neu.StartCode)
+        Try
+            ' "Millimeter ohne MM" writes the factors of Millimeter under names without the unit.
+            F.WahlListeModel.SelectedIndex = 3
+            Dim Liste = CadLogZeilen(Log).Last(Function(z) z.Contains("ZendeRo_MassstabListeEinlesen()"))
+            Assert.Contains("""_A"""" 1:2""""1:2""", Liste)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function Körper(X As Double) As Object
         Dim MS = Definitionen.BCadObj.ActiveDocument.ModelSpace
         Return MS.AddExtrudedSolid(MS.AddCircle(New Double() {X, 0, 0}, 10), 20, 0)
