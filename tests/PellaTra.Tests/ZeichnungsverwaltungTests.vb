@@ -237,6 +237,22 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Positionsliste_LeereZeichnungBietetAlleNummern()
+        NeuesCadLog()
+        Verbinden()
+        Dim F = Öffnen(Of Pos)(Pos.StartCode)
+        Try
+            Using Liste As New PosListenFenster
+                Liste.Show()
+                ' The caption row and the free numbers 1 to 1000.
+                Assert.Equal(1001, Liste.L.Items.Count)
+            End Using
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function Sortieren(Log As String, Auswahl As Integer, Optional Anfang As Integer = 0) As String()
         Reg.Schreiben(PosSort.Key, "PosAuswahl", Auswahl)
         Reg.Schreiben(PosSort.Key, "SortWahl", 1)
