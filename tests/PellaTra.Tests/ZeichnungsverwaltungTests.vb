@@ -326,6 +326,21 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Stückliste_MultiführungOhnePositionsdatenIstKeineZeile()
+        NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "10,10", "20,20")
+        Dim Index As Integer
+        Definitionen.BCadObj.ActiveDocument.ModelSpace.AddMLeader(New Double() {30, 30, 0, 40, 40, 0}, Index)
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            Assert.Equal(1, F.StkListe.Rows.Count)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function RahmenÖffnen() As Rahmen
         ' The folder ends with a backslash as on Windows; the dialog cuts the names at it.
         Dim Ordner1 = Ordner().TrimEnd(Path.DirectorySeparatorChar) & "\"
