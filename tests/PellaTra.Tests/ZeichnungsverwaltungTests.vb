@@ -341,6 +341,25 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Stückliste_SpalteRechtsbündigNachIhrerEinstellung()
+        NeuesCadLog()
+        Verbinden()
+        Reg.Schreiben("PosListe", "Z06", "|True|False|True")
+        Reg.Schreiben("PosListe", "Z17", "|True|False|True")
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            ' Only Länge (row 6) and Volumen (row 17) are set right-aligned.
+            Assert.Equal(DataGridViewContentAlignment.MiddleLeft, F.StkListe.Columns("PositionsNr").DefaultCellStyle.Alignment)
+            Assert.Equal(DataGridViewContentAlignment.MiddleRight, F.StkListe.Columns("Länge").DefaultCellStyle.Alignment)
+            Assert.Equal(DataGridViewContentAlignment.MiddleRight, F.StkListe.Columns("Volumen").DefaultCellStyle.Alignment)
+        Finally
+            F.Close()
+            Reg.Schreiben("PosListe", "Z06", "|True|False|False")
+            Reg.Schreiben("PosListe", "Z17", "|True|False|False")
+        End Try
+    End Sub
+
     Private Shared Function RahmenÖffnen() As Rahmen
         ' The folder ends with a backslash as on Windows; the dialog cuts the names at it.
         Dim Ordner1 = Ordner().TrimEnd(Path.DirectorySeparatorChar) & "\"
