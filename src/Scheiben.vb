@@ -945,6 +945,7 @@ Partial Public Class Scheiben
             If CAD.ImPapierbereich() Then
                Call CAD.AltParameterSetzen()
                CAD.BksSetzen()
+               CAD.ZurückEnde()
                Call Fu.FensterEinAus(Me, True)
                Exit Sub
             End If
@@ -1002,6 +1003,7 @@ Partial Public Class Scheiben
             If CAD.ImPapierbereich() Then
                Call CAD.AltParameterSetzen()
                CAD.BksSetzen()
+               CAD.ZurückEnde()
                Call Fu.FensterEinAus(Me, True)
                Exit Sub
             End If
@@ -1055,6 +1057,7 @@ Partial Public Class Scheiben
             If CAD.ImPapierbereich() Then
                Call CAD.AltParameterSetzen()
                CAD.BksSetzen()
+               CAD.ZurückEnde()
                Call Fu.FensterEinAus(Me, True)
                Exit Sub
             End If

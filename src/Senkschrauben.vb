@@ -1647,6 +1647,7 @@ Public Class Senkschrauben
                         If CAD.ImPapierbereich() Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.ZurückEnde()
                             Fu.FensterEinAus(Me, True)
                             Exit Sub
                         End If
@@ -1884,6 +1885,7 @@ Public Class Senkschrauben
                         If CAD.ImPapierbereich() Then
                             CAD.AltParameterSetzen()
                             CAD.BksSetzen()
+                            CAD.ZurückEnde()
                             Fu.FensterEinAus(Me, True)
                             Exit Sub
                         End If
