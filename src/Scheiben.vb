@@ -338,7 +338,7 @@ Partial Public Class Scheiben
       With AkWahl.Daten(AkWahl.PosDatenSatz)
          ' The key has the "Norm_View" form built in BrowserAnzeige.
          Dim PosNrKnoten() As Windows.Forms.TreeNode = L.Nodes.Find(.Normnamen & "_" & .AnsichsNr, True)
-         If L.Nodes.Count <> 0 Then
+         If PosNrKnoten.Length <> 0 Then
             If .AnsichsNr <> "0" Then
                PosNrKnoten(0).Expand()
             End If

@@ -373,7 +373,7 @@ Partial Public Class Sicherungsringe
         With AkWahl.Daten(AkWahl.PosDatenSatz)
             Dim Treenode As System.Windows.Forms.TreeNode() =
                 L.Nodes.Find(.Normnamen & "_" & .AnsichsNr, True)
-            If L.Nodes.Count <> 0 Then
+            If Treenode.Length <> 0 Then
                 If .AnsichsNr <> "0" Then Treenode(0).Expand()
                 L.SelectedNode = Treenode(0)
             End If
