@@ -40,9 +40,21 @@ Public Class NormteileIITests
         Assert.Contains(Z, Function(l) l.Contains("LWPOLYLINE"))
     End Sub
 
+    ' Druckfeder als Körper: die Länge 50,5 geht mit Dezimalpunkt in den Lisp-Schnitt des Endes.
+    <Fact>
+    Public Sub Federn_KörperSchnittMitDezimalpunkt()
+        Dim Log = NeuesCadLog()
+        Reg.Schreiben("Feder", "WahlA", 3)
+        Reg.Schreiben("Feder", "D_d", "1,00") : Reg.Schreiben("Feder", "D_Dm", 10)
+        Reg.Schreiben("Feder", "D_Lg", "50,5") : Reg.Schreiben("Feder", "D_n", 5)
+        Dim F = Öffnen(Of Federn)(Federn.StartCode)
+        F.mnuTsOK.PerformClick()
+        Assert.Contains(CadLogZeilen(Log), Function(l) l.Contains("(list 0 0 -50.5) (list 0 0 0)"))
+    End Sub
+
     <Fact>
     Public Sub Wälzlager_RillenkugellagerWirdGezeichnet()
-        ' View 1 the front view, view 3 the section (its two circles carry no part data).
+        ' View 1 the front view, view 3 the section.
         For Each Ansicht In {"1", "3"}
             Dim Log = NeuesCadLog()
             Reg.Schreiben("Lager", "Wahl", "0♪ISO15|" & Ansicht & "|4♪ISO104|1|1♪ISO335|1|1♪ISO2795J|1|1♪ISO2795V|1|1")
@@ -54,6 +66,20 @@ Public Class NormteileIITests
             Assert.Contains(Z, Function(l) l.Contains("OBVAZA|000015"))
             F.Close()
         Next
+    End Sub
+
+    ' Kugellager im Schnitt: auch die beiden Kreise der Rillen tragen die Teilenummer.
+    <Fact>
+    Public Sub Wälzlager_SchnittKreiseTragenTeilenummer()
+        Dim Log = NeuesCadLog()
+        Reg.Schreiben("Lager", "Wahl", "0♪ISO15|3|4♪ISO104|1|1♪ISO335|1|1♪ISO2795J|1|1♪ISO2795V|1|1")
+        Reg.Schreiben("Lager", "FilterEin", 0)
+        Dim F = Öffnen(Of Wälzlager)(Wälzlager.StartCode)
+        F.mnuTsOK.PerformClick()
+        Dim Z = CadLogZeilen(Log)
+        Dim Kreise = Z.Where(Function(l) l.StartsWith("ADD ") AndAlso l.Contains(" CIRCLE ")).Select(Function(l) l.Split(" "c)(1)).ToArray
+        Assert.Equal(2, Kreise.Length)
+        Assert.All(Kreise, Sub(h) Assert.Contains(Z, Function(l) l.StartsWith("XDATA " & h & " ") AndAlso l.Contains("OBVAZA|000015")))
     End Sub
 
     ' Kugellager: eine Größe, die schon einmal gewählt war, wird wieder die gewählte Zeile und gezeichnet.
@@ -80,6 +106,18 @@ Public Class NormteileIITests
         F.mnuTsOK.PerformClick()
         Dim Z = CadLogZeilen(Log)
         Assert.Contains(Z, Function(l) l.StartsWith("ADD"))
+    End Sub
+
+    ' Zahnrad mit zwei Naben: die Teilenummer nennt beide Nabendurchmesser, ND1 und ND2.
+    <Fact>
+    Public Sub Zahnrad_ZweiNabenImTeiletext()
+        Dim Log = NeuesCadLog("0,0")
+        Reg.Schreiben("Zahnrad", "Wahl", "2♪ZA780|1♪ZAN780|1♪ZANN780|1♪ZI780|1♪ZS780|1♪ZSR780|1")
+        Reg.Schreiben("Zahnrad", "m", "2") : Reg.Schreiben("Zahnrad", "z", "20")
+        Reg.Schreiben("Zahnrad", "ND1", "20") : Reg.Schreiben("Zahnrad", "ND2", "25")
+        Dim F = Öffnen(Of Zahnrad)(Zahnrad.StartCode)
+        F.mnuTsOK.PerformClick()
+        Assert.Contains(CadLogZeilen(Log), Function(l) l.StartsWith("XDATA ") AndAlso l.Contains("OBVAZA|ZANN780") AndAlso l.Contains("ND=20  NL=5  ND=25"))
     End Sub
 
     ' Druckfeder: Windungsdurchmesser mindestens 3 d, Länge mindestens 4 d, Windungen höchstens L/d - 1.

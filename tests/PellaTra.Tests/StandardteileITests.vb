@@ -79,6 +79,17 @@ Public Class StandardteileITests
     End Sub
 
     <Fact>
+    Public Sub Sechskantschrauben_KopfschnittOhneÜberkreuzung()
+        Dim Log = Vorbereiten("0,0")
+        ' ISO 7417, view 3 (section through the head), row 0: the bearing face Dw 20 is 1 high.
+        Reg.Schreiben("Sechskantschrauben", "Wahl", "2♪ISO4014|1|10|18♪ISO4017|1|9|22♪ISO7417|3|0|6♪ISO8076|1|2|2♪ISO8765|1|2|2")
+        Dim F = Öffnen(Of Sechskantschrauben)("M_SA")
+        Dim Zeilen = OkUndLog(F, Log)
+        ' The outline runs down the right side, round the bearing face and up the left side.
+        Assert.Contains(Zeilen, Function(z) z.Contains("LWPOLYLINE") AndAlso z.Contains("(12.6985 1 0) (10 1 0) (10 0 0) (-10 0 0) (-10 1 0) (-12.6985 1 0)"))
+    End Sub
+
+    <Fact>
     Public Sub Senkschrauben_ZeichnetGrößeUndLänge()
         Dim Log = Vorbereiten("0,0")
         ' ISO 2009, coarse thread, view 1, row 4 and length entry 5 (inside lmin..lmax).
@@ -98,6 +109,17 @@ Public Class StandardteileITests
         Assert.Equal({"Seitenansicht", "Draufsicht"}, {F.L.Nodes.Find("ISO4026_1", True)(0).Text, F.L.Nodes.Find("ISO4026_2", True)(0).Text})
         Dim Zeilen = OkUndLog(F, Log)
         Assert.Contains(Zeilen, Function(z) z.Contains("LWPOLYLINE"))
+    End Sub
+
+    <Fact>
+    Public Sub Gewindestift_SchlitzlinienTragenTeilenummer()
+        Dim Log = Vorbereiten("0,0")
+        ' ISO 4766 (record 8), view 2: the top view, whose slot is two lines.
+        Reg.Schreiben("Gewindestift", "Wahl", "8♪ISO4026|1|1|7|7♪ISO4026|2|1|0|5♪ISO4027|1|1|7|7♪ISO4027|2|1|0|5♪ISO4028|1|1|7|7♪ISO4028|2|1|0|5♪ISO4029|1|1|7|7♪ISO4029|2|1|0|5♪ISO4766|1|2|0|0♪ISO4766|2|1|0|0♪ISO7434|1|1|0|0♪ISO7434|2|1|0|0♪ISO7435|1|1|0|0♪ISO7435|2|1|0|0♪ISO7436|1|1|0|0♪ISO7436|2|1|0|0♪ISO2342|1|1|0|0♪ISO2342|2|1|0|0")
+        Dim F = Öffnen(Of Gewindestift)("M_GS")
+        Dim Linien = OkUndLog(F, Log).Where(Function(z) z.Contains(" LINE ")).Select(Function(z) z.Split(" "c)(1)).ToArray
+        Assert.Equal(2, Linien.Length)
+        Assert.All(Linien, Sub(h) Assert.Contains(CadLogZeilen(Log), Function(z) z.StartsWith("XDATA " & h & " ") AndAlso z.Contains("OBVAZA|004766")))
     End Sub
 
     <Fact>
