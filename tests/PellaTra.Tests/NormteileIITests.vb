@@ -82,6 +82,20 @@ Public Class NormteileIITests
         Assert.All(Kreise, Sub(h) Assert.Contains(Z, Function(l) l.StartsWith("XDATA " & h & " ") AndAlso l.Contains("OBVAZA|000015")))
     End Sub
 
+    ' Kegelrollenlager 30204 im Schnitt mit Draufsicht: die gespiegelte Kontur des Sprengrings hat
+    ' die drei Rundungen der oberen (Bulge 2, 5 und 10), mit umgekehrtem Vorzeichen.
+    <Fact>
+    Public Sub Wälzlager_GespiegelterSprengringMitRundungen()
+        Dim Log = NeuesCadLog("0,0")
+        Reg.Schreiben("Lager", "Wahl", "2♪ISO15|1|4♪ISO104|1|1♪ISO335|5|1♪ISO2795J|1|1♪ISO2795V|1|1")
+        Reg.Schreiben("Lager", "FilterEin", 0)
+        Dim F = Öffnen(Of Wälzlager)(Wälzlager.StartCode)
+        F.mnuTsOK.PerformClick()
+        Dim Z = CadLogZeilen(Log)
+        Dim h = Z.Single(Function(l) l.StartsWith("ADD ") AndAlso l.Contains("pts=((-45.75 -3.1 0)")).Split(" "c)(1)
+        Assert.Equal({"Bulge2=0.4142", "Bulge5=0.4142", "Bulge10=-0.4142"}, Z.Where(Function(l) l.StartsWith("SET " & h & " Bulge")).Select(Function(l) l.Split(" "c)(2)).ToArray)
+    End Sub
+
     ' Kugellager: eine Größe, die schon einmal gewählt war, wird wieder die gewählte Zeile und gezeichnet.
     <Fact>
     Public Sub Wälzlager_ZurückgewählteGrößeWirdGezeichnet()
