@@ -229,6 +229,7 @@ Partial Public Class Bohrlochliste
                 CAD.MoveObjekt(Block, Pos, 0, 1)
             End If
         Catch Fel As Exception
+            MsgBox(Fel.Message)
         End Try
         CAD.StatusAnzeige("", False)
         CAD.BksSetzen()
