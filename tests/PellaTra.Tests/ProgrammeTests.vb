@@ -71,6 +71,16 @@ Public Class ProgrammeTests
     End Sub
 
     <Fact>
+    Public Sub Bohrlochliste_CncOhneNachkommastellenBehältGanzeZahlen()
+        NeuesCadLog()
+        Kreise(1000, 0, 8)
+        Bohrlochliste_Vorgaben(1)
+        Reg.Schreiben("BL", "NK", 0)
+        Dim F = Öffnen(Of Bohrlochliste)(Bohrlochliste.StartCode)
+        Assert.Contains("G81 X1000 Y0 Z0", F.CNC.Text)
+    End Sub
+
+    <Fact>
     Public Sub Bohrlochliste_NachDurchmesser_KleinsteZuerst_UndEinstellungenBleiben()
         NeuesCadLog()
         Kreise(30, 0, 8, 10, 0, 8, 20, 20, 5)
