@@ -129,6 +129,16 @@ Public Class ZeichnungsmerkmaleTests
     End Sub
 
     <Fact>
+    Public Sub Einstiche_AutomatischWirdDerAbstandNBemaßt()
+        Dim Log = Vorbereiten("300,300")
+        Reg.Schreiben(Einstiche.Key, "Wahl1", "471_2")
+        Reg.Schreiben(Einstiche.Key, "Wahl2", 2)
+        Reg.Schreiben("Einstellungen", "mB", 1)
+        OkUndLog(Öffnen(Of Einstiche)("Z_EI"), Log)
+        Assert.True(Hat(CadLogZeilen(Log), "TextOverride=(<> n)"))
+    End Sub
+
+    <Fact>
     Public Sub Schraffur_SetztMusterUndSchraffiertAmPunkt()
         Dim Log = Vorbereiten("10,10")
         Reg.Schreiben(Schraffur.Key, "Wahl", 1)
