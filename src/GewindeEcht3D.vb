@@ -1145,7 +1145,7 @@ Schluss:
                 Case GA0.Checked
                 Case GA1.Checked
                     Sw = Sw1 * 0.5
-                    Hr1 = Math.Tan(0.6134 * Polkreisradius * 2 / Sw)
+                    Hr1 = Math.Atan(0.6134 * Polkreisradius * 2 / Sw)
                     Has2 = CAD.AddExtruded(CAD.AddRegion(Pkt, 22, 22), Sw, -Hr1)
                     Has3 = CAD.AddExtruded(CAD.AddRegion(Pkt, 21, 21), Sw, 0)
                     Has2 = CAD.Subtraction3D(Has3, Has2)
@@ -1153,7 +1153,7 @@ Schluss:
                     Pkt(27, 2) = Pkt(27, 2) + Sw
                 Case GA2.Checked
                     Sw = Sw1 * 1.3
-                    Hr1 = Math.Tan(0.6134 * Polkreisradius * 2 / Sw)
+                    Hr1 = Math.Atan(0.6134 * Polkreisradius * 2 / Sw)
                     Has2 = CAD.AddExtruded(CAD.AddRegion(Pkt, 22, 22), Sw, -Hr1)
                     Has3 = CAD.AddExtruded(CAD.AddRegion(Pkt, 21, 21), Sw, 0)
                     Has2 = CAD.Subtraction3D(Has3, Has2)
