@@ -126,6 +126,40 @@ Public Class ZeichnungsverwaltungTests
     End Sub
 
     <Fact>
+    Public Sub Ansicht_LegtFehlendesLayoutPMan()
+        Programm.ProgArtWahl = 3
+        Reg.Schreiben(Ansicht.Key, "Tab", 0)
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        Körper(0)
+        Dim F = Öffnen(Of Ansicht)(Ansicht.StartCode)
+        Try
+            MitMeldungen(Sub() F.mnuTsOK.PerformClick())
+            Assert.Contains("NEW AcDbLayout PM", CadLogZeilen(Log))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Ansicht_SchnittMitVersatz_JederPunktEinmal()
+        Programm.ProgArtWahl = 3
+        Reg.Schreiben(Ansicht.Key, "Tab", 1)
+        Reg.Schreiben(Ansicht.Key, "SchnittWahl", 3)
+        Dim Log = NeuesCadLog("0,0", "50,0", "50,30", "", "25,60")
+        Verbinden()
+        Definitionen.BCadObj.ActiveDocument.SetVariable("CTAB", "Layout1")
+        Dim F = Öffnen(Of Ansicht)(Ansicht.StartCode)
+        Try
+            MitMeldungen(Sub() F.mnuTsOK.PerformClick())
+            ' Each picked point of the section line goes once into the command.
+            Assert.Contains(CadLogZeilen(Log), Function(z) z.Contains("""_O""(List 0 0 0)(List 50 0 0)(List 50 30 0)""""(List 25 60 0)"))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Ansicht_ohneKörper_MeldungUndNichtsGezeichnet()
         Programm.ProgArtWahl = 3
         Reg.Schreiben(Ansicht.Key, "Tab", 0)
