@@ -152,6 +152,18 @@ Public Class ZeichnungsmerkmaleTests
     End Sub
 
     <Fact>
+    Public Sub Schraffur_SkizzeMitFaktorNull_WirdGezeichnet()
+        Dim Log = Vorbereiten("0,0", "10,0", "10,10")
+        Reg.Schreiben(Schraffur.Key, "Wahl", 6)
+        Reg.Schreiben(Schraffur.Key, "SkizzenFaktor", 0)
+        Dim F = Öffnen(Of Schraffur)("Z_SR")
+        CType(F.Controls.Find("mnuTS", True)(0), ToolStrip).Items("mnuTsOK").PerformClick()
+        Assert.True(F.Visible)
+        Schließen(F)
+        Assert.True(Hat(CadLogZeilen(Log), "ADD ", "LWPOLYLINE", "pts=((0 0 0)"))
+    End Sub
+
+    <Fact>
     Public Sub Freistich_SetztKonturInDieGewählteEcke()
         Dim Log = Vorbereiten()
         Assert.True(CAD.Start(False, True))
