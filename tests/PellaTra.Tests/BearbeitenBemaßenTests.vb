@@ -122,6 +122,19 @@ Public Class BearbeitenBemaßenTests
         Assert.Matches("ADD \S+ LWPOLYLINE .*pts=\(\(0 0 0\) \(10 0 0\) \(10 10 0\)\)", L)
     End Sub
 
+    <Fact>
+    Public Sub Polylinie_CNC_Fräsen_schreibtBogenmitteInIundJ()
+        Reg.Schreiben(Polylinie.Key, "Wahl", 5) : Reg.Schreiben(Polylinie.Key, "W5_GKE", False) : Reg.Schreiben(Polylinie.Key, "W5_NKN", True)
+        Dim Pl = BCadObj.ActiveDocument.ModelSpace.AddLightWeightPolyline(New Double() {1000, 0, 1010, 0})
+        Pl.SetBulge(0, 1)
+        Antworten(Pl.Handle)
+        Dim F = Öffnen(Of Polylinie)(Polylinie.StartCode)
+        F.mnuTsOK.PerformClick()
+        F.Close()
+        ' Milling: I is the centre's offset in X, J in Y; trailing zeros go, the thousands stay.
+        Assert.Contains("N0001G03 X1010 Y0 Z0 I5 J0 R5", Log())
+    End Sub
+
     ' ---- Bearbeitungstext (S_TE) ----
 
     <Fact>
