@@ -357,6 +357,11 @@ Namespace BricscadDb
                 S("StyleName", value)
             End Set
         End Property
+        Public ReadOnly Property TextStyleName As String
+            Get
+                Return CStr(W("TextStyleName", "Standard"))
+            End Get
+        End Property
         Public Property XScaleFactor As Double
             Get
                 Return CDbl(W("XScaleFactor", 1.0))
