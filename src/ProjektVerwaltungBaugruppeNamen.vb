@@ -46,7 +46,7 @@ Public Class ProjektVerwaltungBaugruppeNamen
                     ' Moves the caret one place left, matching a single removed keystroke.
                     ' Assigning Text above re-enters this handler, which then finds nothing left
                     ' to strip.
-                    Me.Eingabe.SelectionStart = s - 1
+                    Me.Eingabe.SelectionStart = Math.Max(0, s - 1)
                     Me.Eingabe.SelectionLength = 0
                 End If
             End If

@@ -130,7 +130,7 @@ Public Class ProjektVerwaltungUmbenennen
          ' nothing left to remove.
          If Not Eingabe.Text.Length = Text.Length Then
             Eingabe.Text = Text
-            Eingabe.SelectionStart = CursorPos - 1
+            Eingabe.SelectionStart = Math.Max(0, CursorPos - 1)
             Eingabe.SelectionLength = 0
          End If
       End If
