@@ -445,7 +445,7 @@ Public Class Stapelverarbeitung
             For i As Sht = 1 To 10000
                 ' The suffix is placed after the name. For example, "Vorlage.SVP" becomes
                 ' "Vorlage_Kopie_1.SVP", then "_Kopie_2", and so on until a free name is found.
-                DVNeu = DVAlt.Replace(DNAlt, DNAlt & "_Kopie_" & i)
+                DVNeu = Path.Combine(Path.GetDirectoryName(DVAlt), Path.GetFileName(DVAlt).Replace(DNAlt, DNAlt & "_Kopie_" & i))
                 If Not IO.File.Exists(DVNeu) Then
                     File.Copy(DVAlt, DVNeu, Wahr)
                     Exit For
