@@ -205,6 +205,26 @@ Public Class OptionenTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Ersetzen_AndereSchreibweiseUndTrefferDirektDahinter()
+        Dim F = Öffnen(Of Editor)(Editor.StartCode)
+        Try
+            F.rtbDoc.Text = "m8M8 DIN 912"
+            Reg.Schreiben("EdSE", "Art", "E")
+            Dim S = PellaTra.My.MyProject.Forms.SuchenErsetzen
+            S.Show()
+            S.Such.Text = "M8"
+            S.Ersetz.Text = "M10"
+            For i = 1 To 3
+                S.ErsetzenB.PerformClick()
+            Next
+            Assert.Equal("M10M10 DIN 912", F.rtbDoc.Text)
+            S.Close()
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ''' <summary>Needs the local server of stubs/sftp/start.sh (started by .ci/run) and its settings.</summary>
     <Fact>
     Public Sub OnlineBibliothek_OrdnerListeVorschauUndDemo()
