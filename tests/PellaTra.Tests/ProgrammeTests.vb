@@ -168,6 +168,19 @@ Public Class ProgrammeTests
     End Sub
 
     <Fact>
+    Public Sub ElementeReduzieren_LinienMitLückeBleibenUnverändert()
+        Dim Log = NeuesCadLog("*")
+        ' Two collinear lines with a gap between them, the second pair drawn in the other order.
+        Linien(0, 0, 2, 0, 4, 0, 8, 0, 4, 5, 8, 5, 0, 5, 2, 5)
+        Reg.Schreiben("ElementeReduzieren", "Tab", 0) : Reg.Schreiben("ElementeReduzieren", "DLE", 1)
+        Reg.Schreiben("ElementeReduzieren", "LEK", 0)
+        Dim F = Öffnen(Of ElementeReduzieren)(ElementeReduzieren.StartCode)
+        F.mnuTsOK.PerformClick()
+        Assert.DoesNotContain(CadLogZeilen(Log), Function(l) l.StartsWith("DEL") OrElse l.Contains("Point="))
+        Assert.Equal(4, Definitionen.BCadObj.ActiveDocument.ModelSpace.Count)
+    End Sub
+
+    <Fact>
     Public Sub ElementeReduzieren_Demo_MehrAls20Objekte_WirdAbgelehnt()
         Dim Log = NeuesCadLog("*")
         Dim W As New List(Of Double)
