@@ -151,6 +151,24 @@ Public Class BearbeitenBemaßenTests
         Assert.Contains("GROUP ZENDERO_TEXT__", L)
     End Sub
 
+    <Fact>
+    Public Sub Bearbeitungstext_liest_die_Zeilen_nach_einer_mit_vier_Feldern()
+        Dim Pfad = Reg.Lesen("Pfad", "ProgrammDaten")
+        Dim Ordner = Path.Combine(Path.GetTempPath(), "pellatra-tests", Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(Ordner)
+        File.WriteAllLines(Ordner & Bearbeitungstext.TextDateiNamen, {"geschliffen|Ra 0,8|", "gehärtet|60 HRC||alt", "poliert|Ra 0,2|"})
+        Reg.Schreiben("Pfad", "ProgrammDaten", Ordner)
+        Try
+            Dim F = Öffnen(Of Bearbeitungstext)(Bearbeitungstext.StartCode)
+            Assert.Equal(3, F.TextListe.Rows.Count)
+            Assert.Equal("poliert", F.TextListe.Item(0, 2).Value)
+            F.Close()
+            Application.DoEvents()
+        Finally
+            Reg.Schreiben("Pfad", "ProgrammDaten", Pfad)
+        End Try
+    End Sub
+
     ' ---- Kantensymbol (S_KS) ----
 
     <Fact>
