@@ -222,6 +222,25 @@ Public Class ProgrammeTests
     End Sub
 
     <Fact>
+    Public Sub Stapelverarbeitung_NachStopLäuftStartAusDemOrdnermenü()
+        Dim Log = NeuesCadLog()
+        Dim Dwg = Ordner("dwg"), Daten = Ordner("daten")
+        File.WriteAllText(Dwg & "A.DWG", "")
+        File.WriteAllText(Daten & "Zoom.SVP", "_zoom" & vbTab & "_e" & vbCrLf)
+        Reg.Schreiben("Stapelverarbeitung", "Vorgabe", Dwg) : Reg.Schreiben("Pfad", "ProgrammDaten", Daten) : Reg.Schreiben("Stapelverarbeitung", "DateiPos", 0)
+        Assert.True(CAD.Start(False, False))
+        Dim F = Öffnen(Of Stapelverarbeitung)(Stapelverarbeitung.StartCode)
+        F.mnuTsStop.Visible = True
+        F.mnuTsStop.PerformClick()
+        F.VerzeichnisListe.SelectAll()
+        F.mnuVerzeichnisStart.PerformClick()
+        Dim Z = CadLogZeilen(Log)
+        Assert.Equal(1, Z.Count(Function(l) l.StartsWith("DOC OPEN")))
+        ' A tab in a line is sent as a blank.
+        Assert.Contains(Z, Function(l) l.Contains("_zoom _e"))
+    End Sub
+
+    <Fact>
     Public Sub Stapelverarbeitung_OhneGewählteZeichnung_LäuftNichts()
         Dim Log = NeuesCadLog()
         Dim Dwg = Ordner("dwg"), Daten = Ordner("daten")
