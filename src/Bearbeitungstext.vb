@@ -421,9 +421,7 @@ Friend Class Bearbeitungstext
         End Select
     End Sub
     Private Sub TextListe_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextListe.SelectionChanged
-        If aktuall Then
-            ' SelectedRows(0) throws when nothing is selected, so this runs only while aktuall is
-            ' True.
+        If aktuall AndAlso TextListe.SelectedRows.Count > 0 Then
             Dim Zeile As Short = CShort(TextListe.SelectedRows(0).Index)
             ' The insert and delete menu items act on this stored row rather than on the live
             ' selection.

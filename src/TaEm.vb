@@ -587,7 +587,7 @@ Public Class TaEm
 
 #Region "Menüliste KlickEreignisse"
     Private Sub mnuListe_SelectedIndexChanged(sender As Object, e As EventArgs) Handles mnuListe.SelectionChanged, mnuTSVorlageListe.SelectedIndexChanged
-        If aktuall Then
+        If aktuall AndAlso (sender Is mnuTSVorlageListe OrElse mnuListe.SelectedRows.Count > 0) Then
             Dim Index As Integer
             ' aktuall is off so the selection changes below do not re-enter this handler, and both
             ' controls are kept on the same index.
