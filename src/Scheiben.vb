@@ -338,7 +338,7 @@ Partial Public Class Scheiben
       With AkWahl.Daten(AkWahl.PosDatenSatz)
          ' The key has the "Norm_View" form built in BrowserAnzeige.
          Dim PosNrKnoten() As Windows.Forms.TreeNode = L.Nodes.Find(.Normnamen & "_" & .AnsichsNr, True)
-         If L.Nodes.Count <> 0 Then
+         If PosNrKnoten.Length <> 0 Then
             If .AnsichsNr <> "0" Then
                PosNrKnoten(0).Expand()
             End If
@@ -945,6 +945,7 @@ Partial Public Class Scheiben
             If CAD.ImPapierbereich() Then
                Call CAD.AltParameterSetzen()
                CAD.BksSetzen()
+               CAD.ZurückEnde()
                Call Fu.FensterEinAus(Me, True)
                Exit Sub
             End If
@@ -1002,6 +1003,7 @@ Partial Public Class Scheiben
             If CAD.ImPapierbereich() Then
                Call CAD.AltParameterSetzen()
                CAD.BksSetzen()
+               CAD.ZurückEnde()
                Call Fu.FensterEinAus(Me, True)
                Exit Sub
             End If
@@ -1055,6 +1057,7 @@ Partial Public Class Scheiben
             If CAD.ImPapierbereich() Then
                Call CAD.AltParameterSetzen()
                CAD.BksSetzen()
+               CAD.ZurückEnde()
                Call Fu.FensterEinAus(Me, True)
                Exit Sub
             End If

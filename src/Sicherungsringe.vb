@@ -373,7 +373,7 @@ Partial Public Class Sicherungsringe
         With AkWahl.Daten(AkWahl.PosDatenSatz)
             Dim Treenode As System.Windows.Forms.TreeNode() =
                 L.Nodes.Find(.Normnamen & "_" & .AnsichsNr, True)
-            If L.Nodes.Count <> 0 Then
+            If Treenode.Length <> 0 Then
                 If .AnsichsNr <> "0" Then Treenode(0).Expand()
                 L.SelectedNode = Treenode(0)
             End If
@@ -1012,6 +1012,7 @@ Partial Public Class Sicherungsringe
                                 If CAD.ImPapierbereich() Then
                                     CAD.AltParameterSetzen()
                                     CAD.BksSetzen()
+                                    CAD.ZurückEnde()
                                     Fu.FensterEinAus(Me, True)
                                     Exit Sub
                                 End If
@@ -1271,6 +1272,7 @@ Partial Public Class Sicherungsringe
                                 If CAD.ImPapierbereich() Then
                                     CAD.AltParameterSetzen()
                                     CAD.BksSetzen()
+                                    CAD.ZurückEnde()
                                     Fu.FensterEinAus(Me, True)
                                     Exit Sub
                                 End If
@@ -1483,6 +1485,7 @@ Partial Public Class Sicherungsringe
                                 If CAD.ImPapierbereich() Then
                                     CAD.AltParameterSetzen()
                                     CAD.BksSetzen()
+                                    CAD.ZurückEnde()
                                     Fu.FensterEinAus(Me, True)
                                     Exit Sub
                                 End If

@@ -122,6 +122,19 @@ Public Class BearbeitenBemaßenTests
         Assert.Matches("ADD \S+ LWPOLYLINE .*pts=\(\(0 0 0\) \(10 0 0\) \(10 10 0\)\)", L)
     End Sub
 
+    <Fact>
+    Public Sub Polylinie_CNC_Fräsen_schreibtBogenmitteInIundJ()
+        Reg.Schreiben(Polylinie.Key, "Wahl", 5) : Reg.Schreiben(Polylinie.Key, "W5_GKE", False) : Reg.Schreiben(Polylinie.Key, "W5_NKN", True)
+        Dim Pl = BCadObj.ActiveDocument.ModelSpace.AddLightWeightPolyline(New Double() {1000, 0, 1010, 0})
+        Pl.SetBulge(0, 1)
+        Antworten(Pl.Handle)
+        Dim F = Öffnen(Of Polylinie)(Polylinie.StartCode)
+        F.mnuTsOK.PerformClick()
+        F.Close()
+        ' Milling: I is the centre's offset in X, J in Y; trailing zeros go, the thousands stay.
+        Assert.Contains("N0001G03 X1010 Y0 Z0 I5 J0 R5", Log())
+    End Sub
+
     ' ---- Bearbeitungstext (S_TE) ----
 
     <Fact>
@@ -136,6 +149,24 @@ Public Class BearbeitenBemaßenTests
         Assert.Matches("ADD \S+ MTEXT .*geschliffen", L)
         Assert.Contains("Height=5", L)
         Assert.Contains("GROUP ZENDERO_TEXT__", L)
+    End Sub
+
+    <Fact>
+    Public Sub Bearbeitungstext_liest_die_Zeilen_nach_einer_mit_vier_Feldern()
+        Dim Pfad = Reg.Lesen("Pfad", "ProgrammDaten")
+        Dim Ordner = Path.Combine(Path.GetTempPath(), "pellatra-tests", Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(Ordner)
+        File.WriteAllLines(Ordner & Bearbeitungstext.TextDateiNamen, {"geschliffen|Ra 0,8|", "gehärtet|60 HRC||alt", "poliert|Ra 0,2|"})
+        Reg.Schreiben("Pfad", "ProgrammDaten", Ordner)
+        Try
+            Dim F = Öffnen(Of Bearbeitungstext)(Bearbeitungstext.StartCode)
+            Assert.Equal(3, F.TextListe.Rows.Count)
+            Assert.Equal("poliert", F.TextListe.Item(0, 2).Value)
+            F.Close()
+            Application.DoEvents()
+        Finally
+            Reg.Schreiben("Pfad", "ProgrammDaten", Pfad)
+        End Try
     End Sub
 
     ' ---- Kantensymbol (S_KS) ----

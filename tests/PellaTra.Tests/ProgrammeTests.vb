@@ -71,6 +71,16 @@ Public Class ProgrammeTests
     End Sub
 
     <Fact>
+    Public Sub Bohrlochliste_CncOhneNachkommastellenBehältGanzeZahlen()
+        NeuesCadLog()
+        Kreise(1000, 0, 8)
+        Bohrlochliste_Vorgaben(1)
+        Reg.Schreiben("BL", "NK", 0)
+        Dim F = Öffnen(Of Bohrlochliste)(Bohrlochliste.StartCode)
+        Assert.Contains("G81 X1000 Y0 Z0", F.CNC.Text)
+    End Sub
+
+    <Fact>
     Public Sub Bohrlochliste_NachDurchmesser_KleinsteZuerst_UndEinstellungenBleiben()
         NeuesCadLog()
         Kreise(30, 0, 8, 10, 0, 8, 20, 20, 5)
@@ -158,6 +168,19 @@ Public Class ProgrammeTests
     End Sub
 
     <Fact>
+    Public Sub ElementeReduzieren_LinienMitLückeBleibenUnverändert()
+        Dim Log = NeuesCadLog("*")
+        ' Two collinear lines with a gap between them, the second pair drawn in the other order.
+        Linien(0, 0, 2, 0, 4, 0, 8, 0, 4, 5, 8, 5, 0, 5, 2, 5)
+        Reg.Schreiben("ElementeReduzieren", "Tab", 0) : Reg.Schreiben("ElementeReduzieren", "DLE", 1)
+        Reg.Schreiben("ElementeReduzieren", "LEK", 0)
+        Dim F = Öffnen(Of ElementeReduzieren)(ElementeReduzieren.StartCode)
+        F.mnuTsOK.PerformClick()
+        Assert.DoesNotContain(CadLogZeilen(Log), Function(l) l.StartsWith("DEL") OrElse l.Contains("Point="))
+        Assert.Equal(4, Definitionen.BCadObj.ActiveDocument.ModelSpace.Count)
+    End Sub
+
+    <Fact>
     Public Sub ElementeReduzieren_Demo_MehrAls20Objekte_WirdAbgelehnt()
         Dim Log = NeuesCadLog("*")
         Dim W As New List(Of Double)
@@ -196,6 +219,25 @@ Public Class ProgrammeTests
         Assert.Equal(2, Z.Count(Function(l) l.Contains("_zoom _e")))
         Assert.Equal(2, Z.Count(Function(l) l.Contains("_qsave")))
         Assert.DoesNotContain(Z, Function(l) l.Contains("alles zeigen"))
+    End Sub
+
+    <Fact>
+    Public Sub Stapelverarbeitung_NachStopLäuftStartAusDemOrdnermenü()
+        Dim Log = NeuesCadLog()
+        Dim Dwg = Ordner("dwg"), Daten = Ordner("daten")
+        File.WriteAllText(Dwg & "A.DWG", "")
+        File.WriteAllText(Daten & "Zoom.SVP", "_zoom" & vbTab & "_e" & vbCrLf)
+        Reg.Schreiben("Stapelverarbeitung", "Vorgabe", Dwg) : Reg.Schreiben("Pfad", "ProgrammDaten", Daten) : Reg.Schreiben("Stapelverarbeitung", "DateiPos", 0)
+        Assert.True(CAD.Start(False, False))
+        Dim F = Öffnen(Of Stapelverarbeitung)(Stapelverarbeitung.StartCode)
+        F.mnuTsStop.Visible = True
+        F.mnuTsStop.PerformClick()
+        F.VerzeichnisListe.SelectAll()
+        F.mnuVerzeichnisStart.PerformClick()
+        Dim Z = CadLogZeilen(Log)
+        Assert.Equal(1, Z.Count(Function(l) l.StartsWith("DOC OPEN")))
+        ' A tab in a line is sent as a blank.
+        Assert.Contains(Z, Function(l) l.Contains("_zoom _e"))
     End Sub
 
     <Fact>

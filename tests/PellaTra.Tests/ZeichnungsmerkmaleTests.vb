@@ -129,6 +129,16 @@ Public Class ZeichnungsmerkmaleTests
     End Sub
 
     <Fact>
+    Public Sub Einstiche_AutomatischWirdDerAbstandNBemaßt()
+        Dim Log = Vorbereiten("300,300")
+        Reg.Schreiben(Einstiche.Key, "Wahl1", "471_2")
+        Reg.Schreiben(Einstiche.Key, "Wahl2", 2)
+        Reg.Schreiben("Einstellungen", "mB", 1)
+        OkUndLog(Öffnen(Of Einstiche)("Z_EI"), Log)
+        Assert.True(Hat(CadLogZeilen(Log), "TextOverride=(<> n)"))
+    End Sub
+
+    <Fact>
     Public Sub Schraffur_SetztMusterUndSchraffiertAmPunkt()
         Dim Log = Vorbereiten("10,10")
         Reg.Schreiben(Schraffur.Key, "Wahl", 1)
@@ -139,6 +149,18 @@ Public Class ZeichnungsmerkmaleTests
         Assert.Contains("VAR HPSPACE=3", Zeilen)
         Assert.Contains("VAR HPANG=0.7854", Zeilen)
         Assert.True(Hat(Zeilen, "CMD", "_hatch", "(list 10.0 10.0 0.0)"))
+    End Sub
+
+    <Fact>
+    Public Sub Schraffur_SkizzeMitFaktorNull_WirdGezeichnet()
+        Dim Log = Vorbereiten("0,0", "10,0", "10,10")
+        Reg.Schreiben(Schraffur.Key, "Wahl", 6)
+        Reg.Schreiben(Schraffur.Key, "SkizzenFaktor", 0)
+        Dim F = Öffnen(Of Schraffur)("Z_SR")
+        CType(F.Controls.Find("mnuTS", True)(0), ToolStrip).Items("mnuTsOK").PerformClick()
+        Assert.True(F.Visible)
+        Schließen(F)
+        Assert.True(Hat(CadLogZeilen(Log), "ADD ", "LWPOLYLINE", "pts=((0 0 0)"))
     End Sub
 
     <Fact>

@@ -83,6 +83,25 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub NeueZeichnung_MaßstabslisteOhneEinheitImNamen()
+        Reg.Schreiben("Pfad", "ProgrammDaten", Ordner())
+        Reg.Schreiben(Neu.Key, "MassStabEin", True)
+        Reg.Schreiben(Neu.Key, "IndexModel", 0)
+        Reg.Schreiben(Neu.Key, "IndexLayout", 0)
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        Dim F = Öffnen(Of Neu)(Neu.StartCode)
+        Try
+            ' "Millimeter ohne MM" writes the factors of Millimeter under names without the unit.
+            F.WahlListeModel.SelectedIndex = 3
+            Dim Liste = CadLogZeilen(Log).Last(Function(z) z.Contains("ZendeRo_MassstabListeEinlesen()"))
+            Assert.Contains("""_A"""" 1:2""""1:2""", Liste)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function Körper(X As Double) As Object
         Dim MS = Definitionen.BCadObj.ActiveDocument.ModelSpace
         Return MS.AddExtrudedSolid(MS.AddCircle(New Double() {X, 0, 0}, 10), 20, 0)
@@ -101,6 +120,40 @@ Public Class ZeichnungsverwaltungTests
             Dim Meldungen = MitMeldungen(Sub() F.mnuTsOK.PerformClick())
             Dim Zeilen = CadLogZeilen(Log)
             Assert.Contains(Zeilen, Function(z) z.StartsWith("CMD ") AndAlso z.Contains("_VIEWBASE") AndAlso z.Contains("""_O"" ""_A"""))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Ansicht_LegtFehlendesLayoutPMan()
+        Programm.ProgArtWahl = 3
+        Reg.Schreiben(Ansicht.Key, "Tab", 0)
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        Körper(0)
+        Dim F = Öffnen(Of Ansicht)(Ansicht.StartCode)
+        Try
+            MitMeldungen(Sub() F.mnuTsOK.PerformClick())
+            Assert.Contains("NEW AcDbLayout PM", CadLogZeilen(Log))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Ansicht_SchnittMitVersatz_JederPunktEinmal()
+        Programm.ProgArtWahl = 3
+        Reg.Schreiben(Ansicht.Key, "Tab", 1)
+        Reg.Schreiben(Ansicht.Key, "SchnittWahl", 3)
+        Dim Log = NeuesCadLog("0,0", "50,0", "50,30", "", "25,60")
+        Verbinden()
+        Definitionen.BCadObj.ActiveDocument.SetVariable("CTAB", "Layout1")
+        Dim F = Öffnen(Of Ansicht)(Ansicht.StartCode)
+        Try
+            MitMeldungen(Sub() F.mnuTsOK.PerformClick())
+            ' Each picked point of the section line goes once into the command.
+            Assert.Contains(CadLogZeilen(Log), Function(z) z.Contains("""_O""(List 0 0 0)(List 50 0 0)(List 50 30 0)""""(List 25 60 0)"))
         Finally
             F.Close()
         End Try
@@ -185,6 +238,55 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Positionsnummer_EscBeimAnsatzpunkt_OhneFehler()
+        Reg.Schreiben(Pos.Key, "PosAuto", True)
+        Dim Log = NeuesCadLog("10,20")
+        Verbinden()
+        Dim F = Öffnen(Of Pos)(Pos.StartCode)
+        Try
+            Assert.Empty(MitMeldungen(Sub() F.mnuTsPosEinf.PerformClick()))
+            Assert.DoesNotContain(CadLogZeilen(Log), Function(z) z.Contains(" MULTILEADER "))
+            Assert.True(F.Visible)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Positionsnummer_WiederholenEndetMitEsc_FangUndBksZurück()
+        Reg.Schreiben(Pos.Key, "PosAuto", True)
+        Dim Log = NeuesCadLog("10,20", "", "40,50")
+        Verbinden()
+        Dim F = Öffnen(Of Pos)(Pos.StartCode)
+        Try
+            MitMeldungen(Sub() F.mnuTsPosEinfWiederholen.PerformClick())
+            Dim Zeilen = CadLogZeilen(Log)
+            Assert.Single(Zeilen, Function(z) z.StartsWith("ADD ") AndAlso z.Contains(" MULTILEADER "))
+            ' Esc at the next point ends repeating; object snap and UCS are set back as after a label.
+            Assert.NotEqual("VAR OSMODE=512", Zeilen.Last(Function(z) z.StartsWith("VAR OSMODE=")))
+            Assert.Equal("CMD (command ""_UCS"" ""_R"" ""ZENDERO_BKS"") ", Zeilen.Last(Function(z) z.StartsWith("CMD ")))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Positionsliste_LeereZeichnungBietetAlleNummern()
+        NeuesCadLog()
+        Verbinden()
+        Dim F = Öffnen(Of Pos)(Pos.StartCode)
+        Try
+            Using Liste As New PosListenFenster
+                Liste.Show()
+                ' The caption row and the free numbers 1 to 1000.
+                Assert.Equal(1001, Liste.L.Items.Count)
+            End Using
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function Sortieren(Log As String, Auswahl As Integer, Optional Anfang As Integer = 0) As String()
         Reg.Schreiben(PosSort.Key, "PosAuswahl", Auswahl)
         Reg.Schreiben(PosSort.Key, "SortWahl", 1)
@@ -255,6 +357,40 @@ Public Class ZeichnungsverwaltungTests
             Assert.Contains(CadLogZeilen(Log), Function(z) z.Contains(" INSERT ") AndAlso z.Contains("ZENDERO_STK_"))
         Finally
             F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Stückliste_MultiführungOhnePositionsdatenIstKeineZeile()
+        NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "10,10", "20,20")
+        Dim Index As Integer
+        Definitionen.BCadObj.ActiveDocument.ModelSpace.AddMLeader(New Double() {30, 30, 0, 40, 40, 0}, Index)
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            Assert.Equal(1, F.StkListe.Rows.Count)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Stückliste_SpalteRechtsbündigNachIhrerEinstellung()
+        NeuesCadLog()
+        Verbinden()
+        Reg.Schreiben("PosListe", "Z06", "|True|False|True")
+        Reg.Schreiben("PosListe", "Z17", "|True|False|True")
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            ' Only Länge (row 6) and Volumen (row 17) are set right-aligned.
+            Assert.Equal(DataGridViewContentAlignment.MiddleLeft, F.StkListe.Columns("PositionsNr").DefaultCellStyle.Alignment)
+            Assert.Equal(DataGridViewContentAlignment.MiddleRight, F.StkListe.Columns("Länge").DefaultCellStyle.Alignment)
+            Assert.Equal(DataGridViewContentAlignment.MiddleRight, F.StkListe.Columns("Volumen").DefaultCellStyle.Alignment)
+        Finally
+            F.Close()
+            Reg.Schreiben("PosListe", "Z06", "|True|False|False")
+            Reg.Schreiben("PosListe", "Z17", "|True|False|False")
         End Try
     End Sub
 
