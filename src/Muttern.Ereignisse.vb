@@ -164,7 +164,7 @@ Partial Friend Class Muttern
         If aktuall Then resizeUndSplitterSichern(Me, Key)
     End Sub
 
-    Private Sub Scheiben_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Muttern_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If aktuall Then resizeUndSplitterSichern(Me, Key)
     End Sub
 

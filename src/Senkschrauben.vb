@@ -228,7 +228,7 @@ Public Class Senkschrauben
         If Not aktuall Then Exit Sub
         Fu.resizeUndSplitterSichern(Me, Key)
     End Sub
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Senkschrauben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         If Not aktuall Then Exit Sub
         Fu.resizeUndSplitterSichern(Me, Key)
     End Sub

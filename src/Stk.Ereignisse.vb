@@ -185,7 +185,7 @@ Partial Public Class Stk
             Fu.resizeUndSplitterSichern(Me, Key)
         End If
     End Sub
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Stk_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         If aktuall = True Then
             Fu.resizeUndSplitterSichern(Me, Key)
         End If

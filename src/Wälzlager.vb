@@ -222,7 +222,7 @@ Partial Public Class Wälzlager
         resizeUndSplitterSichern(Me, Key)
     End Sub
 
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Wälzlager_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         If aktuall = False Then Exit Sub
         resizeUndSplitterSichern(Me, Key)
     End Sub
