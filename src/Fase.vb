@@ -24,7 +24,7 @@ Public Class Fase
 #End Region ' Deklarationen
 
 #Region "Form-Ereignisse"
-  Private Sub Text_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+  Private Sub Fase_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
     ' Type 7 can only be chosen when ProgArtWahl is 1 or more.
     If Programm.ProgArtWahl >= 1 Then
       Wahl7.Enabled = True
@@ -112,7 +112,7 @@ Public Class Fase
     aktuall = True
   End Sub
 
-  Private Sub Text_HelpButtonClicked(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.HelpButtonClicked
+  Private Sub Fase_HelpButtonClicked(ByVal sender As Object, ByVal e As CancelEventArgs) Handles MyBase.HelpButtonClicked
     Dim hilfe As String = "fase.html"
     HilfeDateiStart(hilfe)
   End Sub
@@ -121,7 +121,7 @@ Public Class Fase
     ZoomBildAnzeigen(CStr(InfoBild.Tag), InfoBild.BackColor)
   End Sub
 
-  Private Sub Text_FormClosing(ByVal eventSender As Object, ByVal eventArgs As FormClosingEventArgs) Handles MyBase.FormClosing
+  Private Sub Fase_FormClosing(ByVal eventSender As Object, ByVal eventArgs As FormClosingEventArgs) Handles MyBase.FormClosing
     StarteBefehl(StartCode, "*L", "")
   End Sub
 
