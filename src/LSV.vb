@@ -18,14 +18,14 @@ Friend Class LSV
     '-----------------------------
     ' Layerverwaltung-Steuerung
     '-----------------------------
-    Private Sub Layerverwaltung_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
+    Private Sub LSV_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
         ' aktuall stays False during Load, so setting ImEin.Checked and the toolbar toggles below
         ' does not write back to the registry through their handlers.
         aktuall = False
         Reg.Vorgabe(Key, "L", 0)
         Reg.Vorgabe(Key, "T", 0)
         ' The size limits are overwritten with Reg.Schreiben on every load, so values stored by
-        ' Öffnen_Resize do not carry over to the next load. L, T and the toggles use Reg.Vorgabe
+        ' LSV_Resize do not carry over to the next load. L, T and the toggles use Reg.Vorgabe
         ' instead.
         Reg.Schreiben(Key, "Wmin", 478)
         Reg.Schreiben(Key, "Wmax", 710)
@@ -90,7 +90,7 @@ Friend Class LSV
             TT.Active = False
         End If
 
-        ' The wait text stays visible until LV_Shown has built the lists.
+        ' The wait text stays visible until LSV_Shown has built the lists.
         TextAnzeige(True)
         ImEin.Checked = CBool(Reg.Lesen(Key, "ImEin"))
         mnuTS.Cursor = Cursors.Hand
@@ -102,23 +102,23 @@ Friend Class LSV
     ''' <summary>
     ''' Runs after Load has set aktuall to True. ListenAK saves and restores that flag itself.
     ''' </summary>
-    Private Sub LV_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub LSV_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         OpListeEinAK()
         ListenAK()
     End Sub
-    Private Sub Layerverwaltung_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
+    Private Sub LSV_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
         Dim value As String
         value = "layerseitenverwaltung.html"
         Fu.HilfeDateiStart(value)
     End Sub
-    Private Sub Layerverwaltung_FormClosing(eventSender As Object, eventArgs As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub LSV_FormClosing(eventSender As Object, eventArgs As FormClosingEventArgs) Handles MyBase.FormClosing
         Fu.StarteBefehl(StartCode, "*L", "")
     End Sub
     Private Sub Form_Move(sender As Object, e As EventArgs) Handles MyBase.Move
         If Not aktuall Then Exit Sub
         Fu.FormMove(Me)
     End Sub
-    Private Sub Öffnen_Resize(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub LSV_Resize(ByVal sender As Object, ByVal e As EventArgs)
         Dim Breite As Short
 
         If Not aktuall Then Exit Sub
