@@ -18,7 +18,7 @@ Public Class ProjektverwaltungSynDwgData
     ''' width doubles to 800.
     ''' </summary>
     Dim FB As Short = 400
-    Private Sub ProjektverwaltungBereinigen_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub ProjektverwaltungSynDwgData_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Starting values per key: moCad 1 and moBild 1 select the first radio button in the
         ' Select Case blocks below. BerWahl_0 and BerWahl_1 (BAK, DWL) start checked.
         Reg.Vorgabe(Key, "moCad", 1)
