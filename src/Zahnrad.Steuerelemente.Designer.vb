@@ -1,0 +1,56 @@
+Partial Class Zahnrad
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents TT As System.Windows.Forms.ToolTip
+    Friend WithEvents mnuBrowser As ContextMenuStrip
+    Friend WithEvents mnuText As ToolStripMenuItem
+    Friend WithEvents mnuTextUndBilder As ToolStripMenuItem
+    Friend WithEvents mnuSeparator1 As ToolStripSeparator
+    Friend WithEvents mnuErweitern As ToolStripMenuItem
+    Friend WithEvents mnuReduzieren As ToolStripMenuItem
+    Friend WithEvents ImagelistFürListe As ImageList
+    Public WithEvents SC1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents L As System.Windows.Forms.TreeView
+    Friend WithEvents L2 As System.Windows.Forms.DataGridView
+    Friend WithEvents InfoBild As System.Windows.Forms.PictureBox
+    Public WithEvents mM As System.Windows.Forms.CheckBox
+    Public WithEvents vZ As System.Windows.Forms.CheckBox
+    Public WithEvents mnuTS As System.Windows.Forms.ToolStrip
+    Public WithEvents mnuTsErw As System.Windows.Forms.ToolStripButton
+    Public WithEvents mnuTsFix As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsAus As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsHilf As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuTsMin As System.Windows.Forms.ToolStripButton
+    Public WithEvents mnuTsOK As System.Windows.Forms.ToolStripButton
+    Public WithEvents Modul_L As System.Windows.Forms.ComboBox
+    Public WithEvents Modul_T As System.Windows.Forms.Label
+    Public WithEvents ZA_B_M As System.Windows.Forms.Button
+    Friend WithEvents ZA_B_E As System.Windows.Forms.NumericUpDown
+    Public WithEvents ZA_B_T As System.Windows.Forms.Label
+    Friend WithEvents Z_E As System.Windows.Forms.NumericUpDown
+    Public WithEvents Z_T As System.Windows.Forms.Label
+    Friend WithEvents ZahnradInnenEingabe As System.Windows.Forms.Panel
+    Friend WithEvents ZahnradAußenEingabe As System.Windows.Forms.Panel
+    Friend WithEvents ModulEingabe As System.Windows.Forms.Panel
+    Public WithEvents c_M As Button
+    Friend WithEvents c_E As NumericUpDown
+    Public WithEvents c_T As Label
+    Public WithEvents ZA_ND1_M As System.Windows.Forms.Button
+    Friend WithEvents ZA_ND1_E As System.Windows.Forms.NumericUpDown
+    Public WithEvents ZA_ND1_T As System.Windows.Forms.Label
+    Public WithEvents ZA_NL1_M As System.Windows.Forms.Button
+    Friend WithEvents ZA_NL1_E As System.Windows.Forms.NumericUpDown
+    Public WithEvents ZA_NL1_T As System.Windows.Forms.Label
+    Friend WithEvents ZA_Bo_E As NumericUpDown
+    Public WithEvents ZA_Bo_M As System.Windows.Forms.Button
+    Public WithEvents ZA_Bo_T As System.Windows.Forms.Label
+    Public WithEvents VR2 As System.Windows.Forms.RadioButton
+    Public WithEvents VR1 As System.Windows.Forms.RadioButton
+    Friend WithEvents ZahnradAußenEingabeN As System.Windows.Forms.Panel
+    Friend WithEvents AlleWahl As System.Windows.Forms.Panel
+    Public WithEvents mH As System.Windows.Forms.CheckBox
+    Friend WithEvents ZI_AD_E As NumericUpDown
+    Public WithEvents ZI_AD_M As Button
+    Public WithEvents ZI_AD_T As Label
+    Friend WithEvents ZI_B_E As System.Windows.Forms.NumericUpDown
+End Class
