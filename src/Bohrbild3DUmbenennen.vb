@@ -3,7 +3,7 @@ Public Class Bohrbild3Dumbenennen
     Dim aktuall As Boolean 'vermeidung Eventenkette
     Dim EingabeAlt As String
 
-    Private Sub BohrbildUmbenennen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Bohrbild3Dumbenennen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = "Bohrbild-Zeichnung umbenennen"
         Hinweis.Text = "Neuer Zeichnungsnamen eingeben umbenennen"
         Frage.Text = "Möchten Sie den Zeichnungsnamen umbenennen?"
@@ -15,7 +15,7 @@ Public Class Bohrbild3Dumbenennen
         aktuall = True
     End Sub
 
-    Private Sub ProjektVerwaltungUmbenennen_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
+    Private Sub Bohrbild3Dumbenennen_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         Fu.Anhalten(0.1)
         Eingabe.Focus()
     End Sub

@@ -202,7 +202,7 @@ Public Class DwgDatenEditor
         End If
     End Sub
 
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub DwgDatenEditor_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         If aktuall Then
             Fu.resizeUndSplitterSichern(Me, Key)
             ListeAnpassen()

@@ -183,7 +183,7 @@ Public Class Editor
         Call DatenLaden()
     End Sub
 
-    Private Sub Stk_HelpButtonClicked(sender As Object, e As ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+    Private Sub Editor_HelpButtonClicked(sender As Object, e As ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         Dim helpfile As String = "pm_editor.html"
         Call Fu.HilfeDateiStart(helpfile)
     End Sub
@@ -214,7 +214,7 @@ Public Class Editor
         If aktuall Then Call Fu.resizeUndSplitterSichern(Me, Key)
     End Sub
 
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Editor_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         If aktuall Then Call Fu.resizeUndSplitterSichern(Me, Key)
     End Sub
 

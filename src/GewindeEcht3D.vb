@@ -8,7 +8,7 @@ Public Class GewindeEcht3D
     Const FensterArt As FormBorderStyle = FormBorderStyle.Sizable
 
     '-------------------------------------------------Subroutinen--------------------------------------------------------------
-    Private Sub Gewinde3D_Load(eventSender As Object, eventArgs As EventArgs) Handles MyBase.Load
+    Private Sub GewindeEcht3D_Load(eventSender As Object, eventArgs As EventArgs) Handles MyBase.Load
         Reg.Vorgabe(Key, "L", 0)
         Reg.Vorgabe(Key, "T", 0)
         Reg.Vorgabe(Key, "Wmin", 450)
@@ -130,7 +130,7 @@ Public Class GewindeEcht3D
         Me.Enabled = True
         Me.Cursor = Cursors.Default
     End Sub
-    Private Sub Gewinde3D_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+    Private Sub GewindeEcht3D_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         Dim HelpFile As String = "3d2_echtgewinde.html"
         Call HilfeDateiStart(HelpFile)
     End Sub
@@ -145,7 +145,7 @@ Public Class GewindeEcht3D
     Private Sub SC1_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles SC1.SplitterMoved
         If aktuall Then resizeUndSplitterSichern(Me, Key)
     End Sub
-    Private Sub Bolzen_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub GewindeEcht3D_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         If aktuall Then resizeUndSplitterSichern(Me, Key)
     End Sub
 
@@ -306,7 +306,7 @@ Public Class GewindeEcht3D
     Private Sub mH_CheckedChanged(sender As Object, e As EventArgs) Handles mH.CheckedChanged
         If aktuall Then Reg.Schreiben("Einstellungen", "mH3D", mH.Checked)
     End Sub
-    Private Sub Gewinde3D_InfoBild_Click(sender As Object, e As EventArgs) Handles InfoBild.Click
+    Private Sub GewindeEcht3D_InfoBild_Click(sender As Object, e As EventArgs) Handles InfoBild.Click
         ZoomBildAnzeigen(InfoBild.Tag, InfoBild.BackColor)
     End Sub
     Private Sub De_ValueChanged(sender As Object, e As EventArgs) Handles De.ValueChanged

@@ -133,7 +133,7 @@ Partial Public Class Gewindestift
     ''' The tree is built here, not in Load. The menu handlers rebuild it and set aktuall to True
     ''' when done.
     ''' </summary>
-    Private Sub Senkschrauben_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub Gewindestift_Shown(sender As Object, e As System.EventArgs) Handles Me.Shown
         Select Case CInt(Reg.Lesen(Key, "BrowserAnzeigeArt"))
             Case 1
                 mnuText_Click(sender, e)
@@ -220,7 +220,7 @@ Partial Public Class Gewindestift
         ' Splitter and size changes during loading are not saved.
         If aktuall = True Then Fu.resizeUndSplitterSichern(Me, Key)
     End Sub
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
+    Private Sub Gewindestift_Resize(sender As Object, e As EventArgs) Handles MyBase.Resize
         If aktuall = True Then Fu.resizeUndSplitterSichern(Me, Key)
     End Sub
     '############################################################################

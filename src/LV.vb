@@ -109,7 +109,7 @@ Friend Class LV
         If aktuall = True Then Call FormMove(Me)
     End Sub
 
-    Private Sub Öffnen_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
+    Private Sub LV_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Resize
         If aktuall = True Then
             ' Cleared while writing so the registry updates do not run this handler again.
             aktuall = False

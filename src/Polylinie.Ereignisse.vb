@@ -8,7 +8,7 @@ Partial Public Class Polylinie
 
 #Region "Form Ereignisse"
 
-    Private Sub Text_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub Polylinie_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         'Default WerteV
         Reg.Vorgabe(Key, "L", 0)
         Reg.Vorgabe(Key, "T", 0)
@@ -116,13 +116,13 @@ Partial Public Class Polylinie
         aktuall = True
     End Sub
 
-    Private Sub Text_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+    Private Sub Polylinie_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         Dim Datei As String = "polylinie.html"
         Fu.HilfeDateiStart(Datei)
     End Sub
 
     '-------------------------------------------------------------------------------------------------------------------------
-    Private Sub Text_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Polylinie_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Fu.StarteBefehl(StartCode, "*L", "")
     End Sub
 

@@ -226,7 +226,7 @@ Partial Public Class Pos
         If ObjektSuchen() = 2 Then Regen()
         Fu.StarteBefehl(StartCode, "*L", "")
     End Sub
-    Private Sub Stk_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+    Private Sub Pos_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         HilfeDateiStart("positionen.html")
     End Sub
 

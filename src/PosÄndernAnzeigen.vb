@@ -7,7 +7,7 @@ Public Class PosÄndernAnzeigen
     ''' Fills the value labels first, then applies the row labels, tooltips and row visibility, and
     ''' sizes the form to fit the visible rows.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub PosÄndernAnzeigen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Me.Text = Sp.PosER(0) & " - Positionsdaten übernehmen?"
         Frage.Text = "Die markierten Daten übennehmen?"

@@ -187,7 +187,7 @@ Friend Class Rahmen
         End If
     End Sub
 
-    Private Sub Scheiben_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Rahmen_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If aktuall Then
             Fu.resizeUndSplitterSichern(Me, Key)
         End If

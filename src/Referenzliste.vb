@@ -241,7 +241,7 @@ Public Class Referenzliste
     Private Sub SC1_SplitterMoved(ByVal sender As Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles SC1.SplitterMoved
         If aktuall Then Call resizeUndSplitterSichern(Me, Key)
     End Sub
-    Private Sub Scheiben_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
+    Private Sub Referenzliste_Resize(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Resize
         If aktuall Then Call resizeUndSplitterSichern(Me, Key)
     End Sub
     Private Sub ListeTeileNrKunde_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles KuListeTeile.CellClick

@@ -224,7 +224,7 @@ Public Class Sicherungen
     Private Sub SC1_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles SC1.SplitterMoved
         If aktuall Then Fu.resizeUndSplitterSichern(Me, StartCode)
     End Sub
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Sicherungen_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         If aktuall Then Fu.resizeUndSplitterSichern(Me, StartCode)
     End Sub
     Private Sub AzFak_SelectedIndexChanged(sender As Object, e As EventArgs) Handles AzFak.SelectedIndexChanged

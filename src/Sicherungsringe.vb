@@ -220,7 +220,7 @@ Partial Public Class Sicherungsringe
         ' Size and splitter position are saved only after Load has finished.
         If aktuall = True Then Fu.resizeUndSplitterSichern(Me, Key)
     End Sub
-    Private Sub Scheiben_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
+    Private Sub Sicherungsringe_Resize(sender As Object, e As System.EventArgs) Handles Me.Resize
         If aktuall = True Then Fu.resizeUndSplitterSichern(Me, Key)
     End Sub
     '----------------------------------------------------------------------------------------------------------------------

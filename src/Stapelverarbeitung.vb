@@ -172,7 +172,7 @@ Public Class Stapelverarbeitung
     Private Sub SC1_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles SC1.SplitterMoved
         If aktuall Then resizeUndSplitterSichern(Me, Key)
     End Sub
-    Private Sub Scheiben_Resize(sender As System.Object, e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Stapelverarbeitung_Resize(sender As System.Object, e As System.EventArgs) Handles MyBase.Resize
         If aktuall Then resizeUndSplitterSichern(Me, Key)
     End Sub
     Private Sub SC2_SplitterMoved(sender As Object, e As SplitterEventArgs) Handles SC2.SplitterMoved

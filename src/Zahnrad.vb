@@ -295,7 +295,7 @@ Partial Public Class Zahnrad
 
     End Sub
 
-    Private Sub Scheiben_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Zahnrad_Resize(sender As Object, e As EventArgs) Handles Me.Resize
 
         If Not aktuall Then Exit Sub
         Fu.resizeUndSplitterSichern(Me, Key)
