@@ -79,10 +79,10 @@ Partial Public Class Ansicht
         '-------------------------- Ebene Grenzen Tangential sichtbar ---------------------
         PB1.Value += 1
         If SichtbarTangential.Checked Then
-            CmdStr = "(Command" & Chr(34) & "_VPLAYER" & Chr(34) & Chr(34) & "_T" & Chr(34) & Chr(34) & GrenzenTangentVerdeckt & Chr(34) & Chr(34) & "_A" & Chr(34) & Chr(34) & Chr(34) & ") "
+            CmdStr = "(Command" & Chr(34) & "_VPLAYER" & Chr(34) & Chr(34) & "_T" & Chr(34) & Chr(34) & GrenzenTangentSichtbar & Chr(34) & Chr(34) & "_A" & Chr(34) & Chr(34) & Chr(34) & ") "
             CAD.CommandSend(CmdStr, False, False)
         Else
-            CmdStr = "(Command" & Chr(34) & "_VPLAYER" & Chr(34) & Chr(34) & "_F" & Chr(34) & Chr(34) & GrenzenTangentVerdeckt & Chr(34) & Chr(34) & "_A" & Chr(34) & Chr(34) & Chr(34) & ") "
+            CmdStr = "(Command" & Chr(34) & "_VPLAYER" & Chr(34) & Chr(34) & "_F" & Chr(34) & Chr(34) & GrenzenTangentSichtbar & Chr(34) & Chr(34) & "_A" & Chr(34) & Chr(34) & Chr(34) & ") "
             CAD.CommandSend(CmdStr, False, False)
         End If
 
@@ -90,10 +90,10 @@ Partial Public Class Ansicht
         '--------------------- Ebene Grenzen Tangential verdeckt  --------------------
         PB1.Value += 1
         If VerdeckTangential.Checked Then
-            CmdStr = "(Command" & Chr(34) & "_VPLAYER" & Chr(34) & Chr(34) & "_T" & Chr(34) & Chr(34) & GrenzenTangentSichtbar & Chr(34) & Chr(34) & "_A" & Chr(34) & Chr(34) & Chr(34) & ") "
+            CmdStr = "(Command" & Chr(34) & "_VPLAYER" & Chr(34) & Chr(34) & "_T" & Chr(34) & Chr(34) & GrenzenTangentVerdeckt & Chr(34) & Chr(34) & "_A" & Chr(34) & Chr(34) & Chr(34) & ") "
             CAD.CommandSend(CmdStr, False, False)
         Else
-            CmdStr = "(Command" & Chr(34) & "_VPLAYER" & Chr(34) & Chr(34) & "_F" & Chr(34) & Chr(34) & GrenzenTangentSichtbar & Chr(34) & Chr(34) & "_A" & Chr(34) & Chr(34) & Chr(34) & ") "
+            CmdStr = "(Command" & Chr(34) & "_VPLAYER" & Chr(34) & Chr(34) & "_F" & Chr(34) & Chr(34) & GrenzenTangentVerdeckt & Chr(34) & Chr(34) & "_A" & Chr(34) & Chr(34) & Chr(34) & ") "
             CAD.CommandSend(CmdStr, False, False)
         End If
 

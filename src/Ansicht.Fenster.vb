@@ -164,6 +164,7 @@ Partial Public Class Ansicht
         OptionenMasstab.Text = OptionenMasstab.Items(Reg.Lesen(Key, "OptionMaPos"))
         VerdecktKanten.Checked = Reg.Lesen(Key, "VK")
         VerdeckTangential.Checked = Reg.Lesen(Key, "VT")
+        SichtbarTangential.Checked = Reg.Lesen(Key, "ST")
         AnsichtIsom3D.Checked = Reg.Lesen(Key, "IS")
         AFenster.Checked = Reg.Lesen(Key, "AF")
         ViewAutoUpdate.Checked = Reg.Lesen(Key, "AU")

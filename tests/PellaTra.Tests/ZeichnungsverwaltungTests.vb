@@ -175,6 +175,39 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    ''' <summary>The last _VPLAYER line of the log from line Ab on that names Ebene.</summary>
+    Private Shared Function VpLayer(Log As String, Ab As Integer, Ebene As String) As String
+        Return CadLogZeilen(Log).Skip(Ab).Last(Function(z) z.StartsWith("CMD ") AndAlso z.Contains("_VPLAYER") AndAlso z.Contains("""" & Ebene & """"))
+    End Function
+
+    <Fact>
+    Public Sub Ansicht_SichtbareTangentialkanten_TauenIhreEbeneAuchNachNeuemÖffnen()
+        Programm.ProgArtWahl = 3
+        Reg.Schreiben(Ansicht.Key, "ST", False)
+        Reg.Schreiben(Ansicht.Key, "VT", False)
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        Dim F = Öffnen(Of Ansicht)(Ansicht.StartCode)
+        Try
+            F.SichtbarTangential.Checked = True
+            Assert.Contains("""_T""", VpLayer(Log, 0, "BM_Tangent_Visible"))
+            Assert.Contains("""_F""", VpLayer(Log, 0, "BM_Tangent_Hidden"))
+        Finally
+            F.Close()
+        End Try
+        ' Opened again, the form shows the stored choice and applies it once more.
+        Dim Ab = CadLogZeilen(Log).Length
+        F = Öffnen(Of Ansicht)(Ansicht.StartCode)
+        Try
+            Assert.True(F.SichtbarTangential.Checked)
+            Assert.False(F.VerdeckTangential.Checked)
+            Assert.Contains("""_T""", VpLayer(Log, Ab, "BM_Tangent_Visible"))
+            Assert.Contains("""_F""", VpLayer(Log, Ab, "BM_Tangent_Hidden"))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ''' <summary>Sets one position number per pair of points (part, label) through the position dialog, numbers from Erste on.</summary>
     Private Shared Sub PositionenSetzen(Erste As Integer, ParamArray Punkte As String())
         Dim Picks As New List(Of String)
