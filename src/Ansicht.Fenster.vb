@@ -168,6 +168,7 @@ Partial Public Class Ansicht
         AnsichtIsom3D.Checked = Reg.Lesen(Key, "IS")
         AFenster.Checked = Reg.Lesen(Key, "AF")
         ViewAutoUpdate.Checked = Reg.Lesen(Key, "AU")
+        OptionenAUTOVP.Checked = Reg.Lesen(Key, "AUTOVP")
         ' Any value other than "E" or "A" leaves both arrangement options unchecked.
         Select Case Reg.Lesen(Key, "AnsichtA")
             Case "E"

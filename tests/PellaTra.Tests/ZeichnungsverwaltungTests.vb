@@ -208,6 +208,28 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Ansicht_AnsichtsfensterAutomatisch_BleibtNachNeuemÖffnen()
+        Programm.ProgArtWahl = 3
+        Reg.Schreiben(Ansicht.Key, "AUTOVP", False)
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        Dim F = Öffnen(Of Ansicht)(Ansicht.StartCode)
+        Try
+            F.OptionenAUTOVP.Checked = True
+            Assert.Equal("VAR AUTOVPFITTING=1", CadLogZeilen(Log).Last(Function(z) z.StartsWith("VAR AUTOVPFITTING=")))
+        Finally
+            F.Close()
+        End Try
+        F = Öffnen(Of Ansicht)(Ansicht.StartCode)
+        Try
+            Assert.True(F.OptionenAUTOVP.Checked)
+            Assert.Equal("VAR AUTOVPFITTING=1", CadLogZeilen(Log).Last(Function(z) z.StartsWith("VAR AUTOVPFITTING=")))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     ''' <summary>Sets one position number per pair of points (part, label) through the position dialog, numbers from Erste on.</summary>
     Private Shared Sub PositionenSetzen(Erste As Integer, ParamArray Punkte As String())
         Dim Picks As New List(Of String)
