@@ -255,6 +255,7 @@ Partial Public Class ProjektVerwaltung
                             End If
 
                             geöffnet = Fu.IstDateiGeöffnet(f.FullName)
+                            open = False
 
                             ' A result of 1 makes this code open the drawing itself and then treat
                             ' it like one that was already open (3). Setting open marks it to be
