@@ -270,7 +270,7 @@ Partial Public Class ProjektVerwaltung
         Dim Art As String = Choose(CInt(Reg.Lesen(Key, "WieAngezeigt")) + 1, "_2D", "_H", "_G")
         CAD.CommandSend("(command " & Chr(34) & "_shademode" & Chr(34) & " " & Chr(34) & Art & Chr(34) & ") ", False, False)
         If CBool(Reg.Lesen(Key, "ZoomGrenzen")) Then CAD.ZoomGrenzen()
-        CAD.CommandSend("(command " & Chr(34) & "_wmfout" & Chr(34) & " " & Chr(34) & Pfad_Datei & Chr(34) & ") ", True, False)
+        CAD.CommandSend("(command " & Chr(34) & "_wmfout" & Chr(34) & " " & Chr(34) & Pfad_Datei.Replace("\", "/") & Chr(34) & ") ", True, False)
         CAD.ZurückEnde()
         CAD.CommandSend("(Command" & Chr(34) & "_U" & Chr(34) & ") ", False, False)
         BildVorschauAnzeigen()

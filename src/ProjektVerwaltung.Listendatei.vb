@@ -408,12 +408,14 @@ Partial Public Class ProjektVerwaltung
 
                                     ' Chr(34) puts the command names and the path in double
                                     ' quotes, so the string sent is a LISP (command ...) call.
+                                    ' The path goes into a LISP string literal, so backslashes
+                                    ' become forward slashes.
                                     Dim comand As String = "(command " + Chr(34) + "_shademode" + Chr(34) + " " + Chr(34) + "_2D" + Chr(34) + ") "
                                     CAD.CommandSend(comand, False, False)
 
                                     CAD.ZoomGrenzen()
 
-                                    comand = "(command " + Chr(34) + "_wmfout" + Chr(34) + " " + Chr(34) + Pfad_Datei + Chr(34) + ") "
+                                    comand = "(command " + Chr(34) + "_wmfout" + Chr(34) + " " + Chr(34) + Pfad_Datei.Replace("\", "/") + Chr(34) + ") "
                                     CAD.CommandSend(comand, True, False)
 
                                     CAD.ZurückEnde()
