@@ -124,7 +124,7 @@ Partial Public Class Stk
                     .Bezeichnung1 = Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Bezeichnung1").Value)
                     .Bezeichnung2 = Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Bezeichnung2").Value)
                     ' CShort and CDbl throw on text that is not a number, and Stückzahl also
-                    ' throws beyond the Int16 range. The Catch below then ends the method and
+                    ' throws beyond the Int16 range. The Catch below then shows the error and
                     ' nothing is written for this row.
                     .Stückzahl = CShort(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Stückzahl").Value))
                     .Länge = CDbl(Fu.StringIfNothing(StkListe.Rows(rowIndex).Cells("Länge").Value))
@@ -153,7 +153,7 @@ Partial Public Class Stk
                 End With
 
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation Or MsgBoxStyle.MsgBoxSetForeground, Me.Text)
             End Try
         End If
 

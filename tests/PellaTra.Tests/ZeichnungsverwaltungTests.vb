@@ -394,6 +394,26 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Stückliste_StückzahlOhneZahl_ZeigtDenFehler()
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "10,10", "20,20")
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            File.WriteAllText(Log, "")
+            ' The grid keeps typed text as text (its columns have no value type), as after typing "abc".
+            F.StkListe.Rows(0).Cells("Stückzahl").Value = "abc"
+            Dim Ende = GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim Text = Meldung(Sub() Ende.Invoke(F.StkListe, {New DataGridViewCellEventArgs(F.StkListe.Columns("Stückzahl").Index, 0)}))
+            Assert.NotNull(Text)
+            Assert.Contains("abc", Text)
+            Assert.DoesNotContain(CadLogZeilen(Log), Function(z) z.StartsWith("XDATA "))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function RahmenÖffnen() As Rahmen
         ' The folder ends with a backslash as on Windows; the dialog cuts the names at it.
         Dim Ordner1 = Ordner().TrimEnd(Path.DirectorySeparatorChar) & "\"
