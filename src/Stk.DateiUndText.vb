@@ -91,9 +91,13 @@ Partial Public Class Stk
                 If m <> 0 Then
                     Select Case einheit.ToUpper
                         Case "MG"
+                            F_t = 0.000001
+                        Case "G"
                             F_t = 0.001
                         Case "KG"
                             F_t = 1.0
+                        Case "T"
+                            F_t = 1000.0
                         Case Else
                             F_t = 1.0
                             ' Shown once per row with an unknown unit; the row still counts as Kg.

@@ -414,6 +414,28 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Stückliste_GewichtSummieren_JedeEinheitInKg()
+        NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "10,10", "20,20", "30,30", "40,40", "50,50", "60,60", "70,70", "80,80")
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            Assert.Equal(4, F.StkListe.Rows.Count)
+            ' One piece each: 500 mg, 250 g, 2 kg and 0,5 t.
+            Dim Gewichte = {500.0, 250.0, 2.0, 0.5}
+            Dim Einheiten = {"mg", "g", "kg", "t"}
+            For i = 0 To 3
+                F.StkListe.Rows(i).Cells("Gewicht").Value = Gewichte(i)
+                F.StkListe.Rows(i).Cells("GewichtsEinheit").Value = Einheiten(i)
+            Next
+            Assert.Empty(MitMeldungen(Sub() F.U_RGB1.PerformClick()))
+            Assert.Equal(502.2505.ToString & " Kg", F.U_RG.Text)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function RahmenÖffnen() As Rahmen
         ' The folder ends with a backslash as on Windows; the dialog cuts the names at it.
         Dim Ordner1 = Ordner().TrimEnd(Path.DirectorySeparatorChar) & "\"
