@@ -449,6 +449,48 @@ Public Class ZeichnungsverwaltungTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Stückliste_StückzahlOhneZahl_ZeigtDenFehler()
+        Dim Log = NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "10,10", "20,20")
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            File.WriteAllText(Log, "")
+            ' The grid keeps typed text as text (its columns have no value type), as after typing "abc".
+            F.StkListe.Rows(0).Cells("Stückzahl").Value = "abc"
+            Dim Ende = GetType(DataGridView).GetMethod("OnCellEndEdit", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Dim Text = Meldung(Sub() Ende.Invoke(F.StkListe, {New DataGridViewCellEventArgs(F.StkListe.Columns("Stückzahl").Index, 0)}))
+            Assert.NotNull(Text)
+            Assert.Contains("abc", Text)
+            Assert.DoesNotContain(CadLogZeilen(Log), Function(z) z.StartsWith("XDATA "))
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Stückliste_GewichtSummieren_JedeEinheitInKg()
+        NeuesCadLog()
+        Verbinden()
+        PositionenSetzen(1, "10,10", "20,20", "30,30", "40,40", "50,50", "60,60", "70,70", "80,80")
+        Dim F = Öffnen(Of Stk)(Stk.StartCode)
+        Try
+            Assert.Equal(4, F.StkListe.Rows.Count)
+            ' One piece each: 500 mg, 250 g, 2 kg and 0,5 t.
+            Dim Gewichte = {500.0, 250.0, 2.0, 0.5}
+            Dim Einheiten = {"mg", "g", "kg", "t"}
+            For i = 0 To 3
+                F.StkListe.Rows(i).Cells("Gewicht").Value = Gewichte(i)
+                F.StkListe.Rows(i).Cells("GewichtsEinheit").Value = Einheiten(i)
+            Next
+            Assert.Empty(MitMeldungen(Sub() F.U_RGB1.PerformClick()))
+            Assert.Equal(502.2505.ToString & " Kg", F.U_RG.Text)
+        Finally
+            F.Close()
+        End Try
+    End Sub
+
     Private Shared Function RahmenÖffnen() As Rahmen
         ' The folder ends with a backslash as on Windows; the dialog cuts the names at it.
         Dim Ordner1 = Ordner().TrimEnd(Path.DirectorySeparatorChar) & "\"
